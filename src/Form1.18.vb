@@ -93,18 +93,18 @@ Partial Public Class Form1
                             ' outward. The strip sits 18 px into the 50 px side sprite, and its
                             ' bottom stays at Py - 28 while it grows upward 7 px per BkfCnt1_1
                             ' step.
-                            g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 18, ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J1 = Graphics.FromImage(CanvasWork)
                             ' The side body is drawn after its strip so it covers the strip where
                             ' opaque. The x expressions of the strip and the body share the spread
                             ' terms, so they must change together.
-                            g1J1.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J1.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
 
                             '本体 右
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18, ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J1.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
 
                         End If
 
@@ -133,23 +133,23 @@ Partial Public Class Form1
 
                             '本体 左
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 18, ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J1.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
 
                             '本体 右
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18, ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J1.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
 
                             '（上下アームあり）
                             g1J1 = Graphics.FromImage(CanvasWork)
                             ' Hatches spread at half the side parts' rate, 0.4 * Rt1_2 against
                             ' 0.8, so they trail the sides as the vehicle opens out.
-                            g1J1.DrawImage(PicSt1_Sfs0_1.Image, ch_Teki1_1_Px(i) - 5 - 20 - 0.4 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 + 37, 40, 50)    '上下アームハッチ [左]
+                            g1J1.DrawImage(PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 37, 40, 50)    '上下アームハッチ [左]
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_1.Image, ch_Teki1_1_Px(i) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 + 37, 40, 50)    '上下アームハッチ [右]
+                            g1J1.DrawImage(PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 37, 40, 50)    '上下アームハッチ [右]
 
                             '上下アームダメージ＆ハッチダメージPic（二重）　　※ハッチ falseは無し 
                             g1J1 = Graphics.FromImage(CanvasWork)
@@ -159,13 +159,13 @@ Partial Public Class Form1
                             ' BkfCnt1_1 and its width is 4.6 * BkfCnt1_1, so it stays centred 25
                             ' px in, half the 50 px arm, as it widens. Its bottom stays 16 px
                             ' below the arm's top.
-                            g1J1.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), 4.6 * ch_Teki1_1_BkfCnt1_1(i), 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_2.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
+                            g1J1.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), 4.6 * ch_Teki1_1_BkfCnt1_1(i), 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_2.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
+                            g1J1.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
 
                         End If
 
@@ -200,12 +200,12 @@ Partial Public Class Form1
                             g1J2.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
 
                             '本体 左
-                            g1J2.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 18, ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
-                            g1J2.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J2.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J2.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
 
                             '本体 右
-                            g1J2.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18, ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
-                            g1J2.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J2.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J2.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
 
                         End If
 
@@ -236,22 +236,22 @@ Partial Public Class Form1
                             g1J2.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
 
                             '本体 左
-                            g1J2.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 18, ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
-                            g1J2.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J2.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J2.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
 
                             '本体 右
-                            g1J2.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18, ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
-                            g1J2.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J2.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J2.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
 
                             '本体（上下アームあり）
-                            g1J2.DrawImage(PicSt1_Sfs0_1.Image, ch_Teki1_1_Px(i) - 5 - 20 - 0.4 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 + 37, 40, 50)    '上下アームハッチ [左]
-                            g1J2.DrawImage(PicSt1_Sfs0_1.Image, ch_Teki1_1_Px(i) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 + 37, 40, 50)    '上下アームハッチ [右]
+                            g1J2.DrawImage(PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 37, 40, 50)    '上下アームハッチ [左]
+                            g1J2.DrawImage(PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 37, 40, 50)    '上下アームハッチ [右]
 
                             '上下アームダメージ＆ハッチダメージPic（二重）　　※ハッチ falseは無し 
-                            g1J2.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), 4.6 * ch_Teki1_1_BkfCnt1_1(i), 8 * ch_Teki1_1_BkfCnt1_1(i))
-                            g1J2.DrawImage(PicSt1_Sfs0_2.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
-                            g1J2.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), 4.6 * ch_Teki1_1_BkfCnt1_1(i), 8 * ch_Teki1_1_BkfCnt1_1(i))
-                            g1J2.DrawImage(PicSt1_Sfs0_2.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
+                            g1J2.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J2.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
+                            g1J2.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J2.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
 
                         End If
 
@@ -307,7 +307,7 @@ Partial Public Class Form1
                             g1J3.Transform = mat3
 
                             '真左アーム
-                            g1J3.DrawImage(PicSt1_Sfs2_2.Image, ch_Teki1_1_Px(i) - 11 - 26 - 0.2 * ch_Teki1_1_Rt1_2(i) - 0.6 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 5 + 26 + 13 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 52, 76)
+                            g1J3.DrawImage(PicSt1_Sfs2_2.Image, CInt(ch_Teki1_1_Px(i) - 11 - 26 - 0.2 * ch_Teki1_1_Rt1_2(i) - 0.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 5 + 26 + 13 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 52, 76)
 
                             '上下アーム　左アーム倒れ
                             Dim g1J4 As System.Drawing.Graphics      '配置
@@ -323,7 +323,7 @@ Partial Public Class Form1
                             g1J4.Transform = mat4
 
                             '真右アーム
-                            g1J4.DrawImage(PicSt1_Sfs2_3.Image, ch_Teki1_1_Px(i) - 11 + 26 + 0.2 * ch_Teki1_1_Rt1_2(i) + 0.6 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 5 + 26 + 13 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 52, 76)
+                            g1J4.DrawImage(PicSt1_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 11 + 26 + 0.2 * ch_Teki1_1_Rt1_2(i) + 0.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 5 + 26 + 13 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 52, 76)
 
                             '上下アーム　右アームハッチ倒れ 
                             Dim g1J5 As System.Drawing.Graphics
@@ -339,7 +339,7 @@ Partial Public Class Form1
                             g1J5.Transform = mat5
 
                             '左アームハッチ
-                            g1J5.DrawImage(PicSt1_Sfs2_1.Image, ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 5 + 26 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 40, 40)
+                            g1J5.DrawImage(PicSt1_Sfs2_1.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 5 + 26 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 40, 40)
 
                             '上下アーム　左アームハッチ倒れ
                             Dim g1J6 As System.Drawing.Graphics
@@ -352,7 +352,7 @@ Partial Public Class Form1
                             g1J6.Transform = mat6
 
                             '右アームハッチ
-                            g1J6.DrawImage(PicSt1_Sfs2_1.Image, ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 5 + 26 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 40, 40)
+                            g1J6.DrawImage(PicSt1_Sfs2_1.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 5 + 26 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 40, 40)
 
                             '-----------------------------------------
                             '背景上
@@ -368,9 +368,9 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             ' The tracks spread by 0.2 * Rt1_2 + 1.2 * Rt1_3; Rt1_3 = 5 moves each
                             ' one 6 px outward.
-                            g1.DrawImage(PicSt1_Sfs2_4.Image, ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 5 - 34, 40, 60)
+                            g1.DrawImage(PicSt1_Sfs2_4.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 5 - 34, 40, 60)
                             g1 = Graphics.FromImage(CanvasWork)
-                            g1.DrawImage(PicSt1_Sfs2_4.Image, ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 5 - 34, 40, 60)
+                            g1.DrawImage(PicSt1_Sfs2_4.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 5 - 34, 40, 60)
 
                             'タンク本体 - ダメージ(BkfCnt1_2) + 通常Pic
                             g1 = Graphics.FromImage(CanvasWork)
@@ -378,9 +378,9 @@ Partial Public Class Form1
                             ' tracks' spread. The lead images and their pivots below repeat this
                             ' whole chain of terms, so they must change together or the leads turn
                             ' about a point off their body.
-                            g1.DrawImage(PicSt1_Sfs2_9.Image, ch_Teki1_1_Px(i) - 11 - 26 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i) - 0.5 * ch_Teki1_1_Rt1_5(i) - 28, ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5, 52, 116)
+                            g1.DrawImage(PicSt1_Sfs2_9.Image, CInt(ch_Teki1_1_Px(i) - 11 - 26 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i) - 0.5 * ch_Teki1_1_Rt1_5(i) - 28), ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5, 52, 116)
                             g1 = Graphics.FromImage(CanvasWork)
-                            g1.DrawImage(PicSt1_Sfs2_10.Image, ch_Teki1_1_Px(i) - 11 + 26 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i) + 0.5 * ch_Teki1_1_Rt1_5(i) + 28, ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5, 52, 116)
+                            g1.DrawImage(PicSt1_Sfs2_10.Image, CInt(ch_Teki1_1_Px(i) - 11 + 26 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i) + 0.5 * ch_Teki1_1_Rt1_5(i) + 28), ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5, 52, 116)
 
                             'リード　下部
                             Dim g1J7 As System.Drawing.Graphics
@@ -396,7 +396,7 @@ Partial Public Class Form1
                             g1J7.Transform = mat7
 
                             '左下リード
-                            g1J7.DrawImage(PicSt1_Sfs2_11.Image, ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i) - 0.5 * ch_Teki1_1_Rt1_5(i) - 28 - 19, ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5 + 71, 40, 120)
+                            g1J7.DrawImage(PicSt1_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i) - 0.5 * ch_Teki1_1_Rt1_5(i) - 28 - 19), ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5 + 71, 40, 120)
 
                             'リード　下部
                             Dim g1J8 As System.Drawing.Graphics
@@ -409,7 +409,7 @@ Partial Public Class Form1
                             g1J8.Transform = mat8
 
                             '右下リード
-                            g1J8.DrawImage(PicSt1_Sfs2_11.Image, ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i) + 0.5 * ch_Teki1_1_Rt1_5(i) + 28 + 19, ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5 + 71, 40, 120)
+                            g1J8.DrawImage(PicSt1_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i) + 0.5 * ch_Teki1_1_Rt1_5(i) + 28 + 19), ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5 + 71, 40, 120)
 
 
                             'パレット　左
@@ -427,7 +427,7 @@ Partial Public Class Form1
                             g1J9.Transform = mat9
 
                             '左大パレット
-                            g1J9.DrawImage(PicSt1_Sfs2_5.Image, ch_Teki1_1_Px(i) - 55 - 70 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 5 - 34 - 16, 140, 50)
+                            g1J9.DrawImage(PicSt1_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 5 - 34 - 16, 140, 50)
 
                             'パレット　右
                             Dim g1J10 As System.Drawing.Graphics     '配置
@@ -442,7 +442,7 @@ Partial Public Class Form1
                             g1J10.Transform = mat10
 
                             '右大パレット
-                            g1J10.DrawImage(PicSt1_Sfs2_6.Image, ch_Teki1_1_Px(i) - 55 + 70 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 5 - 34 - 16, 140, 50)
+                            g1J10.DrawImage(PicSt1_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 5 - 34 - 16, 140, 50)
 
                             '大砲台　砲台頭　※ch_Teki1_1_Rt1_10(i)で傾率を指定する。aを傾けると言う意味
                             Dim g1J11 As System.Drawing.Graphics      '配置
@@ -560,23 +560,23 @@ Partial Public Class Form1
                             ' The strip is 14 wide and 9 * BkfCnt1_1 tall, with its bottom fixed
                             ' at Py - 22. The sides spread at 0.5 * Rt1_2, slower than the tanks'
                             ' 0.8.
-                            g1J8.DrawImage(PicSt1_Sfs3_1_Bkf00.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i) + 18, ch_Teki1_1_Py(i) - 15 - 23 + 16 - 9 * ch_Teki1_1_BkfCnt1_1(i), 14, 9 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J8.DrawImage(PicSt1_Sfs3_1_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 23 + 16 - 9 * ch_Teki1_1_BkfCnt1_1(i), 14, 9 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J8 = Graphics.FromImage(CanvasWork)
-                            g1J8.DrawImage(PicSt1_Sfs3_1.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 23, 50, 60)
+                            g1J8.DrawImage(PicSt1_Sfs3_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 23, 50, 60)
 
                             '右　ダメージPic + 通常Pic
                             g1J8 = Graphics.FromImage(CanvasWork)
-                            g1J8.DrawImage(PicSt1_Sfs3_1_Bkf00.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i) + 18, ch_Teki1_1_Py(i) - 15 - 23 + 16 - 9 * ch_Teki1_1_BkfCnt1_1(i), 14, 9 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J8.DrawImage(PicSt1_Sfs3_1_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 23 + 16 - 9 * ch_Teki1_1_BkfCnt1_1(i), 14, 9 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J8 = Graphics.FromImage(CanvasWork)
-                            g1J8.DrawImage(PicSt1_Sfs3_1.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 23, 50, 60)
+                            g1J8.DrawImage(PicSt1_Sfs3_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 23, 50, 60)
 
                             'ダメージPic 通常Pic
                             g1J8 = Graphics.FromImage(CanvasWork)
                             ' The side pallets move out by 0.5 * Rt1_2 + 3.2 * Rt1_3. The rotated
                             ' arm pallets below use the same terms, so both must change together.
-                            g1J8.DrawImage(PicSt1_Sfs3_2.Image, ch_Teki1_1_Px(i) - 45 - 60 - 0.5 * ch_Teki1_1_Rt1_2(i) - 3.2 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - 23 + 26, 120, 50)
+                            g1J8.DrawImage(PicSt1_Sfs3_2.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.5 * ch_Teki1_1_Rt1_2(i) - 3.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 23 + 26, 120, 50)
                             g1J8 = Graphics.FromImage(CanvasWork)
-                            g1J8.DrawImage(PicSt1_Sfs3_3.Image, ch_Teki1_1_Px(i) - 45 + 60 + 0.5 * ch_Teki1_1_Rt1_2(i) + 3.2 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - 23 + 26, 120, 50)
+                            g1J8.DrawImage(PicSt1_Sfs3_3.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.5 * ch_Teki1_1_Rt1_2(i) + 3.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 23 + 26, 120, 50)
 
                             '機銃　接続アーム
                             If i = 38 Then
@@ -586,20 +586,20 @@ Partial Public Class Form1
                                 g1J8 = Graphics.FromImage(CanvasWork)
                                 ' Only slot 38 carries the connecting arms, the waiting big guns
                                 ' and the centre piece; slots 33-37 skip them.
-                                g1J8.DrawImage(PicSt1_Sfs4_6.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 + 36, 50, 120)
+                                g1J8.DrawImage(PicSt1_Sfs4_6.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 36, 50, 120)
                                 '右　ダメージPic 通常Pic
                                 g1J8 = Graphics.FromImage(CanvasWork)
-                                g1J8.DrawImage(PicSt1_Sfs4_6.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 + 36, 50, 120)
+                                g1J8.DrawImage(PicSt1_Sfs4_6.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 36, 50, 120)
 
                                 '　　　　　　　　　　砲頭上　　砲頭下　　接続アーム
                                 '待機用の大砲台左本体砲頭上　下接続アームPic
                                 g1J8 = Graphics.FromImage(CanvasWork)
                                 ' Rt1_4 moves the waiting guns outward 7.1 px per step on top of
                                 ' the pallet spread.
-                                g1J8.DrawImage(PicSt1_Sfs4_7.Image, ch_Teki1_1_Px(i) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(i) - 3.2 * ch_Teki1_1_Rt1_3(i) - 7.1 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 15 - 23 + 26 - 55, 60, 160)
+                                g1J8.DrawImage(PicSt1_Sfs4_7.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(i) - 3.2 * ch_Teki1_1_Rt1_3(i) - 7.1 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 23 + 26 - 55, 60, 160)
                                 '右　待機用の大砲台右本体砲頭上 砲頭下　接続アームPic
                                 g1J8 = Graphics.FromImage(CanvasWork)
-                                g1J8.DrawImage(PicSt1_Sfs4_8.Image, ch_Teki1_1_Px(i) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(i) + 3.2 * ch_Teki1_1_Rt1_3(i) + 7.1 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 15 - 23 + 26 - 55, 60, 160)
+                                g1J8.DrawImage(PicSt1_Sfs4_8.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(i) + 3.2 * ch_Teki1_1_Rt1_3(i) + 7.1 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 23 + 26 - 55, 60, 160)
 
                                 '中央　ダメージPic 通常Pic
                                 g1J8 = Graphics.FromImage(CanvasWork)
@@ -627,7 +627,7 @@ Partial Public Class Form1
                                                                                          170 - 17 * ch_Teki1_1_BkfCnt1_1(i))
 
                                 g1J8 = Graphics.FromImage(CanvasWork)
-                                g1J8.DrawImage(PicSt1_Sfs4_9.Image, ch_Teki1_1_Px(i) - 25 - 40 - 1.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 86 - 39, 80, 120)
+                                g1J8.DrawImage(PicSt1_Sfs4_9.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 86 - 39, 80, 120)
                                 '右　ダメージPic 通常Pic
                                 g1J8 = Graphics.FromImage(CanvasWork)
                                 g1J8.DrawImage(PicSt1_Sfs4_9_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.3 * ch_Teki1_1_Rt1_2(i) + 6 + 3.4 * ch_Teki1_1_BkfCnt1_1(i)), _
@@ -636,7 +636,7 @@ Partial Public Class Form1
                                                                                          170 - 17 * ch_Teki1_1_BkfCnt1_1(i))
 
                                 g1J8 = Graphics.FromImage(CanvasWork)
-                                g1J8.DrawImage(PicSt1_Sfs4_9.Image, ch_Teki1_1_Px(i) - 25 + 40 + 1.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 86 - 39, 80, 120)
+                                g1J8.DrawImage(PicSt1_Sfs4_9.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 86 - 39, 80, 120)
 
                             End If
 

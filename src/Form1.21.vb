@@ -132,10 +132,10 @@ Partial Public Class Form1
                             Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             ' The two cylinders move apart by 0.4 * Rt1_2 each. Rt1_2 = 10 shifts
                             ' each one 4 pixels outward.
-                            g.DrawImage(PicSt4_Sfs0_1.Image, ch_Teki1_1_Px(Icnt) - 10 - 25 - 1 * 0.4 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 + 52, 50, 50)
+                            g.DrawImage(PicSt4_Sfs0_1.Image, CInt(ch_Teki1_1_Px(Icnt) - 10 - 25 - 1 * 0.4 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 + 52, 50, 50)
 
                             'エレベーター　右側シリンダー
-                            g.DrawImage(PicSt4_Sfs0_1.Image, ch_Teki1_1_Px(Icnt) - 10 + 25 + 1 * 0.4 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 + 52, 50, 50)
+                            g.DrawImage(PicSt4_Sfs0_1.Image, CInt(ch_Teki1_1_Px(Icnt) - 10 + 25 + 1 * 0.4 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 + 52, 50, 50)
 
                             'シリンダー後ろのバック
                             g.DrawImage(PicSt4_Sfs0_0_Bkf00.Image, ch_Teki1_1_Px(Icnt) + 9, ch_Teki1_1_Py(Icnt) - 20 + 13 - 7 * ch_Teki1_1_BkfCnt1_1(Icnt), 12, 7 * ch_Teki1_1_BkfCnt1_1(Icnt))
@@ -144,41 +144,41 @@ Partial Public Class Form1
                             g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20, ch_Teki1_1_Py(Icnt) - 20, 70, 70)
 
                             '脚
-                            g.DrawImage(PicSt4_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(Icnt) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 29 + 20, ch_Teki1_1_Py(Icnt) - 20 - 32 + 10 - 10 * ch_Teki1_1_BkfCnt1_1(Icnt), 12, 10 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(Icnt) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 29 + 20), ch_Teki1_1_Py(Icnt) - 20 - 32 + 10 - 10 * ch_Teki1_1_BkfCnt1_1(Icnt), 12, 10 * ch_Teki1_1_BkfCnt1_1(Icnt))
                             ' The legs spread by 0.9 * Rt1_2 each side. Each leg's flame is drawn
                             ' just before it, and its bottom edge sits 10 pixels below the leg's
                             ' top, so the leg covers the flame's root.
-                            g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 32, 70, 70)
-                            g.DrawImage(PicSt4_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(Icnt) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 29 - 20, ch_Teki1_1_Py(Icnt) - 20 - 32 + 10 - 10 * ch_Teki1_1_BkfCnt1_1(Icnt), 12, 10 * ch_Teki1_1_BkfCnt1_1(Icnt))
-                            g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 32, 70, 70)
+                            g.DrawImage(PicSt4_HouTuno0_0.Image, CInt(ch_Teki1_1_Px(Icnt) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 32, 70, 70)
+                            g.DrawImage(PicSt4_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(Icnt) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 29 - 20), ch_Teki1_1_Py(Icnt) - 20 - 32 + 10 - 10 * ch_Teki1_1_BkfCnt1_1(Icnt), 12, 10 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_HouTuno0_0.Image, CInt(ch_Teki1_1_Px(Icnt) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 32, 70, 70)
 
                             'フロントカバー
-                            g.DrawImage(PicSt4_Sfs0_2.Image, ch_Teki1_1_Px(Icnt) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53, 80, 160)
+                            g.DrawImage(PicSt4_Sfs0_2.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53, 80, 160)
                             ' The covers add 3.9 * Rt1_3 on top of the leg offset, so they slide
                             ' further out than the legs. At Rt1_2 = 10 and Rt1_3 = 5 each cover
                             ' sits 28.5 pixels outward.
-                            g.DrawImage(PicSt4_Sfs0_2.Image, ch_Teki1_1_Px(Icnt) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53, 80, 160)
+                            g.DrawImage(PicSt4_Sfs0_2.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53, 80, 160)
 
                             'ビームガン　左側　後ろのバック
-                            g.DrawImage(PicSt4_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 22, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 62 - 23 * ch_Teki1_1_BkfCnt1_1(Icnt), 36, 23 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 22), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 62 - 23 * ch_Teki1_1_BkfCnt1_1(Icnt), 36, 23 * ch_Teki1_1_BkfCnt1_1(Icnt))
                             'ビームガン　左側
-                            g.DrawImage(PicSt4_Sfs0_2.Image, ch_Teki1_1_Px(Icnt) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79, 80, 160)
+                            g.DrawImage(PicSt4_Sfs0_2.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79, 80, 160)
 
                             'ビームガン　右側　後ろのバック
-                            g.DrawImage(PicSt4_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 22, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 62 - 23 * ch_Teki1_1_BkfCnt1_1(Icnt), 36, 23 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 22), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 62 - 23 * ch_Teki1_1_BkfCnt1_1(Icnt), 36, 23 * ch_Teki1_1_BkfCnt1_1(Icnt))
                             'ビームガン　右側
-                            g.DrawImage(PicSt4_Sfs0_2.Image, ch_Teki1_1_Px(Icnt) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79, 80, 160)
+                            g.DrawImage(PicSt4_Sfs0_2.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79, 80, 160)
 
                             'ビームガン　左斜め右下　後ろのバック
                             'Cannon del
-                            g.DrawImage(PicSt4_Sfs0_4.Image, ch_Teki1_1_Px(Icnt) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) - 37, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 - 174, 120, 290)
+                            g.DrawImage(PicSt4_Sfs0_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) - 37), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 - 174, 120, 290)
                             ' The left and right cannons use separate images, and a further ±37
                             ' offset on top of the shared spread.
-                            g.DrawImage(PicSt4_Sfs0_5.Image, ch_Teki1_1_Px(Icnt) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 37, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 - 174, 120, 290)
+                            g.DrawImage(PicSt4_Sfs0_5.Image, CInt(ch_Teki1_1_Px(Icnt) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 37), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 - 174, 120, 290)
 
                             'ビームガン                  左斜め左下　後ろのバック
-                            g.DrawImage(PicSt4_Sfs0_3.Image, ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101, 100, 300)
-                            g.DrawImage(PicSt4_Sfs0_3.Image, ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101, 100, 300)
+                            g.DrawImage(PicSt4_Sfs0_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101, 100, 300)
+                            g.DrawImage(PicSt4_Sfs0_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101, 100, 300)
 
                             '',1.左下の腕ノ丸
                             Dim g1 As System.Drawing.Graphics
@@ -187,13 +187,13 @@ Partial Public Class Form1
                             mtx1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 35, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 35))
                             g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1.Transform = mtx1
-                            g1.DrawImage(PicSt4_Sfs0_6.Image, ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115, 70, 70)
+                            g1.DrawImage(PicSt4_Sfs0_6.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115, 70, 70)
 
                             If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
                                 '4.左下銃の左の腕
-                                g1.DrawImage(PicSt4_Sfs0_7.Image, ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44 - Rnd.Next(12), 38, 58)
+                                g1.DrawImage(PicSt4_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44 - Rnd.Next(12), 38, 58)
                             Else
-                                g1.DrawImage(PicSt4_Sfs0_7.Image, ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44, 38, 58)
+                                g1.DrawImage(PicSt4_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44, 38, 58)
                             End If
 
                             'ビームガン                  右斜め左下　後ろのバック
@@ -206,13 +206,13 @@ Partial Public Class Form1
                             mtx2.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 35, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 35))
                             g2 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2.Transform = mtx2
-                            g2.DrawImage(PicSt4_Sfs0_6.Image, ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115, 70, 70)
+                            g2.DrawImage(PicSt4_Sfs0_6.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115, 70, 70)
 
                             'タコ右下の腕4
                             If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
-                                g2.DrawImage(PicSt4_Sfs0_7.Image, ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44 - Rnd.Next(12), 38, 58)
+                                g2.DrawImage(PicSt4_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44 - Rnd.Next(12), 38, 58)
                             Else
-                                g2.DrawImage(PicSt4_Sfs0_7.Image, ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16, ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44, 38, 58)
+                                g2.DrawImage(PicSt4_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44, 38, 58)
                             End If
                         End If
 
@@ -225,10 +225,10 @@ Partial Public Class Form1
                             'エレベーター停止中パート
                             'エレベーター　左側シリンダー
                             Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                            g.DrawImage(PicSt4_Sfs1_1.Image, ch_Teki1_1_Px(Icnt) - 15 - 30 - 0.3 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 + 44, 60, 140)
+                            g.DrawImage(PicSt4_Sfs1_1.Image, CInt(ch_Teki1_1_Px(Icnt) - 15 - 30 - 0.3 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 + 44, 60, 140)
 
                             'エレベーター　右側シリンダー
-                            g.DrawImage(PicSt4_Sfs1_1.Image, ch_Teki1_1_Px(Icnt) - 15 + 30 + 0.3 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 + 44, 60, 140)
+                            g.DrawImage(PicSt4_Sfs1_1.Image, CInt(ch_Teki1_1_Px(Icnt) - 15 + 30 + 0.3 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 + 44, 60, 140)
 
                             'シリンダー後ろのバック
                             g.DrawImage(PicSt4_Sfs1_0_Bkf00.Image, ch_Teki1_1_Px(Icnt) + 9, ch_Teki1_1_Py(Icnt) - 20 + 13 - 7 * ch_Teki1_1_BkfCnt1_1(Icnt), 12, 7 * ch_Teki1_1_BkfCnt1_1(Icnt))
@@ -237,8 +237,8 @@ Partial Public Class Form1
                             g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20, ch_Teki1_1_Py(Icnt) - 20, 70, 70)
 
                             'ビームガンの脚
-                            g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20 - 35 - 1.4 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28, 70, 70)
-                            g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20 + 35 + 1.4 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28, 70, 70)
+                            g.DrawImage(PicSt4_HouTuno0_0.Image, CInt(ch_Teki1_1_Px(Icnt) - 20 - 35 - 1.4 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 28, 70, 70)
+                            g.DrawImage(PicSt4_HouTuno0_0.Image, CInt(ch_Teki1_1_Px(Icnt) - 20 + 35 + 1.4 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 28, 70, 70)
 
                             'ビームガン左側　後ろのバック
                             'Cannon del
@@ -252,11 +252,11 @@ Partial Public Class Form1
                             mtx4.RotateAt(-1.5 * ch_Teki1_1_Rt1_2(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5 + 20, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156))
                             g4 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g4.Transform = mtx4
-                            g4.DrawImage(PicSt4_Sfs1_4.Image, ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
+                            g4.DrawImage(PicSt4_Sfs1_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
 
                             ' This copy goes through g, which has no transform, so it gives the
                             ' unrotated middle of the fan.
-                            g.DrawImage(PicSt4_Sfs1_4.Image, ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
+                            g.DrawImage(PicSt4_Sfs1_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
 
                             'タコ左下の腕1
                             Dim g1 As System.Drawing.Graphics
@@ -265,7 +265,7 @@ Partial Public Class Form1
                             mtx1.RotateAt(1.5 * ch_Teki1_1_Rt1_2(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5 + 20, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156))
                             g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1.Transform = mtx1
-                            g1.DrawImage(PicSt4_Sfs1_4.Image, ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
+                            g1.DrawImage(PicSt4_Sfs1_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
 
 
                             Dim g6 As System.Drawing.Graphics
@@ -276,7 +276,7 @@ Partial Public Class Form1
                             mtx6.RotateAt(3 * ch_Teki1_1_Rt1_2(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5 + 20, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156))
                             g6 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g6.Transform = mtx6
-                            g6.DrawImage(PicSt4_Sfs1_4.Image, ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
+                            g6.DrawImage(PicSt4_Sfs1_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
 
                             'タコ右下の腕2
                             Dim g2 As System.Drawing.Graphics
@@ -291,9 +291,9 @@ Partial Public Class Form1
                             g2.Transform = mtx2
                             ' The right arm fan mirrors the left one: +1.5, 0, -1.5 and -3 times
                             ' Rt1_2, drawn in that order.
-                            g2.DrawImage(PicSt4_Sfs1_4.Image, ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
+                            g2.DrawImage(PicSt4_Sfs1_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
 
-                            g.DrawImage(PicSt4_Sfs1_4.Image, ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
+                            g.DrawImage(PicSt4_Sfs1_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
 
                             'タコ右下の腕1
                             Dim g3 As System.Drawing.Graphics
@@ -302,7 +302,7 @@ Partial Public Class Form1
                             mtx3.RotateAt(-1.5 * ch_Teki1_1_Rt1_2(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5 + 20, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156))
                             g3 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g3.Transform = mtx3
-                            g3.DrawImage(PicSt4_Sfs1_4.Image, ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
+                            g3.DrawImage(PicSt4_Sfs1_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
 
                             ''Martix辺
                             ''Martix辺
@@ -311,24 +311,24 @@ Partial Public Class Form1
                             mtx5.RotateAt(-3 * ch_Teki1_1_Rt1_2(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5 + 20, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156))
                             g5 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g5.Transform = mtx5
-                            g5.DrawImage(PicSt4_Sfs1_4.Image, ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
+                            g5.DrawImage(PicSt4_Sfs1_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 10 * 2.5), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 156, 40, 220)
 
                             'タコ左下の腕3
-                            g.DrawImage(PicSt4_Sfs1_5.Image, ch_Teki1_1_Px(Icnt) - 33 - 48 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 24, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 173, 96, 228)
+                            g.DrawImage(PicSt4_Sfs1_5.Image, CInt(ch_Teki1_1_Px(Icnt) - 33 - 48 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 24), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 173, 96, 228)
 
                             'タコ右下の腕3
-                            g.DrawImage(PicSt4_Sfs1_6.Image, ch_Teki1_1_Px(Icnt) - 33 + 48 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 24, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 173, 96, 228)
+                            g.DrawImage(PicSt4_Sfs1_6.Image, CInt(ch_Teki1_1_Px(Icnt) - 33 + 48 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 24), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 173, 96, 228)
 
                             ' These bodies are drawn after the arm fans and the side guns, so they
                             ' cover where the arms meet.
-                            g.DrawImage(PicSt4_Sfs1_2.Image, ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53, 90, 190)
-                            g.DrawImage(PicSt4_Sfs1_2.Image, ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53, 90, 190)
+                            g.DrawImage(PicSt4_Sfs1_2.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 - 45 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53, 90, 190)
+                            g.DrawImage(PicSt4_Sfs1_2.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 + 45 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53, 90, 190)
 
                             'ビームガンバックブースター
-                            g.DrawImage(PicSt4_Sfs1_3_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 33 + 42 - 4.2 * ch_Teki1_1_BkfCnt1_1(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 17 - 13 * ch_Teki1_1_BkfCnt1_1(Icnt), 8.4 * ch_Teki1_1_BkfCnt1_1(Icnt), 13 * ch_Teki1_1_BkfCnt1_1(Icnt))
-                            g.DrawImage(PicSt4_Sfs1_3.Image, ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47, 150, 90)
-                            g.DrawImage(PicSt4_Sfs1_3_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 33 + 42 - 4.2 * ch_Teki1_1_BkfCnt1_1(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 17 - 13 * ch_Teki1_1_BkfCnt1_1(Icnt), 8.4 * ch_Teki1_1_BkfCnt1_1(Icnt), 13 * ch_Teki1_1_BkfCnt1_1(Icnt))
-                            g.DrawImage(PicSt4_Sfs1_3.Image, ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47, 150, 90)
+                            g.DrawImage(PicSt4_Sfs1_3_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 33 + 42 - 4.2 * ch_Teki1_1_BkfCnt1_1(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 17 - 13 * ch_Teki1_1_BkfCnt1_1(Icnt), CInt(8.4 * ch_Teki1_1_BkfCnt1_1(Icnt)), 13 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs1_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47, 150, 90)
+                            g.DrawImage(PicSt4_Sfs1_3_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 33 + 42 - 4.2 * ch_Teki1_1_BkfCnt1_1(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 17 - 13 * ch_Teki1_1_BkfCnt1_1(Icnt), CInt(8.4 * ch_Teki1_1_BkfCnt1_1(Icnt)), 13 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs1_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47, 150, 90)
 
                             'タコ左右の腕ノ丸
                             Dim g7 As System.Drawing.Graphics
@@ -337,14 +337,14 @@ Partial Public Class Form1
                             mtx7.RotateAt(1.5 * ch_Teki1_1_Rt1_10(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 35, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 25))
                             g7 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g7.Transform = mtx7
-                            g7.DrawImage(PicSt4_Sfs1_7.Image, ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27, 70, 50)
+                            g7.DrawImage(PicSt4_Sfs1_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27, 70, 50)
 
                             ' The leg jitters only while Py is inside the band. Both branches draw
                             ' through g7, so the leg turns with the disc either way.
                             If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
-                                g7.DrawImage(PicSt4_Sfs1_8.Image, ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38 - Rnd.Next(12), 36, 66)
+                                g7.DrawImage(PicSt4_Sfs1_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38 - Rnd.Next(12), 36, 66)
                             Else
-                                g7.DrawImage(PicSt4_Sfs1_8.Image, ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38, 36, 66)
+                                g7.DrawImage(PicSt4_Sfs1_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38, 36, 66)
                             End If
 
                             Dim g8 As System.Drawing.Graphics
@@ -353,18 +353,18 @@ Partial Public Class Form1
                             mtx8.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 35, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 25))
                             g8 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g8.Transform = mtx8
-                            g8.DrawImage(PicSt4_Sfs1_7.Image, ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27, 70, 50)
+                            g8.DrawImage(PicSt4_Sfs1_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27, 70, 50)
 
                             If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
-                                g8.DrawImage(PicSt4_Sfs1_8.Image, ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38 - Rnd.Next(12), 36, 66)
+                                g8.DrawImage(PicSt4_Sfs1_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38 - Rnd.Next(12), 36, 66)
                             Else
-                                g8.DrawImage(PicSt4_Sfs1_8.Image, ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17, ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38, 36, 66)
+                                g8.DrawImage(PicSt4_Sfs1_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38, 36, 66)
                             End If
 
                             'ブースター
-                            g.DrawImage(PicSt4_Sfs1_2_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 30 - 45 - 1 * ch_Teki1_1_Rt1_2(Icnt) + 14 + 31 - 3.1 * ch_Teki1_1_BkfCnt1_1(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 96 + 32 - 17 * ch_Teki1_1_BkfCnt1_1(Icnt), 6.2 * ch_Teki1_1_BkfCnt1_1(Icnt), 17 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 - 45 - 1 * ch_Teki1_1_Rt1_2(Icnt) + 14 + 31 - 3.1 * ch_Teki1_1_BkfCnt1_1(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 96 + 32 - 17 * ch_Teki1_1_BkfCnt1_1(Icnt), CInt(6.2 * ch_Teki1_1_BkfCnt1_1(Icnt)), 17 * ch_Teki1_1_BkfCnt1_1(Icnt))
                             g.DrawImage(PicSt4_Sfs1_2.Image, ch_Teki1_1_Px(Icnt) - 30 - 45 - 1 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 96, 90, 190)
-                            g.DrawImage(PicSt4_Sfs1_2_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 30 + 45 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 14 + 31 - 3.1 * ch_Teki1_1_BkfCnt1_1(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 96 + 32 - 17 * ch_Teki1_1_BkfCnt1_1(Icnt), 6.2 * ch_Teki1_1_BkfCnt1_1(Icnt), 17 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 + 45 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 14 + 31 - 3.1 * ch_Teki1_1_BkfCnt1_1(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 96 + 32 - 17 * ch_Teki1_1_BkfCnt1_1(Icnt), CInt(6.2 * ch_Teki1_1_BkfCnt1_1(Icnt)), 17 * ch_Teki1_1_BkfCnt1_1(Icnt))
                             g.DrawImage(PicSt4_Sfs1_2.Image, ch_Teki1_1_Px(Icnt) - 30 + 45 + 1 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 96, 90, 190)
                         End If
 
@@ -378,10 +378,10 @@ Partial Public Class Form1
                             'エレベーター停止中パート
                             'エレベーター　左側シリンダー
                             Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                            g.DrawImage(PicSt4_Sfs2_1.Image, ch_Teki1_1_Px(Icnt) - 25 - 40 - 1 * 0.3 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 + 16, 80, 160)
+                            g.DrawImage(PicSt4_Sfs2_1.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 - 40 - 1 * 0.3 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 + 16, 80, 160)
 
                             'エレベーター　右側シリンダー
-                            g.DrawImage(PicSt4_Sfs2_1.Image, ch_Teki1_1_Px(Icnt) - 25 + 40 + 1 * 0.3 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 + 16, 80, 160)
+                            g.DrawImage(PicSt4_Sfs2_1.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 + 40 + 1 * 0.3 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 + 16, 80, 160)
 
                             'シリンダー後ろのバック
                             g.DrawImage(PicSt4_Sfs2_0_Bkf00.Image, ch_Teki1_1_Px(Icnt) + 9, ch_Teki1_1_Py(Icnt) - 20 + 13 - 7 * ch_Teki1_1_BkfCnt1_1(Icnt), 12, 7 * ch_Teki1_1_BkfCnt1_1(Icnt))
@@ -390,25 +390,25 @@ Partial Public Class Form1
                             g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20, ch_Teki1_1_Py(Icnt) - 20, 70, 70)
 
                             'ビームガンの脚1
-                            g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34, 70, 70)
-                            g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34, 70, 70)
+                            g.DrawImage(PicSt4_HouTuno0_0.Image, CInt(ch_Teki1_1_Px(Icnt) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34, 70, 70)
+                            g.DrawImage(PicSt4_HouTuno0_0.Image, CInt(ch_Teki1_1_Px(Icnt) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34, 70, 70)
 
                             'ビームガン                  左下銃
-                            g.DrawImage(PicSt4_Sfs2_6.Image, ch_Teki1_1_Px(Icnt) - 36 - 51 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 33, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 + 99, 102, 246)
+                            g.DrawImage(PicSt4_Sfs2_6.Image, CInt(ch_Teki1_1_Px(Icnt) - 36 - 51 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 33), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 + 99, 102, 246)
 
                             'ビームガン                  右下銃
-                            g.DrawImage(PicSt4_Sfs2_7.Image, ch_Teki1_1_Px(Icnt) - 36 + 51 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 33, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 + 99, 102, 246)
+                            g.DrawImage(PicSt4_Sfs2_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 36 + 51 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 33), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 + 99, 102, 246)
 
-                            g.DrawImage(PicSt4_Sfs2_2.Image, ch_Teki1_1_Px(Icnt) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61, 80, 160)
-                            g.DrawImage(PicSt4_Sfs2_2.Image, ch_Teki1_1_Px(Icnt) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61, 80, 160)
+                            g.DrawImage(PicSt4_Sfs2_2.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61, 80, 160)
+                            g.DrawImage(PicSt4_Sfs2_2.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61, 80, 160)
 
                             'ビームガン上下ブースター後ろから x-MartixBackCnt
-                            g.DrawImage(PicSt4_Sfs2_3_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 40, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 52 - 16 * ch_Teki1_1_BkfCnt1_1(Icnt), 20, 16 * ch_Teki1_1_BkfCnt1_1(Icnt))
-                            g.DrawImage(PicSt4_Sfs2_3.Image, ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66, 100, 270)
+                            g.DrawImage(PicSt4_Sfs2_3_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 40), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 52 - 16 * ch_Teki1_1_BkfCnt1_1(Icnt), 20, 16 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs2_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66, 100, 270)
 
                             'xBtn-3
-                            g.DrawImage(PicSt4_Sfs2_3_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 40, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 52 - 16 * ch_Teki1_1_BkfCnt1_1(Icnt), 20, 16 * ch_Teki1_1_BkfCnt1_1(Icnt))
-                            g.DrawImage(PicSt4_Sfs2_3.Image, ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66, 100, 270)
+                            g.DrawImage(PicSt4_Sfs2_3_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 40), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 52 - 16 * ch_Teki1_1_BkfCnt1_1(Icnt), 20, 16 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs2_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66, 100, 270)
 
                             'タコ左下の腕1
                             Dim g1 As System.Drawing.Graphics
@@ -417,13 +417,13 @@ Partial Public Class Form1
                             mtx1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 35, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 35))
                             g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1.Transform = mtx1
-                            g1.DrawImage(PicSt4_Sfs2_8.Image, ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89, 70, 70)
+                            g1.DrawImage(PicSt4_Sfs2_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89, 70, 70)
 
 
                             If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
-                                g1.DrawImage(PicSt4_Sfs2_9.Image, ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52 - Rnd.Next(12), 50, 72)
+                                g1.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52 - Rnd.Next(12), 50, 72)
                             Else
-                                g1.DrawImage(PicSt4_Sfs2_9.Image, ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52, 50, 72)
+                                g1.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52, 50, 72)
                             End If
 
                             Dim g2 As System.Drawing.Graphics
@@ -432,25 +432,25 @@ Partial Public Class Form1
                             mtx2.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 35, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 35))
                             g2 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2.Transform = mtx2
-                            g2.DrawImage(PicSt4_Sfs2_8.Image, ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89, 70, 70)
+                            g2.DrawImage(PicSt4_Sfs2_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89, 70, 70)
 
                             If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
-                                g2.DrawImage(PicSt4_Sfs2_9.Image, ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52 - Rnd.Next(12), 50, 72)
+                                g2.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52 - Rnd.Next(12), 50, 72)
                             Else
-                                g2.DrawImage(PicSt4_Sfs2_9.Image, ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10, ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52, 50, 72)
+                                g2.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52, 50, 72)
                             End If
 
                             'x-BtnBackより
                             'ビームガン上下ブースター後ろから x-MartixBackCnt
-                            g.DrawImage(PicSt4_Sfs2_3_Bkf01.Image, ch_Teki1_1_Px(Icnt) - 35 - 50 - 1 * 0.5 * ch_Teki1_1_Rt1_2(Icnt) + 30 + 20 - 2 * ch_Teki1_1_BkfCnt1_1(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34 - 223 + 41 - 15 * ch_Teki1_1_BkfCnt1_1(Icnt), 4 * ch_Teki1_1_BkfCnt1_1(Icnt), 15 * ch_Teki1_1_BkfCnt1_1(Icnt))
-                            g.DrawImage(PicSt4_Sfs2_3.Image, ch_Teki1_1_Px(Icnt) - 35 - 50 - 1 * 0.5 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34 - 223, 100, 270)
+                            g.DrawImage(PicSt4_Sfs2_3_Bkf01.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 1 * 0.5 * ch_Teki1_1_Rt1_2(Icnt) + 30 + 20 - 2 * ch_Teki1_1_BkfCnt1_1(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 223 + 41 - 15 * ch_Teki1_1_BkfCnt1_1(Icnt), 4 * ch_Teki1_1_BkfCnt1_1(Icnt), 15 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs2_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 1 * 0.5 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 223, 100, 270)
                             'xBtn-3
-                            g.DrawImage(PicSt4_Sfs2_3_Bkf01.Image, ch_Teki1_1_Px(Icnt) - 35 + 50 + 1 * 0.5 * ch_Teki1_1_Rt1_2(Icnt) + 30 + 20 - 2 * ch_Teki1_1_BkfCnt1_1(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34 - 223 + 41 - 15 * ch_Teki1_1_BkfCnt1_1(Icnt), 4 * ch_Teki1_1_BkfCnt1_1(Icnt), 15 * ch_Teki1_1_BkfCnt1_1(Icnt))
-                            g.DrawImage(PicSt4_Sfs2_3.Image, ch_Teki1_1_Px(Icnt) - 35 + 50 + 1 * 0.5 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34 - 223, 100, 270)
+                            g.DrawImage(PicSt4_Sfs2_3_Bkf01.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 1 * 0.5 * ch_Teki1_1_Rt1_2(Icnt) + 30 + 20 - 2 * ch_Teki1_1_BkfCnt1_1(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 223 + 41 - 15 * ch_Teki1_1_BkfCnt1_1(Icnt), 4 * ch_Teki1_1_BkfCnt1_1(Icnt), 15 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs2_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 1 * 0.5 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 223, 100, 270)
 
                             '中央砲台
-                            g.DrawImage(PicSt4_Sfs2_4.Image, ch_Teki1_1_Px(Icnt) - 30 - 45 - 1 * 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 9 * ch_Teki1_1_Rt1_5(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 - 60, 90, 270)
-                            g.DrawImage(PicSt4_Sfs2_5.Image, ch_Teki1_1_Px(Icnt) - 30 + 45 + 1 * 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 9 * ch_Teki1_1_Rt1_5(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 - 60, 90, 270)
+                            g.DrawImage(PicSt4_Sfs2_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 - 45 - 1 * 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 9 * ch_Teki1_1_Rt1_5(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 - 60, 90, 270)
+                            g.DrawImage(PicSt4_Sfs2_5.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 + 45 + 1 * 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 9 * ch_Teki1_1_Rt1_5(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 - 60, 90, 270)
 
                         End If
 
@@ -463,10 +463,10 @@ Partial Public Class Form1
                             'エレベーター停止中パート
                             'エレベーター　左側シリンダー
                             Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                            g.DrawImage(PicSt4_Sfs3_1.Image, ch_Teki1_1_Px(Icnt) - 25 - 40 - 0.4 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 + 12, 80, 170)
+                            g.DrawImage(PicSt4_Sfs3_1.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 - 40 - 0.4 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 + 12, 80, 170)
 
                             'エレベーター　右側シリンダー
-                            g.DrawImage(PicSt4_Sfs3_1.Image, ch_Teki1_1_Px(Icnt) - 25 + 40 + 0.4 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 + 12, 80, 170)
+                            g.DrawImage(PicSt4_Sfs3_1.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 + 40 + 0.4 * ch_Teki1_1_Rt1_2(Icnt)), ch_Teki1_1_Py(Icnt) - 20 + 12, 80, 170)
 
                             'シリンダー後ろのバック
                             g.DrawImage(PicSt4_Sfs3_0_Bkf00.Image, ch_Teki1_1_Px(Icnt) + 6, ch_Teki1_1_Py(Icnt) - 20 + 13 - 8 * ch_Teki1_1_BkfCnt1_1(Icnt), 18, 8 * ch_Teki1_1_BkfCnt1_1(Icnt))
@@ -482,29 +482,29 @@ Partial Public Class Form1
                             '大砲　左側大砲　横のブースター6
                             ''キャノンターレット                   左下銃
 
-                            g.DrawImage(PicSt4_Sfs3_5.Image, ch_Teki1_1_Px(Icnt) - 56 - 71 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4, 142, 84)
-                            g.DrawImage(PicSt4_Sfs3_6.Image, ch_Teki1_1_Px(Icnt) - 56 + 71 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4, 142, 84)
+                            g.DrawImage(PicSt4_Sfs3_5.Image, CInt(ch_Teki1_1_Px(Icnt) - 56 - 71 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4, 142, 84)
+                            g.DrawImage(PicSt4_Sfs3_6.Image, CInt(ch_Teki1_1_Px(Icnt) - 56 + 71 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4, 142, 84)
 
                             '後ろのバック
-                            g.DrawImage(PicSt4_Sfs3_2.Image, ch_Teki1_1_Px(Icnt) - 20 - 35 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43, 70, 140)
-                            g.DrawImage(PicSt4_Sfs3_2.Image, ch_Teki1_1_Px(Icnt) - 20 + 35 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43, 70, 140)
+                            g.DrawImage(PicSt4_Sfs3_2.Image, CInt(ch_Teki1_1_Px(Icnt) - 20 - 35 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43, 70, 140)
+                            g.DrawImage(PicSt4_Sfs3_2.Image, CInt(ch_Teki1_1_Px(Icnt) - 20 + 35 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43, 70, 140)
 
                             '大砲
-                            g.DrawImage(PicSt4_Sfs3_3.Image, ch_Teki1_1_Px(Icnt) - 25 - 40 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93, 80, 170)
-                            g.DrawImage(PicSt4_Sfs3_3.Image, ch_Teki1_1_Px(Icnt) - 25 + 40 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93, 80, 170)
+                            g.DrawImage(PicSt4_Sfs3_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 - 40 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93, 80, 170)
+                            g.DrawImage(PicSt4_Sfs3_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 25 + 40 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93, 80, 170)
 
                             'ターレット
                             '左側
-                            g.DrawImage(PicSt4_Sfs3_8.Image, ch_Teki1_1_Px(Icnt) - 10 - 25 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 50, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 77, 50, 260)
+                            g.DrawImage(PicSt4_Sfs3_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 10 - 25 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 50), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 77, 50, 260)
 
                             '右側
-                            g.DrawImage(PicSt4_Sfs3_8.Image, ch_Teki1_1_Px(Icnt) - 10 + 25 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 50, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 77, 50, 260)
+                            g.DrawImage(PicSt4_Sfs3_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 10 + 25 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 50), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 77, 50, 260)
 
                             '前ブースター
-                            g.DrawImage(PicSt4_Sfs3_7_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 30 + 25 - 2.5 * ch_Teki1_1_BkfCnt1_1(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 26 - 13 * ch_Teki1_1_BkfCnt1_1(Icnt), 5 * ch_Teki1_1_BkfCnt1_1(Icnt), 13 * ch_Teki1_1_BkfCnt1_1(Icnt))
-                            g.DrawImage(PicSt4_Sfs3_7.Image, ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60, 110, 160)
-                            g.DrawImage(PicSt4_Sfs3_7_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 30 + 25 - 2.5 * ch_Teki1_1_BkfCnt1_1(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 26 - 13 * ch_Teki1_1_BkfCnt1_1(Icnt), 5 * ch_Teki1_1_BkfCnt1_1(Icnt), 13 * ch_Teki1_1_BkfCnt1_1(Icnt))
-                            g.DrawImage(PicSt4_Sfs3_7.Image, ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60, 110, 160)
+                            g.DrawImage(PicSt4_Sfs3_7_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 30 + 25 - 2.5 * ch_Teki1_1_BkfCnt1_1(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 26 - 13 * ch_Teki1_1_BkfCnt1_1(Icnt), 5 * ch_Teki1_1_BkfCnt1_1(Icnt), 13 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs3_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60, 110, 160)
+                            g.DrawImage(PicSt4_Sfs3_7_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 30 + 25 - 2.5 * ch_Teki1_1_BkfCnt1_1(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 26 - 13 * ch_Teki1_1_BkfCnt1_1(Icnt), 5 * ch_Teki1_1_BkfCnt1_1(Icnt), 13 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs3_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60, 110, 160)
 
                             'タコの腕ノ丸
                             Dim g2 As System.Drawing.Graphics
@@ -513,14 +513,14 @@ Partial Public Class Form1
                             mtx2.RotateAt(1.5 * ch_Teki1_1_Rt1_10(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 20 + 35, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 35))
                             g2 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2.Transform = mtx2
-                            g2.DrawImage(PicSt4_Sfs3_9.Image, ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 20, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22, 70, 70)
+                            g2.DrawImage(PicSt4_Sfs3_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 20), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22, 70, 70)
 
                             ' The leg is drawn through g2, so it turns with the disc. It jitters
                             ' only inside the Py band.
                             If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
-                                g2.DrawImage(PicSt4_Sfs3_10.Image, ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 20 + 11, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56 - Rnd.Next(12), 48, 52)
+                                g2.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56 - Rnd.Next(12), 48, 52)
                             Else
-                                g2.DrawImage(PicSt4_Sfs3_10.Image, ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 20 + 11, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56, 48, 52)
+                                g2.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56, 48, 52)
                             End If
 
                             Dim g1 As System.Drawing.Graphics
@@ -529,19 +529,19 @@ Partial Public Class Form1
                             mtx1.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(Icnt), New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20 + 35, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 35))
                             g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1.Transform = mtx1
-                            g1.DrawImage(PicSt4_Sfs3_9.Image, ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22, 70, 70)
+                            g1.DrawImage(PicSt4_Sfs3_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22, 70, 70)
 
                             If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
-                                g1.DrawImage(PicSt4_Sfs3_10.Image, ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20 + 11, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56 - Rnd.Next(12), 48, 52)
+                                g1.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56 - Rnd.Next(12), 48, 52)
                             Else
-                                g1.DrawImage(PicSt4_Sfs3_10.Image, ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20 + 11, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56, 48, 52)
+                                g1.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56, 48, 52)
                             End If
 
                             '前ブースター後ろ
-                            g.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 55 - 70 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt) + 61, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125 + 27 - 9 * ch_Teki1_1_BkfCnt1_1(Icnt), 18, 9 * ch_Teki1_1_BkfCnt1_1(Icnt))
-                            g.DrawImage(PicSt4_Sfs3_4.Image, ch_Teki1_1_Px(Icnt) - 55 - 70 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125, 140, 220)
-                            g.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, ch_Teki1_1_Px(Icnt) - 55 + 70 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt) + 61, ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125 + 27 - 9 * ch_Teki1_1_BkfCnt1_1(Icnt), 18, 9 * ch_Teki1_1_BkfCnt1_1(Icnt))
-                            g.DrawImage(PicSt4_Sfs3_4.Image, ch_Teki1_1_Px(Icnt) - 55 + 70 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125, 140, 220)
+                            g.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 55 - 70 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt) + 61), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125 + 27 - 9 * ch_Teki1_1_BkfCnt1_1(Icnt), 18, 9 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs3_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 55 - 70 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125, 140, 220)
+                            g.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 55 + 70 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt) + 61), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125 + 27 - 9 * ch_Teki1_1_BkfCnt1_1(Icnt), 18, 9 * ch_Teki1_1_BkfCnt1_1(Icnt))
+                            g.DrawImage(PicSt4_Sfs3_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 55 + 70 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125, 140, 220)
 
                         End If
 

@@ -90,38 +90,38 @@ Partial Public Class Form1
                             ' centre of the 70-wide body drawn at Px-20. Left draws subtract the
                             ' Rt terms and right draws add them. At Rt1_2 = 10, each Sfs0_1 moves
                             ' 4 pixels outward.
-                            g.DrawImage(PicSt5_Sfs0_1.Image, ch_Teki1_1_Px(i) - 25 - 40 - 0.4 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 9 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 80, 156)
-                            g.DrawImage(PicSt5_Sfs0_1.Image, ch_Teki1_1_Px(i) - 25 + 40 + 0.4 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 9 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 80, 156)
+                            g.DrawImage(PicSt5_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 9 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 80, 156)
+                            g.DrawImage(PicSt5_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 9 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 80, 156)
                             g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20, 70, 70)
-                            g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 36, 70, 70)
-                            g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 36, 70, 70)
+                            g.DrawImage(PicSt5_HouTuno0_0.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 36, 70, 70)
+                            g.DrawImage(PicSt5_HouTuno0_0.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 36, 70, 70)
                             g.DrawImage(PicSt5_Sfs0_2.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20 - 123, 70, 160)
                             ' Each upper part is offset 53 pixels further out than the matching
                             ' Sfs0_3/Sfs0_4 base, on opposite sides.
-                            g.DrawImage(PicSt5_Sfs0_3.Image, ch_Teki1_1_Px(i) - 22 - 37 - 0.4 * ch_Teki1_1_Rt1_2(i) - 53, ch_Teki1_1_Py(i) - 20 - 123 - 111 - 43, 74, 158)
-                            g.DrawImage(PicSt5_Sfs0_4.Image, ch_Teki1_1_Px(i) - 22 + 37 + 0.4 * ch_Teki1_1_Rt1_2(i) + 53, ch_Teki1_1_Py(i) - 20 - 123 - 111 - 43, 74, 158)
+                            g.DrawImage(PicSt5_Sfs0_3.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - 0.4 * ch_Teki1_1_Rt1_2(i) - 53), ch_Teki1_1_Py(i) - 20 - 123 - 111 - 43, 74, 158)
+                            g.DrawImage(PicSt5_Sfs0_4.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + 0.4 * ch_Teki1_1_Rt1_2(i) + 53), ch_Teki1_1_Py(i) - 20 - 123 - 111 - 43, 74, 158)
                             ' The glow is 5.4 * BkfCnt1_1 wide and starts 2.7 * BkfCnt1_1 left of
                             ' the part's x + 40, so it stays centred on the 80-wide part as it
                             ' grows. At BkfCnt1_1 = 2 it spans x + 34.6 to x + 45.4. Its bottom
                             ' stays at the part's y + 46. It is drawn before the part so the part
                             ' overlaps it.
-                            g.DrawImage(PicSt5_Sfs0_1_Bkf00.Image, ch_Teki1_1_Px(i) - 25 - 40 - 0.4 * ch_Teki1_1_Rt1_2(i) + 13 + 27 - (2.7 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 20 - 123 - 111 + 46 - (15 * ch_Teki1_1_BkfCnt1_1(i)), 5.4 * ch_Teki1_1_BkfCnt1_1(i), 15 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs0_1.Image, ch_Teki1_1_Px(i) - 25 - 40 - 0.4 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 123 - 111, 80, 156)
-                            g.DrawImage(PicSt5_Sfs0_1_Bkf00.Image, ch_Teki1_1_Px(i) - 25 + 40 + 0.4 * ch_Teki1_1_Rt1_2(i) + 13 + 27 - (2.7 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 20 - 123 - 111 + 46 - (15 * ch_Teki1_1_BkfCnt1_1(i)), 5.4 * ch_Teki1_1_BkfCnt1_1(i), 15 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs0_1.Image, ch_Teki1_1_Px(i) - 25 + 40 + 0.4 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 123 - 111, 80, 156)
-                            g.DrawImage(PicSt5_Sfs0_5.Image, ch_Teki1_1_Px(i) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 20 - 36 - 53, 80, 160)
-                            g.DrawImage(PicSt5_Sfs0_5.Image, ch_Teki1_1_Px(i) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 20 - 36 - 53, 80, 160)
+                            g.DrawImage(PicSt5_Sfs0_1_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.4 * ch_Teki1_1_Rt1_2(i) + 13 + 27 - (2.7 * ch_Teki1_1_BkfCnt1_1(i))), ch_Teki1_1_Py(i) - 20 - 123 - 111 + 46 - (15 * ch_Teki1_1_BkfCnt1_1(i)), CInt(5.4 * ch_Teki1_1_BkfCnt1_1(i)), 15 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 123 - 111, 80, 156)
+                            g.DrawImage(PicSt5_Sfs0_1_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.4 * ch_Teki1_1_Rt1_2(i) + 13 + 27 - (2.7 * ch_Teki1_1_BkfCnt1_1(i))), ch_Teki1_1_Py(i) - 20 - 123 - 111 + 46 - (15 * ch_Teki1_1_BkfCnt1_1(i)), CInt(5.4 * ch_Teki1_1_BkfCnt1_1(i)), 15 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 123 - 111, 80, 156)
+                            g.DrawImage(PicSt5_Sfs0_5.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 20 - 36 - 53, 80, 160)
+                            g.DrawImage(PicSt5_Sfs0_5.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 20 - 36 - 53, 80, 160)
                             ' Outer limbs sum every inner Rt term (0.9, 3.1, 3.6), so they ride
                             ' along with the inner joints. With Rt1_2 = Rt1_3 = Rt1_4 = 1, each
                             ' limb sits 7.6 pixels further out than at zero.
-                            g.DrawImage(PicSt5_Sfs0_7.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) - 74, ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 84, 70, 260)
-                            g.DrawImage(PicSt5_Sfs0_7.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 74, ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 84, 70, 260)
+                            g.DrawImage(PicSt5_Sfs0_7.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) - 74), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 84, 70, 260)
+                            g.DrawImage(PicSt5_Sfs0_7.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 74), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 84, 70, 260)
                             ' Fixed 22-pixel width with height 15 * BkfCnt1_1. The top moves up as
                             ' the height grows, so the bottom stays at the part's y + 49.
-                            g.DrawImage(PicSt5_Sfs0_6_Bkf00.Image, ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 49, ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 49 - (15 * ch_Teki1_1_BkfCnt1_1(i)), 22, 15 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs0_6.Image, ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30, 120, 160)
-                            g.DrawImage(PicSt5_Sfs0_6_Bkf00.Image, ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 49, ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 49 - (15 * ch_Teki1_1_BkfCnt1_1(i)), 22, 15 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs0_6.Image, ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30, 120, 160)
+                            g.DrawImage(PicSt5_Sfs0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 49), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 49 - (15 * ch_Teki1_1_BkfCnt1_1(i)), 22, 15 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs0_6.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30, 120, 160)
+                            g.DrawImage(PicSt5_Sfs0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 49), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 49 - (15 * ch_Teki1_1_BkfCnt1_1(i)), 22, 15 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs0_6.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30, 120, 160)
                             Dim g1 As Graphics
                             Dim mx1 As New System.Drawing.Drawing2D.Matrix
                             ' The pivot is the draw position plus (35, 35), the centre of the
@@ -134,13 +134,13 @@ Partial Public Class Form1
                             g1.Transform = mx1
                             ' The flame below is drawn on g1 as well, so it rotates with the
                             ' nozzle about the same pivot.
-                            g1.DrawImage(PicSt5_Sfs0_8.Image, ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 25, ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36, 70, 70)
+                            g1.DrawImage(PicSt5_Sfs0_8.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 25), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36, 70, 70)
                             ' Same on-screen band test as the turrets. Out of the band the flame
                             ' sits at its resting offset of +53.
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                g1.DrawImage(PicSt5_Sfs0_9.Image, ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12, ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53 - Rnd.Next(12), 46, 62)
+                                g1.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53 - Rnd.Next(12), 46, 62)
                             Else
-                                g1.DrawImage(PicSt5_Sfs0_9.Image, ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12, ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53, 46, 62)
+                                g1.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53, 46, 62)
                             End If
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
@@ -149,11 +149,11 @@ Partial Public Class Form1
                             mxb.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 35, ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 35))
                             g1b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1b.Transform = mxb
-                            g1b.DrawImage(PicSt5_Sfs0_8.Image, ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25, ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36, 70, 70)
+                            g1b.DrawImage(PicSt5_Sfs0_8.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36, 70, 70)
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                g1b.DrawImage(PicSt5_Sfs0_9.Image, ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12, ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53 - Rnd.Next(12), 46, 62)
+                                g1b.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53 - Rnd.Next(12), 46, 62)
                             Else
-                                g1b.DrawImage(PicSt5_Sfs0_9.Image, ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12, ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53, 46, 62)
+                                g1b.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53, 46, 62)
                             End If
                         End If
                         ' Second walker layout. Both Kaihei routines are called first.
@@ -169,20 +169,20 @@ Partial Public Class Form1
                             g.DrawImage(PicSt5_Sfs1_1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 20 - 30 + 3 * ch_Teki1_1_Rt1_2(i), 60, 270)
                             g.DrawImage(PicSt5_Sfs1_2.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 20 + 121 - 30 + 3 * ch_Teki1_1_Rt1_2(i), 120, 50)
                             g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20, 70, 70)
-                            g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 + 39, 70, 70)
-                            g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 + 39, 70, 70)
-                            g.DrawImage(PicSt5_Sfs1_4.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28, 70, 70)
-                            g.DrawImage(PicSt5_Sfs1_5.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28, 70, 70)
-                            g.DrawImage(PicSt5_Sfs1_3.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 20 + 39 - 54, 70, 170)
-                            g.DrawImage(PicSt5_Sfs1_3.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 20 + 39 - 54, 70, 170)
+                            g.DrawImage(PicSt5_HouTuno0_0.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 + 39, 70, 70)
+                            g.DrawImage(PicSt5_HouTuno0_0.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 + 39, 70, 70)
+                            g.DrawImage(PicSt5_Sfs1_4.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28, 70, 70)
+                            g.DrawImage(PicSt5_Sfs1_5.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28, 70, 70)
+                            g.DrawImage(PicSt5_Sfs1_3.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 20 + 39 - 54, 70, 170)
+                            g.DrawImage(PicSt5_Sfs1_3.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 20 + 39 - 54, 70, 170)
                             ' Fixed 22-pixel width with height 17 * BkfCnt1_1 and the bottom held
                             ' at the part's y + 60.
-                            g.DrawImage(PicSt5_Sfs1_6_Bkf00.Image, ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 39, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 60 - (17 * ch_Teki1_1_BkfCnt1_1(i)), 22, 17 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs1_6.Image, ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99, 100, 290)
-                            g.DrawImage(PicSt5_Sfs1_6_Bkf00.Image, ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 39, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 60 - (17 * ch_Teki1_1_BkfCnt1_1(i)), 22, 17 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs1_6.Image, ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99, 100, 290)
-                            g.DrawImage(PicSt5_Sfs1_7.Image, ch_Teki1_1_Px(i) - 38 - 53 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 21, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 215, 106, 256)
-                            g.DrawImage(PicSt5_Sfs1_8.Image, ch_Teki1_1_Px(i) - 38 + 53 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 21, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 215, 106, 256)
+                            g.DrawImage(PicSt5_Sfs1_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 39), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 60 - (17 * ch_Teki1_1_BkfCnt1_1(i)), 22, 17 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs1_6.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99, 100, 290)
+                            g.DrawImage(PicSt5_Sfs1_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 39), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 60 - (17 * ch_Teki1_1_BkfCnt1_1(i)), 22, 17 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs1_6.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99, 100, 290)
+                            g.DrawImage(PicSt5_Sfs1_7.Image, CInt(ch_Teki1_1_Px(i) - 38 - 53 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 21), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 215, 106, 256)
+                            g.DrawImage(PicSt5_Sfs1_8.Image, CInt(ch_Teki1_1_Px(i) - 38 + 53 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 21), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 215, 106, 256)
                             ' The glow is 8 * BkfCnt1_1 wide and starts 4 * BkfCnt1_1 left of the
                             ' part's x + 70, so it stays centred on the 140-wide part. Height is
                             ' 22 * BkfCnt1_1 with the bottom held at the part's y + 44. At
@@ -197,22 +197,22 @@ Partial Public Class Form1
                             mx1.RotateAt((1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15 + 35, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 35))
                             g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1.Transform = mx1
-                            g1.DrawImage(PicSt5_Sfs1_11.Image, ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137, 70, 70)
+                            g1.DrawImage(PicSt5_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137, 70, 70)
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                g1.DrawImage(PicSt5_Sfs1_12.Image, ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15 + 19, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49 - Rnd.Next(12), 32, 66)
+                                g1.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49 - Rnd.Next(12), 32, 66)
                             Else
-                                g1.DrawImage(PicSt5_Sfs1_12.Image, ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15 + 19, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49, 32, 66)
+                                g1.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49, 32, 66)
                             End If
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
                             mxb.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15 + 35, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 35))
                             g1b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1b.Transform = mxb
-                            g1b.DrawImage(PicSt5_Sfs1_11.Image, ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137, 70, 70)
+                            g1b.DrawImage(PicSt5_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137, 70, 70)
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                g1b.DrawImage(PicSt5_Sfs1_12.Image, ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15 + 19, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49 - Rnd.Next(12), 32, 66)
+                                g1b.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49 - Rnd.Next(12), 32, 66)
                             Else
-                                g1b.DrawImage(PicSt5_Sfs1_12.Image, ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15 + 19, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49, 32, 66)
+                                g1b.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49, 32, 66)
                             End If
                             Dim g2 As Graphics
                             Dim mx2 As New System.Drawing.Drawing2D.Matrix
@@ -371,19 +371,19 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             ' Drawn first so the rest of the boss covers it. This pair is mirrored
                             ' about Px+15 like the others.
-                            g.DrawImage(PicSt5_Sfs2_8.Image, ch_Teki1_1_Px(i) - 57 - 72 - 0.9 * ch_Teki1_1_Rt1_2(i) - 50, ch_Teki1_1_Py(i) - 55 - 18 + 7, 144, 362)
-                            g.DrawImage(PicSt5_Sfs2_9.Image, ch_Teki1_1_Px(i) - 57 + 72 + 0.9 * ch_Teki1_1_Rt1_2(i) + 50, ch_Teki1_1_Py(i) - 55 - 18 + 7, 144, 362)
+                            g.DrawImage(PicSt5_Sfs2_8.Image, CInt(ch_Teki1_1_Px(i) - 57 - 72 - 0.9 * ch_Teki1_1_Rt1_2(i) - 50), ch_Teki1_1_Py(i) - 55 - 18 + 7, 144, 362)
+                            g.DrawImage(PicSt5_Sfs2_9.Image, CInt(ch_Teki1_1_Px(i) - 57 + 72 + 0.9 * ch_Teki1_1_Rt1_2(i) + 50), ch_Teki1_1_Py(i) - 55 - 18 + 7, 144, 362)
                             ' Unlike the other glows, this one's top stays fixed at the part's y +
                             ' 120 and it grows downward by 28 * BkfCnt1_1. It is 9.2 * BkfCnt1_1
                             ' wide, centred on x + 50 of the 100-wide part.
-                            g.DrawImage(PicSt5_Sfs2_1_Bkf00.Image, ch_Teki1_1_Px(i) - 35 - 50 - 0.5 * ch_Teki1_1_Rt1_2(i) + 4 + 46 - (4.6 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 55 + 73 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 120, 9.2 * ch_Teki1_1_BkfCnt1_1(i), 28 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs2_1.Image, ch_Teki1_1_Px(i) - 35 - 50 - 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 55 + 73 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 100, 150)
-                            g.DrawImage(PicSt5_Sfs2_1_Bkf00.Image, ch_Teki1_1_Px(i) - 35 + 50 + 0.5 * ch_Teki1_1_Rt1_2(i) + 4 + 46 - (4.6 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 55 + 73 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 120, 9.2 * ch_Teki1_1_BkfCnt1_1(i), 28 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs2_1.Image, ch_Teki1_1_Px(i) - 35 + 50 + 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 55 + 73 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 100, 150)
+                            g.DrawImage(PicSt5_Sfs2_1_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.5 * ch_Teki1_1_Rt1_2(i) + 4 + 46 - (4.6 * ch_Teki1_1_BkfCnt1_1(i))), ch_Teki1_1_Py(i) - 55 + 73 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 120, CInt(9.2 * ch_Teki1_1_BkfCnt1_1(i)), 28 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs2_1.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 55 + 73 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 100, 150)
+                            g.DrawImage(PicSt5_Sfs2_1_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.5 * ch_Teki1_1_Rt1_2(i) + 4 + 46 - (4.6 * ch_Teki1_1_BkfCnt1_1(i))), ch_Teki1_1_Py(i) - 55 + 73 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 120, CInt(9.2 * ch_Teki1_1_BkfCnt1_1(i)), 28 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs2_1.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 55 + 73 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 100, 150)
                             g.DrawImage(PicSt5_Sfs2_2.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 55 - 119, 70, 190)
                             g.DrawImage(PicSt5_Sfs2_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 55, 70, 140)
-                            g.DrawImage(PicSt5_Sfs2_0.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 55 - 18, 70, 140)
-                            g.DrawImage(PicSt5_Sfs2_0.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 55 - 18, 70, 140)
+                            g.DrawImage(PicSt5_Sfs2_0.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 55 - 18, 70, 140)
+                            g.DrawImage(PicSt5_Sfs2_0.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 55 - 18, 70, 140)
                             Dim g1 As Graphics
                             Dim mx1 As New System.Drawing.Drawing2D.Matrix
                             ' The pivot is (20, 25) past the draw position, the centre of the
@@ -391,31 +391,31 @@ Partial Public Class Form1
                             mx1.RotateAt((1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 20, ch_Teki1_1_Py(i) - 55 - 18 + 80 + 25))
                             g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1.Transform = mx1
-                            g1.DrawImage(PicSt5_Sfs2_10.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15, ch_Teki1_1_Py(i) - 55 - 18 + 80, 40, 50)
+                            g1.DrawImage(PicSt5_Sfs2_10.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15), ch_Teki1_1_Py(i) - 55 - 18 + 80, 40, 50)
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                g1.DrawImage(PicSt5_Sfs2_11.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7, ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35 - Rnd.Next(12), 26, 56)
+                                g1.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35 - Rnd.Next(12), 26, 56)
                             Else
-                                g1.DrawImage(PicSt5_Sfs2_11.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7, ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35, 26, 56)
+                                g1.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35, 26, 56)
                             End If
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
                             mxb.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 20, ch_Teki1_1_Py(i) - 55 - 18 + 80 + 25))
                             g1b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1b.Transform = mxb
-                            g1b.DrawImage(PicSt5_Sfs2_10.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15, ch_Teki1_1_Py(i) - 55 - 18 + 80, 40, 50)
+                            g1b.DrawImage(PicSt5_Sfs2_10.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15), ch_Teki1_1_Py(i) - 55 - 18 + 80, 40, 50)
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                g1b.DrawImage(PicSt5_Sfs2_11.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7, ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35 - Rnd.Next(12), 26, 56)
+                                g1b.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35 - Rnd.Next(12), 26, 56)
                             Else
-                                g1b.DrawImage(PicSt5_Sfs2_11.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7, ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35, 26, 56)
+                                g1b.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35, 26, 56)
                             End If
                             ' g still has the identity transform, so these parts are drawn
                             ' unrotated. Being drawn after the nozzles, they cover any overlap
                             ' with them.
                             g.DrawImage(PicSt5_Sfs2_3.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 55 - 119 - 95 + 50 - (5 * ch_Teki1_1_Rt1_3(i)), 120, 190)
-                            g.DrawImage(PicSt5_Sfs2_4.Image, ch_Teki1_1_Px(i) - 30 - 45 - 0.9 * ch_Teki1_1_Rt1_2(i) - (5 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 55 - 18 - 65, 90, 160)
-                            g.DrawImage(PicSt5_Sfs2_5.Image, ch_Teki1_1_Px(i) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(i) + (5 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 55 - 18 - 65, 90, 160)
-                            g.DrawImage(PicSt5_Sfs2_6.Image, ch_Teki1_1_Px(i) - 60 - 75 - 0.9 * ch_Teki1_1_Rt1_2(i) - (5 * ch_Teki1_1_Rt1_3(i)) - (5.4 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 55 - 18 - 65 - 93, 150, 300)
-                            g.DrawImage(PicSt5_Sfs2_7.Image, ch_Teki1_1_Px(i) - 60 + 75 + 0.9 * ch_Teki1_1_Rt1_2(i) + (5 * ch_Teki1_1_Rt1_3(i)) + (5.4 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 55 - 18 - 65 - 93, 150, 300)
+                            g.DrawImage(PicSt5_Sfs2_4.Image, CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.9 * ch_Teki1_1_Rt1_2(i) - (5 * ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 55 - 18 - 65, 90, 160)
+                            g.DrawImage(PicSt5_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(i) + (5 * ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 55 - 18 - 65, 90, 160)
+                            g.DrawImage(PicSt5_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 60 - 75 - 0.9 * ch_Teki1_1_Rt1_2(i) - (5 * ch_Teki1_1_Rt1_3(i)) - (5.4 * ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 55 - 18 - 65 - 93, 150, 300)
+                            g.DrawImage(PicSt5_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 60 + 75 + 0.9 * ch_Teki1_1_Rt1_2(i) + (5 * ch_Teki1_1_Rt1_3(i)) + (5.4 * ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 55 - 18 - 65 - 93, 150, 300)
                         End If
                         ' Second boss unit. Both Kaihei routines are called first.
                         If i = 34 Then
@@ -424,34 +424,34 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             ' Mirrored about Px+15. Rt1_3 moves both halves down 3 pixels per
                             ' step.
-                            g.DrawImage(PicSt5_Sfs3_1.Image, ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 110, 220)
-                            g.DrawImage(PicSt5_Sfs3_1.Image, ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 110, 220)
-                            g.DrawImage(PicSt5_Sfs3_4.Image, ch_Teki1_1_Px(i) - 56 - 71 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 20 - 47 + 12, 142, 84)
-                            g.DrawImage(PicSt5_Sfs3_5.Image, ch_Teki1_1_Px(i) - 56 + 71 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 20 - 47 + 12, 142, 84)
+                            g.DrawImage(PicSt5_Sfs3_1.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 110, 220)
+                            g.DrawImage(PicSt5_Sfs3_1.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 110, 220)
+                            g.DrawImage(PicSt5_Sfs3_4.Image, CInt(ch_Teki1_1_Px(i) - 56 - 71 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 20 - 47 + 12, 142, 84)
+                            g.DrawImage(PicSt5_Sfs3_5.Image, CInt(ch_Teki1_1_Px(i) - 56 + 71 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 20 - 47 + 12, 142, 84)
                             ' A 14-pixel-wide strip whose bottom stays at Py-11 as 8 * BkfCnt1_1
                             ' grows upward. The body drawn next overlaps its lower part.
                             g.DrawImage(PicSt5_Sfs3_0_Bkf00.Image, ch_Teki1_1_Px(i) + 8, ch_Teki1_1_Py(i) - 20 + 9 - (8 * ch_Teki1_1_BkfCnt1_1(i)), 14, 8 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20, 70, 70)
-                            g.DrawImage(PicSt5_Sfs3_2.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 47, 70, 140)
-                            g.DrawImage(PicSt5_Sfs3_2.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 47, 70, 140)
+                            g.DrawImage(PicSt5_Sfs3_2.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 47, 70, 140)
+                            g.DrawImage(PicSt5_Sfs3_2.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 47, 70, 140)
                             ' The glow is centred on x + 70 of the 140-wide part: width 6.2 *
                             ' BkfCnt1_1, starting 3.1 * BkfCnt1_1 to the left. Its bottom stays at
                             ' the part's y + 43.
-                            g.DrawImage(PicSt5_Sfs3_3_Bkf00.Image, ch_Teki1_1_Px(i) - 55 - 70 - 0.2 * ch_Teki1_1_Rt1_2(i) + 39 + 31 - (3.1 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 20 - 47 - 157 + 30 - (3 * ch_Teki1_1_Rt1_3(i)) + 43 - (19 * ch_Teki1_1_BkfCnt1_1(i)), 6.2 * ch_Teki1_1_BkfCnt1_1(i), 19 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs3_3.Image, ch_Teki1_1_Px(i) - 55 - 70 - 0.2 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 47 - 157 + 30 - (3 * ch_Teki1_1_Rt1_3(i)), 140, 220)
-                            g.DrawImage(PicSt5_Sfs3_3_Bkf00.Image, ch_Teki1_1_Px(i) - 55 + 70 + 0.2 * ch_Teki1_1_Rt1_2(i) + 39 + 31 - (3.1 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 20 - 47 - 157 + 30 - (3 * ch_Teki1_1_Rt1_3(i)) + 43 - (19 * ch_Teki1_1_BkfCnt1_1(i)), 6.2 * ch_Teki1_1_BkfCnt1_1(i), 19 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs3_3.Image, ch_Teki1_1_Px(i) - 55 + 70 + 0.2 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 47 - 157 + 30 - (3 * ch_Teki1_1_Rt1_3(i)), 140, 220)
-                            g.DrawImage(PicSt5_Sfs3_6.Image, ch_Teki1_1_Px(i) - 40 - 55 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (8 * ch_Teki1_1_Rt1_4(i)) + 25, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 179, 60, 240)
-                            g.DrawImage(PicSt5_Sfs3_6.Image, ch_Teki1_1_Px(i) - 40 + 55 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (8 * ch_Teki1_1_Rt1_4(i)) + 25, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 170, 60, 240)
+                            g.DrawImage(PicSt5_Sfs3_3_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - 0.2 * ch_Teki1_1_Rt1_2(i) + 39 + 31 - (3.1 * ch_Teki1_1_BkfCnt1_1(i))), ch_Teki1_1_Py(i) - 20 - 47 - 157 + 30 - (3 * ch_Teki1_1_Rt1_3(i)) + 43 - (19 * ch_Teki1_1_BkfCnt1_1(i)), CInt(6.2 * ch_Teki1_1_BkfCnt1_1(i)), 19 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs3_3.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - 0.2 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 47 - 157 + 30 - (3 * ch_Teki1_1_Rt1_3(i)), 140, 220)
+                            g.DrawImage(PicSt5_Sfs3_3_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.2 * ch_Teki1_1_Rt1_2(i) + 39 + 31 - (3.1 * ch_Teki1_1_BkfCnt1_1(i))), ch_Teki1_1_Py(i) - 20 - 47 - 157 + 30 - (3 * ch_Teki1_1_Rt1_3(i)) + 43 - (19 * ch_Teki1_1_BkfCnt1_1(i)), CInt(6.2 * ch_Teki1_1_BkfCnt1_1(i)), 19 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs3_3.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.2 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 47 - 157 + 30 - (3 * ch_Teki1_1_Rt1_3(i)), 140, 220)
+                            g.DrawImage(PicSt5_Sfs3_6.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (8 * ch_Teki1_1_Rt1_4(i)) + 25), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 179, 60, 240)
+                            g.DrawImage(PicSt5_Sfs3_6.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (8 * ch_Teki1_1_Rt1_4(i)) + 25), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 170, 60, 240)
                             ' A 28-pixel-wide strip whose bottom stays at the part's y + 37. Its x
                             ' carries the same Rt offsets as the Sfs3_1 drawn over it, so the two
                             ' move together.
-                            g.DrawImage(PicSt5_Sfs3_1_Bkf00.Image, ch_Teki1_1_Px(i) - 40 - 55 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (8 * ch_Teki1_1_Rt1_4(i)) + 14 + 28, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 37 - (19 * ch_Teki1_1_BkfCnt1_1(i)), 28, 19 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs3_1.Image, ch_Teki1_1_Px(i) - 40 - 55 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (8 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81, 110, 220)
-                            g.DrawImage(PicSt5_Sfs3_1_Bkf00.Image, ch_Teki1_1_Px(i) - 40 + 55 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (8 * ch_Teki1_1_Rt1_4(i)) + 14 + 28, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 37 - (19 * ch_Teki1_1_BkfCnt1_1(i)), 28, 19 * ch_Teki1_1_BkfCnt1_1(i))
-                            g.DrawImage(PicSt5_Sfs3_1.Image, ch_Teki1_1_Px(i) - 40 + 55 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (8 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81, 110, 220)
-                            g.DrawImage(PicSt5_Sfs3_7.Image, ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22, 200, 100)
-                            g.DrawImage(PicSt5_Sfs3_7.Image, ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22, 200, 100)
+                            g.DrawImage(PicSt5_Sfs3_1_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (8 * ch_Teki1_1_Rt1_4(i)) + 14 + 28), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 37 - (19 * ch_Teki1_1_BkfCnt1_1(i)), 28, 19 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs3_1.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (8 * ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81, 110, 220)
+                            g.DrawImage(PicSt5_Sfs3_1_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (8 * ch_Teki1_1_Rt1_4(i)) + 14 + 28), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 37 - (19 * ch_Teki1_1_BkfCnt1_1(i)), 28, 19 * ch_Teki1_1_BkfCnt1_1(i))
+                            g.DrawImage(PicSt5_Sfs3_1.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (8 * ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81, 110, 220)
+                            g.DrawImage(PicSt5_Sfs3_7.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22, 200, 100)
+                            g.DrawImage(PicSt5_Sfs3_7.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22, 200, 100)
                             Dim g1 As Graphics
                             Dim mx1 As New System.Drawing.Drawing2D.Matrix
                             ' The pivot is the centre of the 70x70 Sfs3_8 drawn below. It shares
@@ -459,22 +459,22 @@ Partial Public Class Form1
                             mx1.RotateAt((1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 35, ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 35))
                             g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1.Transform = mx1
-                            g1.DrawImage(PicSt5_Sfs3_8.Image, ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20, ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124, 70, 70)
+                            g1.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124, 70, 70)
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                g1.DrawImage(PicSt5_Sfs3_10.Image, ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13, ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43 - Rnd.Next(12), 44, 62)
+                                g1.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43 - Rnd.Next(12), 44, 62)
                             Else
-                                g1.DrawImage(PicSt5_Sfs3_10.Image, ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13, ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43, 44, 62)
+                                g1.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43, 44, 62)
                             End If
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
                             mxb.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 35, ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 35))
                             g1b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1b.Transform = mxb
-                            g1b.DrawImage(PicSt5_Sfs3_8.Image, ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20, ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124, 70, 70)
+                            g1b.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124, 70, 70)
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                g1b.DrawImage(PicSt5_Sfs3_10.Image, ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13, ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43 - Rnd.Next(12), 44, 62)
+                                g1b.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43 - Rnd.Next(12), 44, 62)
                             Else
-                                g1b.DrawImage(PicSt5_Sfs3_10.Image, ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13, ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43, 44, 62)
+                                g1b.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43, 44, 62)
                             End If
                             Dim g2 As Graphics
                             Dim mx2 As New System.Drawing.Drawing2D.Matrix
@@ -483,22 +483,22 @@ Partial Public Class Form1
                             mx2.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 35, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 35))
                             g2 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2.Transform = mx2
-                            g2.DrawImage(PicSt5_Sfs3_8.Image, ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX, 70, 70)
+                            g2.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX, 70, 70)
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                g2.DrawImage(PicSt5_Sfs3_9.Image, ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48 - Rnd.Next(12), 44, 66)
+                                g2.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48 - Rnd.Next(12), 44, 66)
                             Else
-                                g2.DrawImage(PicSt5_Sfs3_9.Image, ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48, 44, 66)
+                                g2.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48, 44, 66)
                             End If
                             Dim g2b As Graphics
                             Dim mx2b As New System.Drawing.Drawing2D.Matrix
                             mx2b.RotateAt((1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 35, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 35))
                             g2b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2b.Transform = mx2b
-                            g2b.DrawImage(PicSt5_Sfs3_8.Image, ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX, 70, 70)
+                            g2b.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX, 70, 70)
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                g2b.DrawImage(PicSt5_Sfs3_9.Image, ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48 - Rnd.Next(12), 44, 66)
+                                g2b.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48 - Rnd.Next(12), 44, 66)
                             Else
-                                g2b.DrawImage(PicSt5_Sfs3_9.Image, ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48, 44, 66)
+                                g2b.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48, 44, 66)
                             End If
                         End If
                         ' Entry 56 is drawn by DisplayTeki_0_56_St5_Fbs_No5. It is handed

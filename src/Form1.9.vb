@@ -30,7 +30,7 @@ Partial Public Class Form1
 						' Slots 0-19 draw the full 18x42 image; slots 20-179 draw only its left 8
 						' pixels, a thinner shot.
 						If i >= 0 And i <= 19 Then
-							g.DrawImage(PicShot1_0.Image, ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 42 / 2, 18, 42)
+							g.DrawImage(PicShot1_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 18 / 2), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 42 / 2), 18, 42)
 						End If
 						If i >= 20 And i <= 179 Then
 							g.DrawImage(PicShot1_0.Image, New Rectangle(New Point(ch_Jiki1_1_Shot1_1_Px(i) - 8 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 42 / 2), New Size(8, 42)), New Rectangle(New Point(0, 0), New Size(8, 42)), GraphicsUnit.Pixel)
@@ -58,7 +58,7 @@ Partial Public Class Form1
 
 					If ch_Jiki1_1_Shot1_1_No = 1 Then
 						If i >= 0 And i <= 19 Then
-							g.DrawImage(PicShot2_0.Image, ch_Jiki1_1_Shot1_1_Px(i) - 24 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 36 / 2, 24, 36)
+							g.DrawImage(PicShot2_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 24 / 2), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 36 / 2), 24, 36)
 						End If
 
 						If i >= 20 And i <= 179 Then
@@ -68,7 +68,7 @@ Partial Public Class Form1
 						If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
 							Dim gw As Graphics
 							gw = Graphics.FromImage(CanvasWork)
-							gw.DrawImage(PicShot2_0_Stf00.Image, ch_Jiki1_1_Px - 8 / 2, ch_Jiki1_1_Py - 28, 58, 36)
+							gw.DrawImage(PicShot2_0_Stf00.Image, CInt(ch_Jiki1_1_Px - 8 / 2), ch_Jiki1_1_Py - 28, 58, 36)
 							ch_Jiki1_1_Shot1_1_Stf(i) = 0
 						End If
 
@@ -96,7 +96,7 @@ Partial Public Class Form1
 					If ch_Jiki1_1_Shot1_1_No = 1 Then
 
 						If i >= 0 And i <= 19 Then
-							g.DrawImage(PicShot3_0.Image, ch_Jiki1_1_Shot1_1_Px(i) - 38 / 2, ch_Jiki1_1_Shot1_1_Py(i) - 42 / 2, 38, 42)
+							g.DrawImage(PicShot3_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 38 / 2), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 42 / 2), 38, 42)
 						End If
 
 						' Source rectangles start at x = 9, so these bands crop the middle of the
@@ -112,7 +112,7 @@ Partial Public Class Form1
 						If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
 							Dim gw As Graphics
 							gw = Graphics.FromImage(CanvasWork)
-							gw.DrawImage(PicShot3_0_Stf00.Image, ch_Jiki1_1_Px - 14 / 2, ch_Jiki1_1_Py - ch_Back1_0_0_Obj00_MAX, 64, 38)
+							gw.DrawImage(PicShot3_0_Stf00.Image, CInt(ch_Jiki1_1_Px - 14 / 2), ch_Jiki1_1_Py - ch_Back1_0_0_Obj00_MAX, 64, 38)
 							ch_Jiki1_1_Shot1_1_Stf(i) = 0
 						End If
 
@@ -148,7 +148,7 @@ Partial Public Class Form1
 						If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
 							Dim gw As Graphics
 							gw = Graphics.FromImage(CanvasWork)
-							gw.DrawImage(PicShot4_0_Stf00.Image, ch_Jiki1_1_Px - 28 / 2, ch_Jiki1_1_Py - ch_Back1_0_0_Obj00_MAX, 78, 68)
+							gw.DrawImage(PicShot4_0_Stf00.Image, CInt(ch_Jiki1_1_Px - 28 / 2), ch_Jiki1_1_Py - ch_Back1_0_0_Obj00_MAX, 78, 68)
 							ch_Jiki1_1_Shot1_1_Stf(i) = 0
 						End If
 
@@ -174,10 +174,10 @@ Partial Public Class Form1
 
 							' Four sparks are drawn at the enemy's y, 30 and 20 px down, offset
 							' from the shot's x, using the shot's rotation.
-							g1.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) - 24 - 24 / 2, ch_Teki1_1_Py(j) + 60 / 2, 24, 38)
-							g1.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) + 24 - 24 / 2, ch_Teki1_1_Py(j) + 60 / 2, 24, 38)
-							g1.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) - 24 / 2 - 24 / 2, ch_Teki1_1_Py(j) + 60 / 3, 24, 38)
-							g1.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Shot1_1_Px(i) + 24 / 2 - 24 / 2, ch_Teki1_1_Py(j) + 60 / 3, 24, 38)
+							g1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 24 - 24 / 2), CInt(ch_Teki1_1_Py(j) + 60 / 2), 24, 38)
+							g1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) + 24 - 24 / 2), CInt(ch_Teki1_1_Py(j) + 60 / 2), 24, 38)
+							g1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 24 / 2 - 24 / 2), CInt(ch_Teki1_1_Py(j) + 60 / 3), 24, 38)
+							g1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) + 24 / 2 - 24 / 2), CInt(ch_Teki1_1_Py(j) + 60 / 3), 24, 38)
 
 							' Clearing Stb here also stops MoveJiki1_1_Stb1_1_Shot1_1 from
 							' spawning particles for this pair, so the call order of the two

@@ -233,6 +233,8 @@ Partial Public Class Form1
     Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon_cnt(128) As Integer
 
     Dim ch_Jiki1_1_Bakuhatuen1_1_0_active(128) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 128
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_cnt As Integer
     ''' <summary>
     ''' Enemy table with 65 slots, 0 to 64. Every enemy explosion and bullet table below uses 64 as
     ''' its first bound too. Enlarging this table means enlarging that bound everywhere, or indexing
