@@ -356,6 +356,7 @@ Partial Class Form1
         Me.Controls.Add(Me.PicJikiSelect01)
         Me.Controls.Add(Me.PicJikiSelect00)
         Me.Controls.Add(Me.PicTitle00)
+        Me.ContextMenuStrip = Me.ContextMenuStrip1
         Me.DoubleBuffered = True
         Me.KeyPreview = True
         Me.Name = "Form1"
