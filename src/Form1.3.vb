@@ -36,6 +36,7 @@ Partial Public Class Form1
         InitTeki1_1_C_L_V3_Val0_0_0()
         InitTeki1_1_C_R_V3_Val0_0_0()
         InitTeki1_1_C_L_V4_Val0_0_0()
+        InitTeki1_1_C_R_V4_Val0_0_0()
 
         InitTeki1_1_C_V5_Val0_0_0()
         InitTeki1_1_C_L_V5_Val0_0_0()

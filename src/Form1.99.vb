@@ -438,6 +438,7 @@ Partial Public Class Form1
         PtnPutMoveBack1_0_0_Obj00()
         PtnPutMoveBack2_0_0_Obj00()
         PtnPutMoveBack3_0_0_Obj00()
+        PtnPutMoveBack4_0_0_Obj00()
         MoveBack1_0_0_Obj00()
         MoveJiki1_1()
         SetJiki1_1Shot1_1()

@@ -1,0 +1,34 @@
+''' <summary>
+''' The stages: their timelines, what a stage change or a restart resets, and the run from one
+''' stage to the next.
+''' </summary>
+Public Class StageTests
+
+    <Fact>
+    Sub StageFourPlacesItsBackgroundObjects()
+        Using f = Start()
+            f.Choose("Stage4ToolStripMenuItem")
+            f.TickTo(499)
+            Assert.DoesNotContain(1, CType(f.Field("ch_Back1_0_0_Obj00_Active"), Integer()))
+            f.TickTo(510)
+            Assert.Contains(1, CType(f.Field("ch_Back1_0_0_Obj00_Active"), Integer()))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub RestartParksTheRightHandV4BulletsInFlight()
+        Using f = Start()
+            f.Choose("MutekiModeToolStripMenuItem")
+            f.Choose("Stage4ToolStripMenuItem")
+            Dim bullets = Function() CType(f.Field("ch_Teki1_1_C_R_V4_Val0_0_0_active"), Integer(,)).Cast(Of Integer)()
+            Do Until bullets().Contains(1)
+                f.Tick()
+                Assert.True(CInt(f.Field("m_GameTime")) < 4000, "stage 4 fires no right-hand V4 bullet")
+            Loop
+            f.Press(Keys.Enter)
+            Assert.DoesNotContain(1, bullets())
+            Assert.All(CType(f.Field("ch_Teki1_1_C_R_V4_Val0_0_0_x"), Double(,)).Cast(Of Double)(), Sub(x) Assert.Equal(640 + 2550, x))
+        End Using
+    End Sub
+
+End Class
