@@ -148,7 +148,7 @@ Partial Public Class Form1
                 m_Laser_On = 0
 
             Case Keys.Y
-                m_Laser_On = 0
+                m_Laser_On = 1
 
             Case Keys.U
                 m_Muteki_Mode = 0
@@ -373,7 +373,7 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_1_No = 12
             End If
 
-            If Click_Shot_No >= 1 Then
+            If Click_Shot_No >= 13 Then
                 ch_Jiki1_1_Shot1_1_Py_Ft = 1
                 ch_Jiki1_1_Shot1_1_No = 1
                 Click_Shot_No = 0

@@ -82,9 +82,9 @@ Partial Public Class Form1
 
                         ' Slots 5 to 9 repeat the body of slots 0 to 4 with the same offsets. The
                         ' body comes after the four wings and their rotated parts, so it covers
-                        ' the wing roots. Teki1_1_Kaihei2_8 is not called in this band, although
-                        ' ch_Teki1_1_Rt1_2 is read for the wing spread.
+                        ' the wing roots.
                         If i >= 5 And i <= 9 Then
+                            Call Teki1_1_Kaihei2_8(i)
                             Call Teki1_1_Kaihei9_10(i)
                             '翼１(後ろ)　両翼／翼２(後ろ)　両翼／翼３(後ろ)　両翼
                             'ステルス翼１(後ろ)　ｄk  両翼

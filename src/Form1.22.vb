@@ -442,7 +442,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt5_Sfs3_3_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.2 * ch_Teki1_1_Rt1_2(i) + 39 + 31 - (3.1 * ch_Teki1_1_BkfCnt1_1(i))), ch_Teki1_1_Py(i) - 20 - 47 - 157 + 30 - (3 * ch_Teki1_1_Rt1_3(i)) + 43 - (19 * ch_Teki1_1_BkfCnt1_1(i)), CInt(6.2 * ch_Teki1_1_BkfCnt1_1(i)), 19 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_Sfs3_3.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.2 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 20 - 47 - 157 + 30 - (3 * ch_Teki1_1_Rt1_3(i)), 140, 220)
                             g.DrawImage(PicSt5_Sfs3_6.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (8 * ch_Teki1_1_Rt1_4(i)) + 25), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 179, 60, 240)
-                            g.DrawImage(PicSt5_Sfs3_6.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (8 * ch_Teki1_1_Rt1_4(i)) + 25), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 170, 60, 240)
+                            g.DrawImage(PicSt5_Sfs3_6.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (8 * ch_Teki1_1_Rt1_4(i)) + 25), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 179, 60, 240)
                             ' A 28-pixel-wide strip whose bottom stays at the part's y + 37. Its x
                             ' carries the same Rt offsets as the Sfs3_1 drawn over it, so the two
                             ' move together.

@@ -33,7 +33,7 @@ Partial Public Class Form1
                             ' ch_Teki1_1_Mr1_1(i).
                             If ((j >= 0) And (j <= 19)) Then Call Move_Ptn_No1_Teki1_1_C_Ut_V2_Val0_0_0((i), (j), 270 + ch_Teki1_1_Mr1_1(i), 0.9, 0.9)
                             If ((j >= 20) And (j <= 39)) Then Call Move_Ptn_No1_Teki1_1_C_Ut_V2_Val0_0_0((i), (j), 270 + ch_Teki1_1_Mr1_1(i), 0.9, 0.9)
-                            If ((j >= 40) And (j <= 59)) Then Call Move_Ptn_No1_Teki1_1_C_Ut_V2_Val0_0_0((i), (j), 270 + ch_Teki1_1_Mr1_1(i), -0.9, 0.9)
+                            If ((j >= 40) And (j <= 59)) Then Call Move_Ptn_No1_Teki1_1_C_Ut_V2_Val0_0_0((i), (j), 270 + ch_Teki1_1_Mr1_1(i), -0.9, -0.9)
                             If ((j >= 60) And (j <= 79)) Then Call Move_Ptn_No1_Teki1_1_C_Ut_V2_Val0_0_0((i), (j), 270 + ch_Teki1_1_Mr1_1(i), -0.9, -0.9)
                         End If
                     End If

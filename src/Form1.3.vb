@@ -298,7 +298,7 @@ Partial Public Class Form1
                     ch_Back1_0_0_Obj00_Mr1_1(bi1_1) = 90
                     ch_Back1_0_0_Obj00_Px(bi1_1) += (ch_Back1_0_0_Obj00_Dx(bi1_1) * Math.Cos(ch_Back1_0_0_Obj00_Mr1_1(bi1_1) * Math.PI / 180))
                     ch_Back1_0_0_Obj00_Py(bi1_1) += (ch_Back1_0_0_Obj00_Dy(bi1_1) * Math.Sin(ch_Back1_0_0_Obj00_Mr1_1(bi1_1) * Math.PI / 180))
-                    If ch_Back1_0_0_Obj00_Dy(bi1_1) >= B480 + 200 Then '画面下へ抜けたら消す
+                    If ch_Back1_0_0_Obj00_Py(bi1_1) >= B480 + 200 Then '画面下へ抜けたら消す
                         ch_Back1_0_0_Obj00_Px(bi1_1) = (B270 - 30) / 2 + WG
                         ch_Back1_0_0_Obj00_Py(bi1_1) = 8550
                         ch_Back1_0_0_Obj00_Active(bi1_1) = 0

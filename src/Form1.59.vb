@@ -183,8 +183,8 @@ Partial Public Class Form1
             Next
 
 
-            ' Rows 28 to 55 reuse the image drawn for rows 20 to 24, but at 14x42 with a y offset
-            ' of 21. The source rectangle is 42 pixels high here, not 40.
+            ' Rows 28 to 55 draw their own bullet at 14x42 with a y offset of 21. The source
+            ' rectangle is 42 pixels high here, not 40.
             For N0 As Integer = 28 To 55
                 For N1 As Integer = 0 To 107
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(N0, N1) = 1 Then
@@ -192,7 +192,7 @@ Partial Public Class Form1
                         Mat2.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(N0, N1) * 180 / PI)), New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1)), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1))))
                         Dim gr = Graphics.FromImage(CanvasWork)
                         gr.Transform = Mat2
-                        gr.DrawImage(PicSt4_Sfs0_0_Val01.Image,
+                        gr.DrawImage(PicSt4_HouTuno1_0_Val00.Image,
                         New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 7), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 21)), New Size(14, 42)),
                     New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
                     End If

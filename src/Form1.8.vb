@@ -724,8 +724,8 @@ Partial Public Class Form1
                         ' ending at ch_Back1_0_0_Obj00_MAX.
                         nc += 1
                     Loop Until nc > 64
-                ElseIf m_Back_No = 4 Then
-                    ' Stage 4 shifts differently from stage 2: 0-9 unshifted, 10-19 shifted right,
+                ElseIf m_Back_No = 3 Then
+                    ' Stage 3 shifts differently from stage 2: 0-9 unshifted, 10-19 shifted right,
                     ' and 20 up to ch_Back1_0_0_Obj00_MAX shifted left; 30-57 are tested as on
                     ' stage 2.
                     na = 0

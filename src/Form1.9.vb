@@ -161,8 +161,8 @@ Partial Public Class Form1
 				For j = 0 To 64
 					If ch_Jiki1_1_Shot1_1_Stb(i, j) = 1 Then
 						' Hits count only for enemies at Py >= -120 with BonBon = 0. The box spans
-						' 30 px right of the enemy's x, and from 30 px below its y to 60 px below.
-						If ch_Teki1_1_Py(j) >= -120 And ch_Teki1_1_BonBon(j) = 0 And ch_Jiki1_1_Shot1_1_Px(i) + 60 / 2 >= ch_Teki1_1_Px(j) And ch_Jiki1_1_Shot1_1_Px(i) <= ch_Teki1_1_Px(j) + 60 / 2 And ch_Jiki1_1_Shot1_1_Py(i) - 60 / 2 >= ch_Teki1_1_Py(j) And ch_Jiki1_1_Shot1_1_Py(i) <= ch_Teki1_1_Py(j) + 60 Then
+						' 30 px either side of the enemy's x, and from 30 px above its y to 60 px below.
+						If ch_Teki1_1_Py(j) >= -120 And ch_Teki1_1_BonBon(j) = 0 And ch_Jiki1_1_Shot1_1_Px(i) + 60 / 2 >= ch_Teki1_1_Px(j) And ch_Jiki1_1_Shot1_1_Px(i) <= ch_Teki1_1_Px(j) + 60 / 2 And ch_Jiki1_1_Shot1_1_Py(i) + 60 / 2 >= ch_Teki1_1_Py(j) And ch_Jiki1_1_Shot1_1_Py(i) <= ch_Teki1_1_Py(j) + 60 Then
 
 							Dim g1 As Graphics
 							Dim m1 As System.Drawing.Drawing2D.Matrix
