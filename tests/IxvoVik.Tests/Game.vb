@@ -60,7 +60,7 @@ Friend Module Game
     End Sub
 
     <Extension>
-    Sub Click(f As Form1)
+    Sub ClickWindow(f As Form1)
         f.Raise("OnClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
     End Sub
 

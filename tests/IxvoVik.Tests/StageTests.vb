@@ -31,4 +31,29 @@ Public Class StageTests
         End Using
     End Sub
 
+    <Fact>
+    Sub StagesRunToTheirEndThenTheTitleAndTheHighScoreKeepsTheBest()
+        Using f = Start()
+            f.Choose("MutekiModeToolStripMenuItem")
+            f.Choose("Stage1ToolStripMenuItem")
+            f.Press(Keys.Space)
+            Dim best = CInt(f.Field("m_HiScore_p1"))
+            For Each stage In {1, 2}
+                Do While CInt(f.Field("m_Back_No")) = stage
+                    Assert.True(CInt(f.Field("m_GameTime")) <= 5050)
+                    f.Tick()
+                    best = Math.Max(best, CInt(f.Field("m_Score_p1")))
+                Loop
+                Assert.Equal(If(stage = 1, 2, 0), CInt(f.Field("m_Back_No")))
+            Next
+            Assert.Equal(-1200, CInt(f.Field("m_GameTime")))
+            Assert.True(CInt(f.Field("m_Score_p1")) > 0)
+            Assert.Equal(best, CInt(f.Field("m_HiScore_p1")))
+            f.Choose("Stage1ToolStripMenuItem")
+            f.TickTo(210)
+            Assert.Equal(0, CInt(f.Field("m_Score_p1")))
+            Assert.Equal(best, CInt(f.Field("m_HiScore_p1")))
+        End Using
+    End Sub
+
 End Class
