@@ -49,6 +49,15 @@ Friend Module Game
         Loop
     End Sub
 
+    ''' <summary>Ticks until the condition holds; fails once m_GameTime reaches the limit first.</summary>
+    <Extension>
+    Sub TickUntil(f As Form1, condition As Func(Of Boolean), limit As Integer, failure As String)
+        Do Until condition()
+            f.Tick()
+            Assert.True(CInt(f.Field("m_GameTime")) < limit, failure)
+        Loop
+    End Sub
+
     <Extension>
     Sub Press(f As Form1, key As Keys)
         f.Raise("OnKeyDown", New KeyEventArgs(key))

@@ -85,10 +85,7 @@ Public Class MenuTests
             f.Choose("MutekiModeToolStripMenuItem")
             Assert.Equal(1, CInt(f.Field("m_Muteki_Mode")))
             f.Choose("Stage1ToolStripMenuItem")
-            Do While CInt(f.Field("ch_Jiki1_1_BonBon")) = 0
-                f.Tick()
-                Assert.True(CInt(f.Field("m_GameTime")) < 3000, "the ship is never hit")
-            Loop
+            f.TickUntil(Function() CInt(f.Field("ch_Jiki1_1_BonBon")) <> 0, 3000, "the ship is never hit")
             f.Tick(100)
             Assert.Equal(5, CInt(f.Field("m_Jiki_Suu")))
             f.Choose("MutekiModeToolStripMenuItem")

@@ -35,10 +35,7 @@ Public Class PlayTests
             f.Press(Keys.Space)
             ' The first enemy comes within reach of the shots at tick 730, long before it could
             ' reach the ship.
-            Do While CInt(f.Field("m_Score_p1")) = 0
-                f.Tick()
-                Assert.True(CInt(f.Field("m_GameTime")) < 800, "no enemy is destroyed")
-            Loop
+            f.TickUntil(Function() CInt(f.Field("m_Score_p1")) <> 0, 800, "no enemy is destroyed")
             Assert.Equal(1, CInt(f.Field("m_Gekituisuu")))
             f.Release(Keys.Space)
             f.Tick(30)
@@ -51,10 +48,7 @@ Public Class PlayTests
         Using f = Start()
             f.Choose("Stage1ToolStripMenuItem")
             Dim lives = Function() CInt(f.Field("m_Jiki_Suu"))
-            Do While lives() = 5
-                f.Tick()
-                Assert.True(CInt(f.Field("m_GameTime")) < 2000, "the ship is never hit")
-            Loop
+            f.TickUntil(Function() lives() <> 5, 2000, "the ship is never hit")
             Assert.Equal(4, lives())
             f.Choose("JikiSuu1ToolStripMenuItem")
             Do While lives() = 1

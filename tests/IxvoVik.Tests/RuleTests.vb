@@ -52,10 +52,7 @@ Public Class RuleTests
         Using f = Start()
             f.Choose("MutekiModeToolStripMenuItem")
             f.Choose("Stage3ToolStripMenuItem")
-            Do While Enemy(f, "ch_Teki1_1_Py", 5) < 100
-                f.Tick()
-                Assert.True(CInt(f.Field("m_GameTime")) < 2000, "slot 5 never comes down")
-            Loop
+            f.TickUntil(Function() Enemy(f, "ch_Teki1_1_Py", 5) >= 100, 2000, "slot 5 never comes down")
             f.Tick(10)
             Assert.True(Enemy(f, "ch_Teki1_1_Rt1_2", 5) > 0)
         End Using
@@ -70,10 +67,7 @@ Public Class RuleTests
             Dim dr = Function() CType(f.Field("ch_Teki1_1_C_Ut_V2_Val0_0_0_dr"), Double(,))
             Dim rows = Enumerable.Range(22, 6), slots = Enumerable.Range(40, 20)
             Dim late = Function() rows.SelectMany(Function(r) slots.Select(Function(j) (r, j))).FirstOrDefault(Function(p) drt()(p.r, p.j) = 100)
-            Do While late().r = 0
-                f.Tick()
-                Assert.True(CInt(f.Field("m_GameTime")) < 3000, "rows 22-27 fire no late bullet")
-            Loop
+            f.TickUntil(Function() late().r <> 0, 3000, "rows 22-27 fire no late bullet")
             Dim bullet = late(), before = dr()(bullet.r, bullet.j)
             f.Tick()
             Assert.Equal(before - 0.9 * Math.PI / 180, dr()(bullet.r, bullet.j), 6)

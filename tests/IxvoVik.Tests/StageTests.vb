@@ -21,10 +21,7 @@ Public Class StageTests
             f.Choose("MutekiModeToolStripMenuItem")
             f.Choose("Stage4ToolStripMenuItem")
             Dim bullets = Function() CType(f.Field("ch_Teki1_1_C_R_V4_Val0_0_0_active"), Integer(,)).Cast(Of Integer)()
-            Do Until bullets().Contains(1)
-                f.Tick()
-                Assert.True(CInt(f.Field("m_GameTime")) < 4000, "stage 4 fires no right-hand V4 bullet")
-            Loop
+            f.TickUntil(Function() bullets().Contains(1), 4000, "stage 4 fires no right-hand V4 bullet")
             f.Press(Keys.Enter)
             Assert.DoesNotContain(1, bullets())
             Assert.All(CType(f.Field("ch_Teki1_1_C_R_V4_Val0_0_0_x"), Double(,)).Cast(Of Double)(), Sub(x) Assert.Equal(640 + 2550, x))
