@@ -17,8 +17,8 @@ Partial Public Class Form1
     '*** 5.プロシージャの宣言  ※VB.NET版では位置の宣言も一緒に入れる(2010.07.01) **********
     Private Sub Display_Ptn_Gage1_1_1(ByVal CanvasWork As Bitmap, ByVal Cl1 As Color)
         Dim PosY1 As Integer
-        ' Shifts the whole top gauge block down 30 px.
-        PosY1 = 30
+        ' Shifts the whole top gauge block down 30 px, and 450 px more after F4 (m_Gage_Y).
+        PosY1 = 30 + m_Gage_Y
         Dim P1 As Pen = New Pen(Cl1, 2)
         System.Drawing.Graphics.FromImage(CanvasWork).DrawEllipse(P1, 15 + S_WG, 25 + PosY1, 110, 110)
         System.Drawing.Graphics.FromImage(CanvasWork).DrawEllipse(P1, 20 + S_WG, 30 + PosY1, 100, 100)

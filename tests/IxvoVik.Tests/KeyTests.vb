@@ -69,10 +69,36 @@ Public Class KeyTests
     End Sub
 
     <Fact>
+    Sub F4MovesTheGaugesDownAndF3BackUp()
+        Using f = Start()
+            f.Choose("Stage1ToolStripMenuItem")
+            f.TickTo(300)
+            f.Press(Keys.F2)
+            ' Ship 1 draws its gauges in yellow; the top block stands in rows 55 to 175, the
+            ' SHOT and BAKUHATU rows from 650 down stay where they are.
+            Dim yellowIn = Function(top As Integer)
+                               Dim frame = CType(f.BackgroundImage, Bitmap), count = 0
+                               For y = top To top + 120
+                                   For x = 320 To 960
+                                       If frame.GetPixel(x, y).ToArgb() = Color.Yellow.ToArgb() Then count += 1
+                                   Next
+                               Next
+                               Return count
+                           End Function
+            For Each place In {(Keys.F4, 505, 55), (Keys.F3, 55, 505)}
+                f.Press(place.Item1)
+                f.Tick()
+                Assert.NotEqual(0, yellowIn(place.Item2))
+                Assert.Equal(0, yellowIn(place.Item3))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Sub DisplayAndOptionKeysSetTheirFlags()
         Using f = Start()
             For Each pair In {(Keys.Q, Keys.W, "m_Screen_No", 1), (Keys.E, Keys.R, "m_Back_On", 1), (Keys.F1, Keys.F2, "m_Gage_On", 1),
-                              (Keys.F3, Keys.F4, "m_Gage_Y", 450), (Keys.F11, Keys.F12, "m_Kabegami00_On", 1), (Keys.U, Keys.I, "m_Muteki_Mode", 1),
+                              (Keys.F11, Keys.F12, "m_Kabegami00_On", 1), (Keys.U, Keys.I, "m_Muteki_Mode", 1),
                               (Keys.O, Keys.P, "m_Boss_Game_On", 1), (Keys.T, Keys.Y, "m_Laser_On", 1)}
                 f.Press(pair.Item2)
                 Assert.Equal(pair.Item4, CInt(f.Field(pair.Item3)))
