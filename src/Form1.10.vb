@@ -333,6 +333,8 @@ Partial Public Class Form1
                                 ' \ binds before -, so the 48 by 24 image is placed at x - 24, y -
                                 ' 12, centered on the pickup point.
                                 g.DrawImage(Me.PicItem0_0.Image, New Rectangle(New Point(ch_Item1_1_x(iwk1, iwk2) - 48 \ 2, ch_Item1_1_y(iwk1, iwk2) - 24 \ 2), New Size(48, 24)), New Rectangle(New Point(0, 0), New Size(48, 24)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                canvasMat.Dispose()
                             End If
                             If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then   '/*上→下*/
                                 Dim canvasMat = New Matrix()
@@ -340,6 +342,8 @@ Partial Public Class Form1
                                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                 g.Transform = canvasMat
                                 g.DrawImage(Me.PicItem0_0.Image, New Rectangle(New Point(ch_Item1_1_x(iwk1, iwk2) - 48 \ 2, ch_Item1_1_y(iwk1, iwk2) - 24 \ 2), New Size(48, 24)), New Rectangle(New Point(0, 0), New Size(48, 24)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                canvasMat.Dispose()
                             End If
                         End If
                     Next iwk2
