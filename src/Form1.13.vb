@@ -120,6 +120,12 @@ Partial Public Class Form1
         g4_8_2.DrawImage(PicSt1_Fbs0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(ti1_1) + 0.7 * ch_Teki1_1_Rt1_3(ti1_1) + 22 + 3.3 * ch_Teki1_1_BkfCnt1_1(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 32 - 22 - 47 - 124 + 42 - 200 + 20 * ch_Teki1_1_BkfCnt1_1(ti1_1), CInt(66 - 6.6 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 200 - 20 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         g4_8_2.DrawImage(PicSt1_Fbs0_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(ti1_1) + 0.7 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 32 - 22 - 47 - 124, 110, 240)
 
+        g1.Dispose() : g2.Dispose() : g3.Dispose() : g4.Dispose()
+        g1_1.Dispose() : g1_2.Dispose() : g1_3.Dispose() : g1_4.Dispose() : g1_5.Dispose() : g1_6.Dispose() : g1_7.Dispose()
+        g4_1_1.Dispose() : g4_1_2.Dispose() : g4_2_1.Dispose() : g4_2_2.Dispose() : g4_8_1.Dispose() : g4_8_2.Dispose()
+        mat1.Dispose() : mat2.Dispose() : mat3.Dispose() : mat4.Dispose()
+        mat4_1_1.Dispose() : mat4_1_2.Dispose() : mat4_2_1.Dispose() : mat4_2_2.Dispose() : mat4_7.Dispose() : mat4_8_1.Dispose() : mat4_8_2.Dispose()
+
     End Sub
 
 End Class
