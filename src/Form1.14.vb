@@ -146,5 +146,11 @@ Partial Public Class Form1
 		' This arm uses its own flame image with the same sizes and shrink rate as the other one.
 		MyGraphics21.DrawImage(PicSt2_Fbs1_8_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 2.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * ch_Teki1_1_Rt1_3(ti1_1) + 13), ch_Teki1_1_Py(ti1_1) - 15 - 30 - 37 - 97 + 35 - 180 + 18 * ch_Teki1_1_BkfCnt1_1(ti1_1), 74, 180 - 18 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 		MyGraphics21.DrawImage(PicSt2_Fbs1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 2.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 30 - 37 - 97, 100, 250)
+
+		MyGraphics3.Dispose() : MyGraphics4.Dispose() : MyGraphics5.Dispose() : MyGraphics6.Dispose() : MyGraphics7.Dispose() : MyGraphics8.Dispose() : MyGraphics9.Dispose()
+		MyGraphics10.Dispose() : MyGraphics11.Dispose() : MyGraphics16.Dispose() : MyGraphics21.Dispose()
+		g01.Dispose() : g02.Dispose() : g03.Dispose() : g04.Dispose() : g07.Dispose() : g08.Dispose() : g12.Dispose() : g13.Dispose()
+		MyMatrix3.Dispose() : MyMatrix4.Dispose() : MyMatrix5.Dispose() : MyMatrix6.Dispose() : MyMatrix7.Dispose() : MyMatrix8.Dispose() : MyMatrix9.Dispose()
+		MyMatrix10.Dispose() : MyMatrix11.Dispose() : MyMatrix16.Dispose() : MyMatrix21.Dispose()
 	End Sub
 End Class
