@@ -27,6 +27,7 @@ Partial Public Class Form1
 		' it.
 		G.DrawImage(PicSt3_Sfs2_13.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 5.4 * ch_Teki1_1_Rt1_10(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 91 - 12 - 190, 60, 40)
 		G.DrawImage(PicSt3_Sfs2_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 13), ch_Teki1_1_Py(ti1_1) - 15 - 91, 56, 120)
+		G.Dispose()
 		
 		Dim G2 As Graphics
 		Dim matrix2 As New System.Drawing.Drawing2D.Matrix
@@ -39,6 +40,8 @@ Partial Public Class Form1
 		' Graphics, and the unrotated pieces are not affected.
 		G2.Transform = matrix2
 		G2.DrawImage(PicSt3_Fbs2_15.Image, CInt(ch_Teki1_1_Px(ti1_1) - 22 - 37 - 1.4 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 + 43 + 31 - 50 + 5 * ch_Teki1_1_Rt1_3(ti1_1), 74, 84)
+		G2.Dispose()
+		matrix2.Dispose()
 		
 		Dim G3 As Graphics
 		Dim matrix3 As New System.Drawing.Drawing2D.Matrix
@@ -46,6 +49,8 @@ Partial Public Class Form1
 		G3 = Graphics.FromImage(CanvasWork)
 		G3.Transform = matrix3
 		G3.DrawImage(PicSt3_Fbs2_16.Image, CInt(ch_Teki1_1_Px(ti1_1) - 22 + 37 + 1.4 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 + 43 + 31 - 50 + 5 * ch_Teki1_1_Rt1_3(ti1_1), 74, 84)
+		G3.Dispose()
+		matrix3.Dispose()
 		
 		Dim G4 As Graphics
 		Dim matrix4 As New System.Drawing.Drawing2D.Matrix
@@ -55,6 +60,8 @@ Partial Public Class Form1
 		G4 = Graphics.FromImage(CanvasWork)
 		G4.Transform = matrix4
 		G4.DrawImage(PicSt3_Fbs2_14.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 + 43 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1), 50, 50)
+		G4.Dispose()
+		matrix4.Dispose()
 		
 		Dim G5 As Graphics
 		Dim matrix5 As New System.Drawing.Drawing2D.Matrix
@@ -62,16 +69,20 @@ Partial Public Class Form1
 		G5 = Graphics.FromImage(CanvasWork)
 		G5.Transform = matrix5
 		G5.DrawImage(PicSt3_Fbs2_14.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 + 43 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1), 50, 50)
+		G5.Dispose()
+		matrix5.Dispose()
 		
 		Dim G2_30_1 As Graphics
 		G2_30_1 = Graphics.FromImage(CanvasWork)
 		' The left and right pieces mirror each other about the body. Rt1_2 pushes each one 2.7
 		' pixels outward per unit, so a larger Rt1_2 spreads the boss wider.
 		G2_30_1.DrawImage(PicSt3_Fbs2_20.Image, CInt(ch_Teki1_1_Px(ti1_1) - 11 - 26 - 2.7 * ch_Teki1_1_Rt1_2(ti1_1) - 43), ch_Teki1_1_Py(ti1_1) - 15 - 49 + 24, 52, 114)
+		G2_30_1.Dispose()
 		
 		Dim G2_30_2 As Graphics
 		G2_30_2 = Graphics.FromImage(CanvasWork)
 		G2_30_2.DrawImage(PicSt3_Fbs2_21.Image, CInt(ch_Teki1_1_Px(ti1_1) - 11 + 26 + 2.7 * ch_Teki1_1_Rt1_2(ti1_1) + 43), ch_Teki1_1_Py(ti1_1) - 15 - 49 + 24, 52, 114)
+		G2_30_2.Dispose()
 		
 		Dim G2_40_1 As Graphics
 		Dim matrix2_40_1 As New System.Drawing.Drawing2D.Matrix
@@ -81,6 +92,8 @@ Partial Public Class Form1
 		G2_40_1 = Graphics.FromImage(CanvasWork)
 		G2_40_1.Transform = matrix2_40_1
 		G2_40_1.DrawImage(PicSt3_Fbs2_22.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 2.7 * ch_Teki1_1_Rt1_2(ti1_1) - 43 - 21), ch_Teki1_1_Py(ti1_1) - 15 - 49 + 24 + 78, 40, 150)
+		G2_40_1.Dispose()
+		matrix2_40_1.Dispose()
 		
 		Dim G2_40_2 As Graphics
 		Dim matrix2_40_2 As New System.Drawing.Drawing2D.Matrix
@@ -88,32 +101,41 @@ Partial Public Class Form1
 		G2_40_2 = Graphics.FromImage(CanvasWork)
 		G2_40_2.Transform = matrix2_40_2
 		G2_40_2.DrawImage(PicSt3_Fbs2_22.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 2.7 * ch_Teki1_1_Rt1_2(ti1_1) + 43 + 21), ch_Teki1_1_Py(ti1_1) - 15 - 49 + 24 + 78, 40, 150)
+		G2_40_2.Dispose()
+		matrix2_40_2.Dispose()
 		
 		Dim G2_10_1 As Graphics
 		G2_10_1 = Graphics.FromImage(CanvasWork)
 		G2_10_1.DrawImage(PicSt3_Fbs2_18.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 - 80 - 2.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 49, 160, 60)
+		G2_10_1.Dispose()
 		
 		Dim G2_10_2 As Graphics
 		G2_10_2 = Graphics.FromImage(CanvasWork)
 		G2_10_2.DrawImage(PicSt3_Fbs2_19.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 + 80 + 2.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 49, 160, 60)
+		G2_10_2.Dispose()
 		
 		G2_10_2 = Graphics.FromImage(CanvasWork)
 		G2_10_2.DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(ti1_1) - 15, ch_Teki1_1_Py(ti1_1) - 15, 60, 60)
+		G2_10_2.Dispose()
 		
 		G2_10_2 = Graphics.FromImage(CanvasWork)
 		G2_10_2.DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 24, 60, 60)
+		G2_10_2.Dispose()
 		
 		G2_10_2 = Graphics.FromImage(CanvasWork)
 		G2_10_2.DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 24, 60, 60)
+		G2_10_2.Dispose()
 		
 		Dim G2_20_1 As Graphics
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		' Repainting the same two wings here puts them over the three Sfs0_0 pieces drawn just
 		' before.
 		G2_20_1.DrawImage(PicSt3_Fbs2_18.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 - 80 - 2.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 49, 160, 60)
+		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		G2_20_1.DrawImage(PicSt3_Fbs2_19.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 + 80 + 2.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 49, 160, 60)
+		G2_20_1.Dispose()
 		
 		Dim G2_20_6 As Graphics
 		Dim matrix2_20_6 As New System.Drawing.Drawing2D.Matrix
@@ -122,20 +144,26 @@ Partial Public Class Form1
 		G2_20_6 = Graphics.FromImage(CanvasWork)
 		G2_20_6.Transform = matrix2_20_6
 		G2_20_6.DrawImage(PicSt3_Fbs2_17.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5), ch_Teki1_1_Py(ti1_1) - 15 - 43, 40, 50)
+		G2_20_6.Dispose()
+		matrix2_20_6.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		' A 200-high strip centred on the outer edge of the 178-wide side body drawn below. It
 		' reaches 58 pixels above the body's top.
 		G2_20_1.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) - 7.8 * ch_Teki1_1_Rt1_4(ti1_1) - 20), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 - 58), 40, 200)
+		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		G2_20_1.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 7.8 * ch_Teki1_1_Rt1_4(ti1_1) + 178 - 20), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 - 58), 40, 200)
+		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		G2_20_1.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) - 7.8 * ch_Teki1_1_Rt1_4(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6), 178, 102)
+		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		G2_20_1.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 7.8 * ch_Teki1_1_Rt1_4(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6), 178, 102)
+		G2_20_1.Dispose()
 		
 		Dim G2_20_8 As Graphics
 		Dim matrix2_20_8 As New System.Drawing.Drawing2D.Matrix
@@ -145,6 +173,8 @@ Partial Public Class Form1
 		G2_20_8 = Graphics.FromImage(CanvasWork)
 		G2_20_8.Transform = matrix2_20_8
 		G2_20_8.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 24 + 17 - 4 * ch_Teki1_1_Rt1_3(ti1_1), 60, 120)
+		G2_20_8.Dispose()
+		matrix2_20_8.Dispose()
 		
 		Dim G2_20_7 As Graphics
 		Dim matrix2_20_7 As New System.Drawing.Drawing2D.Matrix
@@ -152,33 +182,43 @@ Partial Public Class Form1
 		G2_20_7 = Graphics.FromImage(CanvasWork)
 		G2_20_7.Transform = matrix2_20_7
 		G2_20_7.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 24 + 17 - 4 * ch_Teki1_1_Rt1_3(ti1_1), 60, 120)
+		G2_20_7.Dispose()
+		matrix2_20_7.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		' The flame shrinks as BkfCnt1_1 rises. Its bottom edge stays at Py - 125, and its centre
 		' line stays on the Sfs2_3 drawn next. With BkfCnt1_1 = 4 it is 36 x 120, moved 12 right
 		' and 80 down. Width and height reach zero at 10.
 		G2_20_1.DrawImage(PicSt3_Sfs2_3_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 30 + 3 * ch_Teki1_1_BkfCnt1_1(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 - 84 + 38 - 200 + 20 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 60 - 6 * ch_Teki1_1_BkfCnt1_1(ti1_1), 200 - 20 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+		G2_20_1.Dispose()
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		' Drawn after the flame, so this piece paints over the flame's fixed bottom end, which
 		' lies 38 pixels below this piece's top.
 		G2_20_1.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 30), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 - 84), 60, 120)
+		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		G2_20_1.DrawImage(PicSt3_Sfs2_3_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 30 + 3 * ch_Teki1_1_BkfCnt1_1(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 - 84 + 38 - 200 + 20 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 60 - 6 * ch_Teki1_1_BkfCnt1_1(ti1_1), 200 - 20 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+		G2_20_1.Dispose()
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		G2_20_1.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 30), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 - 84), 60, 120)
+		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		G2_20_1.DrawImage(PicSt3_Sfs2_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 23 - 38 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) - 7.9 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 - 163, 76, 192)
+		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		G2_20_1.DrawImage(PicSt3_Sfs2_9.Image, CInt(ch_Teki1_1_Px(ti1_1) - 23 + 38 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 7.9 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 - 163, 76, 192)
+		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		G2_20_1.DrawImage(PicSt3_Sfs2_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40, 120, 60)
+		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		G2_20_1.DrawImage(PicSt3_Sfs2_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40, 120, 60)
+		G2_20_1.Dispose()
 		
 		Dim G2_20_11 As Graphics
 		Dim matrix2_20_11 As New System.Drawing.Drawing2D.Matrix
@@ -199,6 +239,8 @@ Partial Public Class Form1
 		Else
 			G2_20_11.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) - 7.8 * ch_Teki1_1_Rt1_4(ti1_1) + 59 + 10), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 + 25 + 49, 40, 66)
 		End If
+		G2_20_11.Dispose()
+		matrix2_20_11.Dispose()
 		
 		Dim G2_20_112 As Graphics
 		Dim matrix2_20_112 As New System.Drawing.Drawing2D.Matrix
@@ -212,6 +254,8 @@ Partial Public Class Form1
 		Else
 			G2_20_112.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 7.8 * ch_Teki1_1_Rt1_4(ti1_1) + 59 + 10), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 + 25 + 49, 40, 66)
 		End If
+		G2_20_112.Dispose()
+		matrix2_20_112.Dispose()
 	End Sub
 	
 End Class
