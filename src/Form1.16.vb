@@ -179,6 +179,8 @@ Partial Public Class Form1
 		g_Q.Transform = matrix_Q
 		g_Q.DrawImage(PicSt4_Fbs3_11_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 75 + 90 + ch_Teki1_1_Rt1_2(ti1_1) + 1.7 * ch_Teki1_1_Rt1_3(ti1_1) + 90 - 30 + 3 * ch_Teki1_1_BkfCnt1_1(ti1_1)), ch_Teki1_1_Py(ti1_1) - 10 - 23 - 43 - 50 - 115 + 30 - 160 + 16 * ch_Teki1_1_BkfCnt1_1(ti1_1), 60 - 6 * ch_Teki1_1_BkfCnt1_1(ti1_1), 160 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 		g_Q.DrawImage(PicSt4_Fbs3_11.Image, CInt(ch_Teki1_1_Px(ti1_1) - 75 + 90 + ch_Teki1_1_Rt1_2(ti1_1) + 1.7 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 10 - 23 - 43 - 50 - 115, 180, 228)
+		g_A.Dispose() : g_B.Dispose() : g_C.Dispose() : g_D.Dispose() : g_E.Dispose() : g_F.Dispose() : g_G.Dispose() : g_H.Dispose() : g_H2.Dispose() : g_I.Dispose() : g_J.Dispose() : g_K.Dispose() : g_L.Dispose() : g_M.Dispose() : g_N.Dispose() : g_O.Dispose() : g_P.Dispose() : g_Q.Dispose()
+		matrix_A.Dispose() : matrix_B.Dispose() : matrix_C.Dispose() : matrix_D.Dispose() : matrix_I.Dispose() : matrix_J.Dispose() : matrix_K.Dispose() : matrix_L.Dispose() : matrix_M.Dispose() : matrix_N.Dispose() : matrix_O.Dispose() : matrix_P.Dispose() : matrix_Q.Dispose()
 		
 	End Sub
 	
