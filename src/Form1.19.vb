@@ -77,6 +77,8 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
                             End If
+                            g2.Dispose()
+                            mtx_R2.Dispose()
 
                         End If
 
@@ -233,7 +235,9 @@ Partial Public Class Form1
 
 
                             '横ファイア砲０
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.6) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 40 + 69, 50, 120)
+                            Using g1 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                g1.DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.6) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 40 + 69, 50, 120)
+                            End Using
 
                             'ファイア砲６(ノズル)
                             Dim g2 As System.Drawing.Graphics
@@ -425,17 +429,18 @@ Partial Public Class Form1
                             Call Teki1_1_Kaihei9_10(nn)
 
                             '横サーフェス０
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (20) - (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 + 31, 40, 40)
+                            Dim g1 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                            g1.DrawImage(PicSt2_Sfs0_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (20) - (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 + 31, 40, 40)
 
                             '横サーフェス０
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (20) + (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 + 31, 40, 40)
+                            g1.DrawImage(PicSt2_Sfs0_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (20) + (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 + 31, 40, 40)
 
                             '縦サーフェス０はく離甲板１
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_0.Image, ch_Teki1_1_Px(nn) - 10, ch_Teki1_1_Py(nn) - 10, 50, 50)
+                            g1.DrawImage(PicSt2_Sfs0_0.Image, ch_Teki1_1_Px(nn) - 10, ch_Teki1_1_Py(nn) - 10, 50, 50)
 
 
                             '上サーフェス０はく離甲板
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_0.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 28, 50, 50)
+                            g1.DrawImage(PicSt2_Sfs0_0.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 28, 50, 50)
 
                             ' From here most pieces come in left/right pairs placed symmetrically
                             ' about Px + 15, the centre of the 50-wide base drawn at Px - 10. For
@@ -446,50 +451,51 @@ Partial Public Class Form1
                             ' and their height is 70 - 7 * BkfCnt1_1, so the bottom stays at Py -
                             ' 95, the strip shrinks as the count rises, and it reaches zero height
                             ' at 10.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_0.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 28, 50, 50)
+                            g1.DrawImage(PicSt2_Sfs0_0.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 28, 50, 50)
 
 
                             'ライダー
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_4.Image, CInt(ch_Teki1_1_Px(nn) - 36 - (51) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (3.5) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14, 102, 96)
+                            g1.DrawImage(PicSt2_Sfs0_4.Image, CInt(ch_Teki1_1_Px(nn) - 36 - (51) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (3.5) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14, 102, 96)
 
 
                             '縦サーフェス０先端グラフィック２
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_5.Image, CInt(ch_Teki1_1_Px(nn) - 36 + (51) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (3.5) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14, 102, 96)
+                            g1.DrawImage(PicSt2_Sfs0_5.Image, CInt(ch_Teki1_1_Px(nn) - 36 + (51) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (3.5) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14, 102, 96)
 
 
                             '縦サーフェス０先端グラフィック３
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_6.Image, CInt(ch_Teki1_1_Px(nn) - 85 - (100) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (3.5) * ch_Teki1_1_Rt1_4(nn) - 46), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35, 200, 70)
+                            g1.DrawImage(PicSt2_Sfs0_6.Image, CInt(ch_Teki1_1_Px(nn) - 85 - (100) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (3.5) * ch_Teki1_1_Rt1_4(nn) - 46), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35, 200, 70)
 
                             '縦サーフェス０先端グラフィック３
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_7.Image, CInt(ch_Teki1_1_Px(nn) - 85 + (100) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (3.5) * ch_Teki1_1_Rt1_4(nn) + 46), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35, 200, 70)
+                            g1.DrawImage(PicSt2_Sfs0_7.Image, CInt(ch_Teki1_1_Px(nn) - 85 + (100) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (3.5) * ch_Teki1_1_Rt1_4(nn) + 46), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35, 200, 70)
 
                             '縦サーフェス０先端グラフィック１
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_8.Image, CInt(ch_Teki1_1_Px(nn) - 13 - (28) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (7) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 67, 56, 116)
+                            g1.DrawImage(PicSt2_Sfs0_8.Image, CInt(ch_Teki1_1_Px(nn) - 13 - (28) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (7) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 67, 56, 116)
 
 
                             '縦サーフェス０先端グラフィック３
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_9.Image, CInt(ch_Teki1_1_Px(nn) - 13 + (28) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (7) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 67, 56, 116)
+                            g1.DrawImage(PicSt2_Sfs0_9.Image, CInt(ch_Teki1_1_Px(nn) - 13 + (28) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (7) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 67, 56, 116)
 
 
                             '縦サーフェス０はく離装甲３　バルカン２ 20 -> 0
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_3_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (1.5) * ch_Teki1_1_Rt1_4(nn) + 15), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 57 + 28 - 70 + 7 * ch_Teki1_1_BkfCnt1_1(nn), 20, 70 - 7 * ch_Teki1_1_BkfCnt1_1(nn))
+                            g1.DrawImage(PicSt2_Sfs0_3_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (1.5) * ch_Teki1_1_Rt1_4(nn) + 15), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 57 + 28 - 70 + 7 * ch_Teki1_1_BkfCnt1_1(nn), 20, 70 - 7 * ch_Teki1_1_BkfCnt1_1(nn))
 
 
                             '縦サーフェス０全体図縦傾き
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_3.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (1.5) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 57, 50, 100)
+                            g1.DrawImage(PicSt2_Sfs0_3.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (1.5) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 57, 50, 100)
 
                             '縦サーフェス０はく離装甲３　バルカン２ 20 -> 0
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_3_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (1.5) * ch_Teki1_1_Rt1_4(nn) + 15), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 57 + 28 - 70 + 7 * ch_Teki1_1_BkfCnt1_1(nn), 20, 70 - 7 * ch_Teki1_1_BkfCnt1_1(nn))
+                            g1.DrawImage(PicSt2_Sfs0_3_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (1.5) * ch_Teki1_1_Rt1_4(nn) + 15), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 57 + 28 - 70 + 7 * ch_Teki1_1_BkfCnt1_1(nn), 20, 70 - 7 * ch_Teki1_1_BkfCnt1_1(nn))
 
 
                             '縦サーフェス０全体図縦傾き
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_3.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (1.5) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 57, 50, 100)
+                            g1.DrawImage(PicSt2_Sfs0_3.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (1.5) * ch_Teki1_1_Rt1_4(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28 - 57, 50, 100)
 
                             '縦サーフェス０船体側面
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_2.Image, CInt(ch_Teki1_1_Px(nn) - 25 - (40) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28, 80, 50)
+                            g1.DrawImage(PicSt2_Sfs0_2.Image, CInt(ch_Teki1_1_Px(nn) - 25 - (40) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28, 80, 50)
 
                             '縦サーフェス０船体側面
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_2.Image, CInt(ch_Teki1_1_Px(nn) - 25 + (40) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28, 80, 50)
+                            g1.DrawImage(PicSt2_Sfs0_2.Image, CInt(ch_Teki1_1_Px(nn) - 25 + (40) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn)), ch_Teki1_1_Py(nn) - 10 - 28 - 28, 80, 50)
+                            g1.Dispose()
 
 
                             'ライダー
