@@ -8,8 +8,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' A relative path like "images/..." is resolved against the process's current working
-        ' directory, not the folder holding the executable. Launching from a shortcut or another
-        ' directory with a different working folder makes every line here fail.
+        ' directory, not the folder holding the executable. The working directory is therefore
+        ' set to the executable's folder first, so a shortcut or another launch folder still works.
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         PicKabegami00.Image = Image.FromFile("images/Kabegami00.png")
         PicTitle00.Image = Image.FromFile("images/Title00.png")
         PicGameSelect00.Image = Image.FromFile("images/GameSelect00.png")

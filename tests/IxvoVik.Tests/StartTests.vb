@@ -14,4 +14,14 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Sub AStartFromAnotherFolderStillFindsThePictures()
+        Environment.CurrentDirectory = IO.Path.GetTempPath()
+        Using f As New Form1()
+            f.Show()
+            Assert.NotNull(f.Control(Of PictureBox)("PicTitle00").Image)
+            f.Tick(2)
+        End Using
+    End Sub
+
 End Class
