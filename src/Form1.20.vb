@@ -34,7 +34,9 @@ Partial Public Class Form1
                             '翼１(後ろ)  非表示
 
                             'ステルス翼１(後ろ)　ｄk
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            Using Graphics_Teki1_1_St3_Bkf As Graphics = Graphics.FromImage(CanvasWork)
+                                Graphics_Teki1_1_St3_Bkf.DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             'ステルス翼１(後ろ)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 45, 70, 120)
 
