@@ -32,6 +32,7 @@ Partial Public Class Form1
                                 ' jitter.
                                 g.DrawImage(PicSt4_HouTuno0_1.Image, ch_Teki1_1_Px(Icnt) - 4, ch_Teki1_1_Py(Icnt) - 20 + 59, 38, 102)
                             End If
+                            g.Dispose()
                         End If
 
                         '02.タコ円左右
@@ -73,6 +74,10 @@ Partial Public Class Form1
                                 g2 = System.Drawing.Graphics.FromImage(CanvasWork)
                                 g2.Transform = mtx2
                                 g2.DrawImage(PicSt4_HouTuno0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 4 + 19, ch_Teki1_1_Py(Icnt) - 20 + 59 - Rnd.Next(12)), New System.Drawing.Size(19, 102)), New System.Drawing.Rectangle(New System.Drawing.Point(19, 0), New System.Drawing.Size(19, 102)), System.Drawing.GraphicsUnit.Pixel)
+                                g1.Dispose()
+                                g2.Dispose()
+                                mtx1.Dispose()
+                                mtx2.Dispose()
                                 '-----------------------------
                             Else
                                 '-----------------------------
@@ -92,8 +97,13 @@ Partial Public Class Form1
                                 g2 = System.Drawing.Graphics.FromImage(CanvasWork)
                                 g2.Transform = mtx2
                                 g2.DrawImage(PicSt4_HouTuno0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(Icnt) - 4 + 19, ch_Teki1_1_Py(Icnt) - 20 + 59), New System.Drawing.Size(19, 102)), New System.Drawing.Rectangle(New System.Drawing.Point(19, 0), New System.Drawing.Size(19, 102)), System.Drawing.GraphicsUnit.Pixel)
+                                g1.Dispose()
+                                g2.Dispose()
+                                mtx1.Dispose()
+                                mtx2.Dispose()
                                 '-----------------------------
                             End If
+                            g.Dispose()
                         End If
 
                         '03.タコ円逆回転
@@ -366,6 +376,23 @@ Partial Public Class Form1
                             g.DrawImage(PicSt4_Sfs1_2.Image, ch_Teki1_1_Px(Icnt) - 30 - 45 - 1 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 96, 90, 190)
                             g.DrawImage(PicSt4_Sfs1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 + 45 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 14 + 31 - 3.1 * ch_Teki1_1_BkfCnt1_1(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 96 + 32 - 17 * ch_Teki1_1_BkfCnt1_1(Icnt), CInt(6.2 * ch_Teki1_1_BkfCnt1_1(Icnt)), 17 * ch_Teki1_1_BkfCnt1_1(Icnt))
                             g.DrawImage(PicSt4_Sfs1_2.Image, ch_Teki1_1_Px(Icnt) - 30 + 45 + 1 * ch_Teki1_1_Rt1_2(Icnt), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 - 96, 90, 190)
+                            g.Dispose()
+                            g1.Dispose()
+                            g2.Dispose()
+                            g3.Dispose()
+                            g4.Dispose()
+                            g5.Dispose()
+                            g6.Dispose()
+                            g7.Dispose()
+                            g8.Dispose()
+                            mtx1.Dispose()
+                            mtx2.Dispose()
+                            mtx3.Dispose()
+                            mtx4.Dispose()
+                            mtx5.Dispose()
+                            mtx6.Dispose()
+                            mtx7.Dispose()
+                            mtx8.Dispose()
                         End If
 
                         ' Parts are drawn back to front: cylinders, body, legs, guns, then flames
