@@ -134,6 +134,7 @@ Partial Public Class Form1
 	Private Sub DisplayTeki1_1_Bakuhatuen1_1_0(ByVal CanvasWork As Bitmap)
 		Dim i As Integer
 		Dim j As Integer
+		Using g As Graphics = Graphics.FromImage(CanvasWork)
 		
 		For i = 0 To 64
 			For j = 0 To 64
@@ -146,19 +147,19 @@ Partial Public Class Form1
 						' centres the sprite on the fragment point.
 						If ch_Teki1_1_BonBon_Cnt(i) >= 1 And ch_Teki1_1_BonBon_Cnt(i) <= 11 Then
 							If j >= 0 And j <= 15 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+								g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 							End If
 							If j >= 16 And j <= 31 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+								g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 							End If
 							If j >= 32 And j <= 47 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+								g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 							End If
 							If j >= 48 And j <= 55 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+								g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 							End If
 							If j >= 56 And j <= 64 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+								g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 							End If
 						End If
 						' Phase two, counts 12 to 22: with k = count - 12, each sprite shrinks
@@ -167,25 +168,26 @@ Partial Public Class Form1
 						' reaches size 0.
 						If ch_Teki1_1_BonBon_Cnt(i) >= 12 And ch_Teki1_1_BonBon_Cnt(i) <= 22 Then
 							If j >= 0 And j <= 15 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(20 - 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 20 - 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+								g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(20 - 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 20 - 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 							End If
 							If j >= 16 And j <= 31 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(40 - 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 40 - 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+								g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(40 - 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 40 - 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 							End If
 							If j >= 32 And j <= 47 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(60 - 6 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 60 - 6 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+								g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(60 - 6 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 60 - 6 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 							End If
 							If j >= 48 And j <= 55 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+								g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 							End If
 							If j >= 56 And j <= 64 Then
-								Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+								g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 							End If
 						End If
 					End If
 				End If
 			Next 
 		Next 
+		End Using
 	End Sub
 	
 	'敵1.1 CV1
