@@ -94,6 +94,8 @@ Partial Public Class Form1
                         If ((Num1 >= 12) And (Num1 <= 15)) Or ((Num1 >= 22) And (Num1 <= 27)) Then
                             g.DrawImage(Me.PicSt1_Sfs0_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) - 5, ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) - 16), New Size(10, 32)), New Rectangle(New Point(0, 0), New Size(10, 32)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
 
                     End If
                 Next
@@ -119,6 +121,8 @@ Partial Public Class Form1
                         If (Num1 >= 39) And (Num1 <= 54) Then
                             g.DrawImage(Me.PicSt1_Jfs0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) - 14, ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) - 21), New Size(28, 42)), New Rectangle(New Point(0, 0), New Size(28, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
 
                     End If
                 Next
@@ -135,6 +139,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(Me.PicSt2_Sfs1_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) - 6, ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) - 18), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -148,6 +154,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(Me.PicSt3_Sfs0_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) - 5, ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) - 21), New Size(10, 42)), New Rectangle(New Point(0, 0), New Size(10, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -176,6 +184,8 @@ Partial Public Class Form1
                         If Num1 = 27 Then
                             g.DrawImage(Me.PicSt4_Sfs3_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) - 5, ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) - 16), New Size(10, 32)), New Rectangle(New Point(0, 0), New Size(10, 32)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -196,6 +206,8 @@ Partial Public Class Form1
                         If (Num1 >= 10) And (Num1 <= 13) Then
                             g.DrawImage(Me.PicSt5_Sfs0_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) - 4, ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) - 18), New Size(8, 36)), New Rectangle(New Point(0, 0), New Size(8, 36)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -213,6 +225,8 @@ Partial Public Class Form1
                         If Num1 = 34 Then
                             g.DrawImage(Me.PicSt5_Sfs3_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) - 6, ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) - 17), New Size(12, 34)), New Rectangle(New Point(0, 0), New Size(12, 34)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
