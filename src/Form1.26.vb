@@ -241,6 +241,8 @@ Partial Public Class Form1
                         If (i >= 12 And i <= 15) Or (i >= 22 And i <= 27) Then
                             g.DrawImage(PicSt1_Sfs0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 6), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 19)), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -258,6 +260,8 @@ Partial Public Class Form1
                         If i = 38 Then
                             g.DrawImage(PicSt1_Sfs4_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 12), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 19)), New Size(24, 38)), New Rectangle(New Point(0, 0), New Size(24, 38)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -273,6 +277,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicSt2_Hou0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 13), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 20)), New Size(26, 40)), New Rectangle(New Point(0, 0), New Size(26, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -285,6 +291,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicSt2_Sfs0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 20)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -308,6 +316,8 @@ Partial Public Class Form1
                         If (i >= 41 And i <= 43) Then
                             g.DrawImage(PicSt3_Sfs2_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -334,6 +344,8 @@ Partial Public Class Form1
                         If i = 27 Then
                             g.DrawImage(PicSt4_Sfs3_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 20)), New Size(18, 40)), New Rectangle(New Point(0, 0), New Size(18, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -354,6 +366,8 @@ Partial Public Class Form1
                         If (i >= 14 And i <= 17) Then
                             g.DrawImage(PicSt5_Sfs1_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -371,6 +385,8 @@ Partial Public Class Form1
                         If i = 34 Then
                             g.DrawImage(PicSt5_Sfs3_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(i, j) - 20)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
