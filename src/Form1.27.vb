@@ -253,7 +253,7 @@ Partial Public Class Form1
                     ' to Px + 50 and Py + 30 to Py + 70 of the player ship. A hit sets
                     ' ch_Jiki1_1_BonBon to 1 and leaves the shot active.
                     If ch_Teki1_1_C_V2_Val1_0_0_x(i0, i1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_C_V2_Val1_0_0_x(i0, i1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_V2_Val1_0_0_x(i0, i1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_C_V2_Val1_0_0_y(i0, i1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_C_V2_Val1_0_0_y(i0, i1) <= ch_Jiki1_1_Py + 70 Then ch_Jiki1_1_BonBon = 1
                             End If
@@ -299,6 +299,8 @@ Partial Public Class Form1
                         If ie0 = 25 Then objGraphics.DrawImage(PicSt4_Sfs1_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) - 10, ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) - 21), New Size(20, 42)), New Rectangle(New Point(0, 0), New Size(20, 42)), GraphicsUnit.Pixel)
                         If ie0 = 26 Then objGraphics.DrawImage(PicSt4_Sfs2_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) - 9, ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) - 21), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
                         If ie0 = 27 Then objGraphics.DrawImage(PicSt4_Sfs3_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) - 8, ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) - 19), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
+                        objGraphics.Dispose()
+                        objMatrix.Dispose()
 
                     End If
                 Next ie1
@@ -321,6 +323,8 @@ Partial Public Class Form1
                         objGraphics.Transform = objMatrix
 
                         If ie0 >= 10 And ie0 <= 13 Then objGraphics.DrawImage(PicSt5_Sfs0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) - 6, ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) - 18), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
+                        objGraphics.Dispose()
+                        objMatrix.Dispose()
 
                     End If
                 Next ie1
@@ -339,6 +343,8 @@ Partial Public Class Form1
                         objGraphics.Transform = objMatrix
 
                         If ie0 = 34 Then objGraphics.DrawImage(PicSt5_Sfs3_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) - 8, ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) - 20), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                        objGraphics.Dispose()
+                        objMatrix.Dispose()
 
                     End If
                 Next ie1
