@@ -224,6 +224,8 @@ Partial Public Class Form1
                         ' The destination rectangle is centred on (x, y) by taking half the 20 ×
                         ' 40 size off each coordinate. The same point is the rotation pivot.
                         g.DrawImage(PicSt4_Sfs3_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) - 10, ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) - 20), New Size(20, 40)), New Rectangle(0, 0, 20, 40), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
