@@ -116,6 +116,8 @@ Partial Public Class Form1
                         ' The 24 × 42 rectangle is centred on the shot with offsets 12 and 21, so
                         ' rotating about (x, y) spins the sprite in place.
                         g.DrawImage(PicSt1_Sfs0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) - 24 / 2), CInt(ch_Teki1_1_C_Ut_V2_Val0_0_0_y(i, j) - 42 / 2)), New Size(24, 42)), New Rectangle(0, 0, 24, 42), GraphicsUnit.Pixel) '座標を基準に回転
+                        g.Dispose()
+                        Work_Max.Dispose()
                     End If
                 Next j
             Next i
@@ -127,6 +129,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = Work_Max
                         g.DrawImage(PicSt1_Sfs0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) - 24 / 2), CInt(ch_Teki1_1_C_Ut_V2_Val0_0_0_y(i, j) - 42 / 2)), New Size(24, 42)), New Rectangle(0, 0, 24, 42), GraphicsUnit.Pixel) '座標を基準に回転
+                        g.Dispose()
+                        Work_Max.Dispose()
                     End If
                 Next j
             Next i
@@ -141,6 +145,8 @@ Partial Public Class Form1
                         g.Transform = Work_Max
                         ' The stage 3 sprite is 42 × 50, centred with offsets 21 and 25.
                         g.DrawImage(PicSt3_Sfs1_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) - 42 / 2), CInt(ch_Teki1_1_C_Ut_V2_Val0_0_0_y(i, j) - 50 / 2)), New Size(42, 50)), New Rectangle(0, 0, 42, 50), GraphicsUnit.Pixel) '座標を基準に回転
+                        g.Dispose()
+                        Work_Max.Dispose()
                     End If
                 Next j
             Next i
@@ -347,6 +353,8 @@ Partial Public Class Form1
                         g.Transform = Work_Max
                         ' The 12 × 42 sprite is centred with offsets 6 and 21.
                         g.DrawImage(PicSt3_Sfs2_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V3_Val0_0_0_x(i, j) - 12 / 2), CInt(ch_Teki1_1_C_V3_Val0_0_0_y(i, j) - 42 / 2)), New Size(12, 42)), New Rectangle(0, 0, 12, 42), GraphicsUnit.Pixel) '座標を基準に回転
+                        g.Dispose()
+                        Work_Max.Dispose()
                     End If
                 Next j
             Next i
@@ -361,6 +369,8 @@ Partial Public Class Form1
                         g.Transform = Work_Max
                         ' The 40 × 48 sprite is centred with offsets 20 and 24.
                         g.DrawImage(PicSt4_HouTuno1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V3_Val0_0_0_x(i, j) - 40 / 2), CInt(ch_Teki1_1_C_V3_Val0_0_0_y(i, j) - 48 / 2)), New Size(40, 48)), New Rectangle(0, 0, 40, 48), GraphicsUnit.Pixel) '座標を基準に回転
+                        g.Dispose()
+                        Work_Max.Dispose()
                     End If
                 Next j
             Next i
