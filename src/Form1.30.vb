@@ -420,6 +420,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) - 6, ch_Teki1_1_C_L_V3_Val0_0_0_y(i0, i1) - 22), New Size(12, 44)), _
                                         New Rectangle(New Point(0, 0), New Size(12, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        af.Dispose()
                         '
 
                     End If
@@ -458,6 +460,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) - 7, ch_Teki1_1_C_L_V3_Val0_0_0_y(i0, i1) - 21), New Size(14, 42)), _
                                         New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        af.Dispose()
                         '
                     End If
                 Next
