@@ -368,6 +368,8 @@ Partial Public Class Form1
                                                             New Size(12, 44)),
                                               GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -412,6 +414,8 @@ Partial Public Class Form1
                                                GraphicsUnit.Pixel)
 
                         End If
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
