@@ -103,6 +103,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = mx
                         g.DrawImage(PicSt4_Sfs1_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) - 16, ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) - 25), New Size(32, 50)), New Rectangle(New Point(0, 0), New Size(32, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 Next
             Next
@@ -264,6 +266,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = mx
                         g.DrawImage(PicSt4_Sfs1_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) - 16, ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) - 25), New Size(32, 50)), New Rectangle(New Point(0, 0), New Size(32, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 Next
             Next
