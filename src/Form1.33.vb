@@ -225,6 +225,8 @@ Partial Public Class Form1
                             ' The destination is offset by half the 28 x 42 sprite so the image is
                             ' centred on (x, y).
                             g.DrawImage(PicSt2_Hou1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V5_Val0_0_0_x(ie0, ie1) - 14), CInt(ch_Teki1_1_C_V5_Val0_0_0_y(ie0, ie1) - 21)), New Size(28, 42)), New Rectangle(New Point(0, 0), New Size(28, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
                         End If
                     Next
                 Next
@@ -236,6 +238,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = m
                             g.DrawImage(PicSt2_Hou2_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V5_Val0_0_0_x(ie0, ie1) - 18), CInt(ch_Teki1_1_C_V5_Val0_0_0_y(ie0, ie1) - 21)), New Size(36, 42)), New Rectangle(New Point(0, 0), New Size(36, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
                         End If
                     Next
                 Next
@@ -250,6 +254,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = m
                             g.DrawImage(PicSt5_Sfs1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V5_Val0_0_0_x(ie0, ie1) - 6), CInt(ch_Teki1_1_C_V5_Val0_0_0_y(ie0, ie1) - 17)), New Size(12, 34)), New Rectangle(New Point(0, 0), New Size(12, 34)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
                         End If
 
                     Next
@@ -262,6 +268,8 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.Transform = m
                             g.DrawImage(PicSt5_Sfs2_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V5_Val0_0_0_x(ie0, ie1) - 8), CInt(ch_Teki1_1_C_V5_Val0_0_0_y(ie0, ie1) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
                         End If
 
                     Next
