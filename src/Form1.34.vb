@@ -140,6 +140,8 @@ Partial Public Class Form1
                         ' The 22 × 50 sprite is offset by half its size so it is centred on the
                         ' bullet's x and y.
                         g.DrawImage(PicSt2_Sfs1_2_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) - 11), CInt(ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) - 25)), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -153,6 +155,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
                         g.DrawImage(PicSt3_Sfs2_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) - 10), CInt(ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) - 24)), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -165,6 +169,8 @@ Partial Public Class Form1
                     g = Graphics.FromImage(CanvasWork)
                     g.Transform = mat
                     g.DrawImage(PicSt3_Sfs2_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V5_Val0_0_0_x(56, m) - 10), CInt(ch_Teki1_1_C_L_V5_Val0_0_0_y(56, m) - 24)), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                    g.Dispose()
+                    mat.Dispose()
                 End If
             Next
         End If
@@ -184,6 +190,8 @@ Partial Public Class Form1
                         If i = 27 Then
                             g.DrawImage(PicSt4_Sfs3_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) - 10), CInt(ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) - 20)), New Size(20, 40)), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
