@@ -22,6 +22,8 @@ Partial Public Class Form1
                         ' width and height (11, 25 for 22 × 50). It matches the source size, so
                         ' the sprite is not scaled.
                         g.DrawImage(PicSt2_Sfs1_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) - 11, ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) - 25), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -36,6 +38,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicSt3_Sfs2_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) - 10, ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) - 24), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -48,6 +52,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicSt3_Sfs2_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) - 10, ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) - 24), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -64,6 +70,8 @@ Partial Public Class Form1
                         ' Each slot on stage 4 uses its own sprite and size.
                         If i = 26 Then g.DrawImage(PicSt4_Sfs2_6_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) - 9, ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) - 21), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
                         If i = 27 Then g.DrawImage(PicSt4_Sfs3_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) - 10, ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) - 20), New Size(20, 40)), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -352,6 +360,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicSt1_Sfs2_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) - 6, ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) - 19), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -365,6 +375,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         ' Slot 56 on stage 1 uses a larger 40 × 50 sprite than slots 28–32.
                         g.DrawImage(PicSt1_Fbs0_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) - 20, ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) - 25), New Size(40, 50)), New Rectangle(New Point(0, 0), New Size(40, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -381,6 +393,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicSt3_Sfs0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) - 7, ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) - 21), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -398,6 +412,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         If j = 26 Then g.DrawImage(PicSt4_Sfs2_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) - 8, ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) - 22), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
                         If j = 27 Then g.DrawImage(PicSt4_Sfs3_7_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) - 10, ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) - 20), New Size(20, 40)), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
