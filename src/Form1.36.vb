@@ -252,6 +252,9 @@ Partial Public Class Form1
                                                    New Size(66, 70)), _
                                      GraphicsUnit.Pixel)
 
+                        gp.Dispose()
+                        Matrix.Dispose()
+
 
 
 
