@@ -30,6 +30,8 @@ Partial Public Class Form1
                         ' and destination rectangles have the same size, so the image is drawn
                         ' unscaled from its top-left corner.
                         g.DrawImage(PicSt2_Fbs1_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) - 18, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) - 39), New Size(36, 78)), New Rectangle(New Point(0, 0), New Size(36, 78)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -44,6 +46,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicSt3_Sfs0_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) - 14, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) - 25), New Size(28, 50)), New Rectangle(New Point(0, 0), New Size(28, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -55,6 +59,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicSt3_Fbs2_22_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) - 9, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) - 24), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -69,6 +75,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicSt4_Fbs3_9_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) - 19, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) - 34), New Size(38, 68)), New Rectangle(New Point(0, 0), New Size(38, 68)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -83,6 +91,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicSt5_Sfs0_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) - 18, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) - 23), New Size(36, 46)), New Rectangle(New Point(0, 0), New Size(36, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -102,6 +112,8 @@ Partial Public Class Form1
                         If i = 34 Then
                             g.DrawImage(PicSt5_Sfs3_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) - 14, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) - 25), New Size(28, 50)), New Rectangle(New Point(0, 0), New Size(28, 50)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
