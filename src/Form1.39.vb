@@ -143,6 +143,8 @@ Partial Public Class Form1
                     ' sprite size: 36 by 78 gives -18 and -39. The source is the whole image, so
                     ' the sprite is drawn at 1:1 scale.
                     dgPic.DrawImage(PicSt2_Fbs1_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 18), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 39)), New Size(36, 78)), New Rectangle(New Point(0, 0), New Size(36, 78)), GraphicsUnit.Pixel)
+                    dgPic.Dispose()
+                    diRot.Dispose()
                 End If
             Next
         End If
@@ -156,6 +158,8 @@ Partial Public Class Form1
                         dgPic = Graphics.FromImage(CanvasWork)
                         dgPic.Transform = diRot
                         dgPic.DrawImage(PicSt3_Sfs0_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 14), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 25)), New Size(28, 50)), New Rectangle(New Point(0, 0), New Size(28, 50)), GraphicsUnit.Pixel)
+                        dgPic.Dispose()
+                        diRot.Dispose()
                     End If
                 Next
             Next
@@ -168,6 +172,8 @@ Partial Public Class Form1
                     dgPic = Graphics.FromImage(CanvasWork)
                     dgPic.Transform = diRot
                     dgPic.DrawImage(PicSt3_Fbs2_22_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 24)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                    dgPic.Dispose()
+                    diRot.Dispose()
                 End If
             Next
         End If
@@ -181,6 +187,8 @@ Partial Public Class Form1
                     dgPic = Graphics.FromImage(CanvasWork)
                     dgPic.Transform = diRot
                     dgPic.DrawImage(PicSt4_Fbs3_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 19), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 34)), New Size(38, 68)), New Rectangle(New Point(0, 0), New Size(38, 68)), GraphicsUnit.Pixel)
+                    dgPic.Dispose()
+                    diRot.Dispose()
                 End If
             Next
         End If
@@ -194,6 +202,8 @@ Partial Public Class Form1
                         dgPic = Graphics.FromImage(CanvasWork)
                         dgPic.Transform = diRot
                         dgPic.DrawImage(PicSt5_Sfs0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 18), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 23)), New Size(36, 46)), New Rectangle(New Point(0, 0), New Size(36, 46)), GraphicsUnit.Pixel)
+                        dgPic.Dispose()
+                        diRot.Dispose()
                     End If
                 Next
             Next
@@ -213,6 +223,8 @@ Partial Public Class Form1
                         If i = 34 Then
                             dgPic.DrawImage(PicSt5_Sfs3_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 14), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 25)), New Size(28, 50)), New Rectangle(New Point(0, 0), New Size(28, 50)), GraphicsUnit.Pixel)
                         End If
+                        dgPic.Dispose()
+                        diRot.Dispose()
                     End If
                 Next
             Next
