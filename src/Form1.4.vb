@@ -303,6 +303,7 @@ Partial Public Class Form1
 
 
                     '青　雲と汽車④（左前輪1）
+                    g.Dispose()
                     g = Graphics.FromImage(CanvasWork)
                     ' The left front wheel sits 160 left of centre and moves right as Rt1_2 grows.
                     ' Its partner below mirrors it, so the pair close in and spread out together.
@@ -313,6 +314,7 @@ Partial Public Class Form1
 
 
                     '青　雲と汽車③（左前輪2）
+                    g.Dispose()
                     g = Graphics.FromImage(CanvasWork)
                     g.DrawImage(Me.PicBack2_0_0_Obj01_2.Image,
                                 New Rectangle(New Point(ch_Back1_0_0_Obj00_Px(n) - 25 + 160 - ch_Back1_0_0_Obj00_Rt1_2,
@@ -321,6 +323,7 @@ Partial Public Class Form1
 
 
                     '青　雲と汽車②（後輪1）
+                    g.Dispose()
                     g = Graphics.FromImage(CanvasWork)
                     ' The rear pair sit 260 from centre and use the same image on both sides. They
                     ' shift by Rt1_2 in the same mirrored way as the front pair.
@@ -331,11 +334,13 @@ Partial Public Class Form1
 
 
                     '青　雲と汽車①（後輪2）
+                    g.Dispose()
                     g = Graphics.FromImage(CanvasWork)
                     g.DrawImage(Me.PicBack2_0_0_Obj00.Image,
                                 New Rectangle(New Point(ch_Back1_0_0_Obj00_Px(n) - 45 + 260 - ch_Back1_0_0_Obj00_Rt1_2,
                                                         ch_Back1_0_0_Obj00_Py(n) - 325), New Size(120, 680)),
                                  New Rectangle(0, 0, 120, 680), GraphicsUnit.Pixel)
+                    g.Dispose()
 
                 End If
 
@@ -700,6 +705,7 @@ Partial Public Class Form1
                             New Rectangle(New Point(WG + 320 - 1.6 * (m_GameTime - Suu501), 360 - 1.8 * (m_GameTime - Suu501)),
                                       New Size(3.2 * (m_GameTime - Suu501), 3.6 * (m_GameTime - Suu501))),
                              New Rectangle(0, 0, 640, 720), GraphicsUnit.Pixel)
+                g.Dispose()
 
             End If
 
@@ -716,6 +722,7 @@ Partial Public Class Form1
                             New Rectangle(New Point(640 - 1.6 * 1.6 * (m_GameTime - Suu501), 360 - 1.8 * 1.6 * (m_GameTime - Suu501)),
                                       New Size(3.2 * 1.6 * (m_GameTime - Suu501), 3.6 * 1.6 * (m_GameTime - Suu501))),
                              New Rectangle(0, 0, 640, 720), GraphicsUnit.Pixel)
+                g.Dispose()
 
             End If
 
