@@ -102,6 +102,8 @@ Partial Public Class Form1
 						' corner at (x - 9, y - 20). It copies the image's top-left 18 by 40 px at
 						' the same size.
 						fg5.DrawImage(Me.PicSt4_Sfs0_3_Val01.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) - 20)), New System.Drawing.Size(18, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(18, 40)), System.Drawing.GraphicsUnit.Pixel)
+						fg5.Dispose()
+						aMatrix5.Dispose()
 					End If
 				Next j
 			Next i
@@ -115,6 +117,8 @@ Partial Public Class Form1
 						Dim fg5 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 						fg5.Transform = aMatrix5
 						fg5.DrawImage(Me.PicSt4_Sfs3_8_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) - 21)), New System.Drawing.Size(14, 42)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(14, 42)), System.Drawing.GraphicsUnit.Pixel)
+						fg5.Dispose()
+						aMatrix5.Dispose()
 					End If
 				Next j
 			Next i
@@ -130,6 +134,8 @@ Partial Public Class Form1
 						Dim fg5 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 						fg5.Transform = aMatrix5
 						fg5.DrawImage(Me.PicSt5_Sfs1_6_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) - 22)), New System.Drawing.Size(16, 44)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(16, 44)), System.Drawing.GraphicsUnit.Pixel)
+						fg5.Dispose()
+						aMatrix5.Dispose()
 					End If
 				Next j
 			Next i
@@ -141,6 +147,8 @@ Partial Public Class Form1
 						Dim fg5 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 						fg5.Transform = aMatrix5
 						fg5.DrawImage(Me.PicSt5_Fbs4_14_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) - 19), CInt(ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) - 26)), New System.Drawing.Size(38, 52)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(38, 52)), System.Drawing.GraphicsUnit.Pixel)
+						fg5.Dispose()
+						aMatrix5.Dispose()
 					End If
 				Next j
 			Next i
