@@ -31,6 +31,8 @@ Partial Public Class Form1
                         GC.DrawImage(PicSt4_Sfs0_3_Val01.Image,
                          New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) - 20)), New Size(18, 40)),
                          New Rectangle(New Point(0, 0), New Size(18, 40)), GraphicsUnit.Pixel)
+                        GC.Dispose()
+                        dm.Dispose()
                     End If
                 Next
             Next
@@ -47,6 +49,8 @@ Partial Public Class Form1
                         GC.DrawImage(PicSt4_Sfs3_8_Val00.Image,
                          New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) - 21)), New Size(14, 42)),
                          New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        GC.Dispose()
+                        dm.Dispose()
                     End If
                 Next
             Next
@@ -65,6 +69,8 @@ Partial Public Class Form1
                         GC.DrawImage(PicSt5_Sfs1_6_Val00.Image,
                          New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) - 22)), New Size(16, 44)),
                          New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                        GC.Dispose()
+                        dm.Dispose()
                     End If
                 Next
             Next
@@ -81,6 +87,8 @@ Partial Public Class Form1
                         GC.DrawImage(PicSt5_Fbs4_14_Val00.Image,
                          New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) - 19), CInt(ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) - 26)), New Size(38, 52)),
                          New Rectangle(New Point(0, 0), New Size(38, 52)), GraphicsUnit.Pixel)
+                        GC.Dispose()
+                        dm.Dispose()
                     End If
                 Next
             Next
@@ -284,6 +292,8 @@ Partial Public Class Form1
                         GC.DrawImage(PicSt1_Sfs2_7_Val00.Image,
                          New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(i, j) - 21)), New Size(14, 42)),
                          New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        GC.Dispose()
+                        dm.Dispose()
                     End If
                 Next
             Next
@@ -300,6 +310,8 @@ Partial Public Class Form1
                         GC.DrawImage(PicSt1_Fbs0_8_Val00.Image,
                          New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(i, j) - 16), CInt(ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(i, j) - 23)), New Size(32, 46)),
                          New Rectangle(New Point(0, 0), New Size(32, 46)), GraphicsUnit.Pixel)
+                        GC.Dispose()
+                        dm.Dispose()
                     End If
                 Next
             Next
@@ -319,6 +331,8 @@ Partial Public Class Form1
                         GC.DrawImage(PicSt5_Fbs4_7_Val00.Image,
                          New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(i, j) - 20), CInt(ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(i, j) - 31)), New Size(40, 62)),
                          New Rectangle(New Point(0, 0), New Size(40, 62)), GraphicsUnit.Pixel)
+                        GC.Dispose()
+                        dm.Dispose()
                     End If
                 Next
             Next
