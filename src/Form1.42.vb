@@ -29,6 +29,8 @@ Partial Public Class Form1
                         ' sprite is centred on x, y. The source is the same size, so there is no
                         ' scaling.
                         g.DrawImage(Me.PicSt5_Fbs4_5_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(i, M) - 9, ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(i, M) - 20), New System.Drawing.Size(18, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(18, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Im.Dispose()
                     End If
                 Next M
             Next i
@@ -169,6 +171,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = Im
                         g.DrawImage(Me.PicSt5_Fbs4_4_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) - 6, ch_Teki1_1_Setuno_L_V1_Val2_0_0_y(i, M) - 20), New System.Drawing.Size(12, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(12, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Im.Dispose()
                     End If
                 Next M
             Next i
@@ -312,6 +316,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = Im
                         g.DrawImage(Me.PicSt1_Sfs2_7_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) - 7, ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) - 21), New System.Drawing.Size(14, 42)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(14, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Im.Dispose()
                     End If
                 Next M
             Next i
@@ -323,6 +329,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = Im
                         g.DrawImage(Me.PicSt1_Fbs0_8_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) - 16, ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) - 23), New System.Drawing.Size(32, 46)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(32, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Im.Dispose()
                     End If
                 Next M
             Next i
@@ -336,6 +344,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = Im
                         g.DrawImage(Me.PicSt5_Fbs4_7_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) - 20, ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) - 31), New System.Drawing.Size(40, 62)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 62)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Im.Dispose()
                     End If
                 Next M
             Next i
