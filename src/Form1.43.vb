@@ -111,6 +111,8 @@ Partial Public Class Form1
                         ' The 18 by 40 sprite is centred on the bullet: its top-left corner is 9
                         ' left of and 20 above the bullet's point.
                         gfx.DrawImage(PicSt5_Fbs4_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(j, i) - 18 / 2, ch_Teki1_1_Setuno_R_V1_Val1_0_0_y(j, i) - 40 / 2), New Size(18, 40)), New Rectangle(New Point(0, 0), New Size(18, 40)), GraphicsUnit.Pixel)
+                        gfx.Dispose()
+                        ma.Dispose()
                     End If
                 Next
             Next
@@ -221,6 +223,8 @@ Partial Public Class Form1
                         gfx.Transform = ma
                         ' The sprite is 12 by 40, centred on the bullet.
                         gfx.DrawImage(PicSt5_Fbs4_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) - 12 / 2, ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) - 40 / 2), New Size(12, 40)), New Rectangle(New Point(0, 0), New Size(12, 40)), GraphicsUnit.Pixel)
+                        gfx.Dispose()
+                        ma.Dispose()
                     End If
                 Next
             Next
@@ -345,6 +349,8 @@ Partial Public Class Form1
                         ' The 20 by 52 sprite's top edge is 27 above the bullet's point, so the
                         ' point sits 25 above its bottom edge.
                         gfx.DrawImage(PicSt4_Fbs3_10_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) - 20 / 2, ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) - 27), New Size(20, 52)), New Rectangle(New Point(0, 0), New Size(20, 52)), GraphicsUnit.Pixel)
+                        gfx.Dispose()
+                        ma.Dispose()
                     End If
                 Next
             Next
