@@ -145,6 +145,8 @@ Partial Public Class Form1
                         ' The 20 x 52 source is drawn with its top-left at (x - 10, y - 27), which
                         ' centres it on the shot to within a pixel vertically.
                         g.DrawImage(PicSt4_Fbs3_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) - 10), CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) - 27)), New Size(20, 52)), New Rectangle(New Point(0, 0), New Size(20, 52)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matTeki1_1_Setuno_R_V3_Val0_0_0.Dispose()
                     End If
                 Next
             Next
@@ -316,6 +318,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = matTeki1_1_Setuno_L_V6_Val0_0_0
                         g.DrawImage(PicSt4_Fbs3_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) - 10), CInt(ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) - 27)), New Size(20, 52)), New Rectangle(New Point(0, 0), New Size(20, 52)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matTeki1_1_Setuno_L_V6_Val0_0_0.Dispose()
                     End If
                 Next
             Next
