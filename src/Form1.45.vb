@@ -80,6 +80,8 @@ Partial Public Class Form1
                         ' The 20 by 52 destination runs from x - 10 to x + 10 and from y - 27 to y
                         ' + 25, so it is centred one pixel above the rotation point.
                         gT.DrawImage(PicSt4_Fbs3_11_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(i, j) - 10, ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(i, j) - 27), New System.Drawing.Size(20, 20 + 32)), New Rectangle(0, 0, 20, 20 + 32), GraphicsUnit.Pixel)
+                        gT.Dispose()
+                        m.Dispose()
 
                     End If
                 Next
@@ -289,6 +291,8 @@ Partial Public Class Form1
                         ' The 38 by 64 image is centred on the bullet point, so the rotation turns
                         ' it about its middle.
                         gT.DrawImage(PicSt2_Fbs1_8_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) - 19, ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) - 32), New System.Drawing.Size(19 * 2, (16 + 16) * 2)), New Rectangle(0, 0, 19 * 2, (16 + 16) * 2), GraphicsUnit.Pixel)
+                        gT.Dispose()
+                        m.Dispose()
 
                     End If
                 Next
@@ -312,6 +316,8 @@ Partial Public Class Form1
 
                         ' Stage 3 uses an 18 by 48 image, also centred on the bullet point.
                         gT.DrawImage(PicSt3_Fbs2_3_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) - 9, ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) - 24), New System.Drawing.Size((4 + 5) * 2, 24 * 2)), New Rectangle(0, 0, (4 + 5) * 2, 24 * 2), GraphicsUnit.Pixel)
+                        gT.Dispose()
+                        m.Dispose()
 
                     End If
                 Next
