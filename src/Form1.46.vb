@@ -35,6 +35,8 @@ Partial Public Class Form1
 						'Graphicsオブジェクトを現在設定されているMatrixオブジェクトの情報を使って描画するには
 						'DrawString(),DrawImage()などのDraw????()メソッドを使用する
 						objPenGraphFromImg.DrawImage(Me.PicSt2_Fbs1_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) - 19), CInt(ch_Teki1_1_Setuno_R_V7_Val0_0_0_y(i, j) - 32)), New Size(38, 64)), New Rectangle(New Point(0, 0), New Size(38, 64)), GraphicsUnit.Pixel)
+						objPenGraphFromImg.Dispose()
+						TransMatrix.Dispose()
 					End If
 					j = j + 1
 				Loop 
@@ -62,6 +64,8 @@ Partial Public Class Form1
 						'Graphicsオブジェクトを現在設定されているMatrixオブジェクトの情報を使って描画するには
 						'DrawString(),DrawImage()などのDraw????()メソッドを使用する
 						objPenGraphFromImg.DrawImage(Me.PicSt3_Fbs2_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_Setuno_R_V7_Val0_0_0_y(i, j) - 24)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+						objPenGraphFromImg.Dispose()
+						TransMatrix.Dispose()
 					End If
 					j = j + 1
 				Loop 
