@@ -82,6 +82,9 @@ Partial Public Class Form1
                                 GraphicsUnit.Pixel)
                         End If
 
+                        g.Dispose()
+                        graphicsMatrix.Dispose()
+
                     End If
 
                 Next
@@ -109,6 +112,9 @@ Partial Public Class Form1
                             New Size(58, 58)),
                             New Rectangle(New Point(0, 0), New Size(58, 58)),
                             GraphicsUnit.Pixel)
+
+                        g.Dispose()
+                        graphicsMatrix.Dispose()
 
                     End If
 
@@ -144,6 +150,9 @@ Partial Public Class Form1
                             New Rectangle(New Point(0, 0), New Size(38, 52)),
                             GraphicsUnit.Pixel)
 
+                        g.Dispose()
+                        graphicsMatrix.Dispose()
+
                     End If
 
                 Next
@@ -176,6 +185,9 @@ Partial Public Class Form1
                             New Size(38, 60)),
                             New Rectangle(New Point(0, 0), New Size(38, 60)),
                             GraphicsUnit.Pixel)
+
+                        g.Dispose()
+                        graphicsMatrix.Dispose()
 
                     End If
 
