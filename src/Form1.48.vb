@@ -161,6 +161,8 @@ Partial Public Class Form1
                         If Kazu0 = 38 Then
                             g.DrawImage(PicSt1_Sfs3_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) - 12), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) - 20)), New Size(24, 40)), New Rectangle(New Point(0, 0), New Size(24, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -176,6 +178,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(PicSt2_Hou0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) - 4), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) - 16)), New Size(8, 32)), New Rectangle(New Point(0, 0), New Size(8, 32)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -188,6 +192,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(PicSt2_Sfs0_13_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) - 26), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) - 31)), New Size(52, 62)), New Rectangle(New Point(0, 0), New Size(52, 62)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -200,6 +206,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(PicSt2_Sfs1_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) - 16), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) - 22)), New Size(32, 44)), New Rectangle(New Point(0, 0), New Size(32, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -216,6 +224,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(PicSt3_Hou0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) - 7), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) - 18)), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -236,6 +246,8 @@ Partial Public Class Form1
                         If Kazu0 >= 41 And Kazu0 <= 43 Then
                             g.DrawImage(PicSt3_Sfs2_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) - 20), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) - 33)), New Size(40, 66)), New Rectangle(New Point(0, 0), New Size(40, 66)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -249,6 +261,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(PicSt3_Sfs2_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) - 20), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) - 33)), New Size(40, 66)), New Rectangle(New Point(0, 0), New Size(40, 66)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -276,6 +290,8 @@ Partial Public Class Form1
                         If Kazu0 = 27 Then
                             g.DrawImage(PicSt4_Sfs3_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) - 24), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) - 21)), New Size(48, 42)), New Rectangle(New Point(0, 0), New Size(48, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -297,6 +313,8 @@ Partial Public Class Form1
                         If Kazu0 >= 14 And Kazu0 <= 17 Then
                             g.DrawImage(PicSt5_Sfs1_12_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) - 12), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) - 18)), New Size(24, 36)), New Rectangle(New Point(0, 0), New Size(24, 36)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -314,6 +332,8 @@ Partial Public Class Form1
                         If Kazu0 = 34 Then
                             g.DrawImage(PicSt5_Sfs3_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) - 22), CInt(ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) - 20)), New Size(44, 40)), New Rectangle(New Point(0, 0), New Size(44, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
