@@ -236,6 +236,8 @@ Partial Public Class Form1
 
                         '（四角形を描く領域, 描く四角形領域, 座標の単位）
                         g.DrawImage(PicSt2_Hou0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) - 4), CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) - 16)), New Size(8, 32)), New Rectangle(New Point(0, 0), New Size(8, 32)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next j
             Next i
@@ -259,6 +261,8 @@ Partial Public Class Form1
 
                         '（四角形を描く領域, 描く四角形領域, 座標の単位）
                         g.DrawImage(PicSt2_Sfs0_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) - 14), CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) - 20)), New Size(28, 40)), New Rectangle(New Point(0, 0), New Size(28, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next j
             Next i
@@ -286,6 +290,8 @@ Partial Public Class Form1
 
                         '（四角形を描く領域, 描く四角形領域, 座標の単位）
                         g.DrawImage(PicSt3_Hou0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) - 7), CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) - 18)), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next j
             Next i
@@ -312,6 +318,8 @@ Partial Public Class Form1
 
                         '（四角形を描く領域, 描く四角形領域, 座標の単位）
                         g.DrawImage(PicSt5_Sfs1_14_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) - 25), CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) - 36)), New Size(50, 52)), New Rectangle(New Point(0, 0), New Size(50, 52)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next j
             Next i
@@ -335,6 +343,8 @@ Partial Public Class Form1
 
                         '（四角形を描く領域, 描く四角形領域, 座標の単位）
                         g.DrawImage(PicSt5_Sfs3_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) - 23), CInt(ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) - 25)), New Size(46, 50)), New Rectangle(New Point(0, 0), New Size(46, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next j
             Next i
