@@ -101,6 +101,7 @@ Partial Public Class Form1
                                                           ), _
                                                        New Size(640, 680)), _
                     New Rectangle(0, 0, 640, 680), GraphicsUnit.Pixel)
+                    gra.Dispose()
                 End If
             Next
         End If
