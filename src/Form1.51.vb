@@ -35,6 +35,8 @@ Partial Public Class Form1
                         If i = 38 Then
                             g.DrawImage(PicSt1_Sfs3_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 12, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 20), New Size(24, 40)), New Rectangle(New Point(0, 0), New Size(24, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next j
             Next i
@@ -53,6 +55,8 @@ Partial Public Class Form1
                         g.Transform = m
 
                         g.DrawImage(PicSt2_Hou0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 4, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 16), New Size(8, 32)), New Rectangle(New Point(0, 0), New Size(8, 32)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
                 Next j
@@ -67,6 +71,8 @@ Partial Public Class Form1
                         g.Transform = m
 
                         g.DrawImage(PicSt2_Sfs0_13_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 26, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 31), New Size(52, 62)), New Rectangle(New Point(0, 0), New Size(52, 62)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
                 Next j
@@ -81,6 +87,8 @@ Partial Public Class Form1
                         g.Transform = m
 
                         g.DrawImage(PicSt2_Sfs1_10_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 16, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 22), New Size(32, 44)), New Rectangle(New Point(0, 0), New Size(32, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
                 Next j
@@ -99,6 +107,8 @@ Partial Public Class Form1
                         g.Transform = m
 
                         g.DrawImage(PicSt3_Hou0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 7, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 18), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
                 Next j
@@ -123,6 +133,8 @@ Partial Public Class Form1
                         If i >= 41 And i <= 43 Then
                             g.DrawImage(PicSt3_Sfs2_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 20, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 33), New Size(40, 66)), New Rectangle(New Point(0, 0), New Size(40, 66)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next j
             Next i
@@ -137,6 +149,8 @@ Partial Public Class Form1
                         g.Transform = m
 
                         g.DrawImage(PicSt3_Sfs2_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 20, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 33), New Size(40, 66)), New Rectangle(New Point(0, 0), New Size(40, 66)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
                 Next j
@@ -167,6 +181,8 @@ Partial Public Class Form1
                         If i = 27 Then
                             g.DrawImage(PicSt4_Sfs3_10_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 24, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 21), New Size(48, 42)), New Rectangle(New Point(0, 0), New Size(48, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
                 Next j
@@ -190,6 +206,8 @@ Partial Public Class Form1
                         If i >= 14 And i <= 17 Then
                             g.DrawImage(PicSt5_Sfs1_12_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 12, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 18), New Size(24, 36)), New Rectangle(New Point(0, 0), New Size(24, 36)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
 
                     End If
                 Next j
@@ -209,6 +227,8 @@ Partial Public Class Form1
                         If i = 34 Then
                             g.DrawImage(PicSt5_Sfs3_10_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) - 22, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) - 20), New Size(44, 40)), New Rectangle(New Point(0, 0), New Size(44, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next j
             Next i
