@@ -130,6 +130,8 @@ Partial Public Class Form1
                         ' The destination matches the source size, so there is no scaling, and it
                         ' is centred on the rounded (x, y), so the sprite turns about its centre.
                         gr.DrawImage(PicSt2_Hou0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) - 4, ch_Teki1_1_Hou_R_V1_Val1_0_0_y(n, i) - 16), New Size(8, 32)), New Rectangle(New Point(0, 0), New Size(8, 32)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        Matrix.Dispose()
 
                     End If
 
@@ -149,6 +151,8 @@ Partial Public Class Form1
                         gr.Transform = Matrix
 
                         gr.DrawImage(PicSt2_Sfs0_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) - 14, ch_Teki1_1_Hou_R_V1_Val1_0_0_y(n, i) - 20), New Size(28, 40)), New Rectangle(New Point(0, 0), New Size(28, 40)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        Matrix.Dispose()
 
                     End If
 
@@ -172,6 +176,8 @@ Partial Public Class Form1
                         gr.Transform = Matrix
 
                         gr.DrawImage(PicSt3_Hou0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) - 7, ch_Teki1_1_Hou_R_V1_Val1_0_0_y(n, i) - 18), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        Matrix.Dispose()
 
                     End If
 
@@ -197,6 +203,8 @@ Partial Public Class Form1
                         ' This sprite spans y - 36 to y + 16, so unlike the others it turns about
                         ' a point 10 pixels below its centre.
                         gr.DrawImage(PicSt5_Sfs1_14_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) - 25, ch_Teki1_1_Hou_R_V1_Val1_0_0_y(n, i) - 36), New Size(50, 52)), New Rectangle(New Point(0, 0), New Size(50, 52)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        Matrix.Dispose()
 
                     End If
 
@@ -216,6 +224,8 @@ Partial Public Class Form1
                         gr.Transform = Matrix
 
                         gr.DrawImage(PicSt5_Sfs3_9_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) - 23, ch_Teki1_1_Hou_R_V1_Val1_0_0_y(n, i) - 25), New Size(46, 50)), New Rectangle(New Point(0, 0), New Size(46, 50)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        Matrix.Dispose()
 
                     End If
 
