@@ -128,7 +128,7 @@ Partial Public Class Form1
                     End If
                     '自機１と敵１_0_0の当たり判定
                     If ch_Teki1_1_V36_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is the meteor's single point against a 10 by 40 area of
                             ' the ship, from Px + 20 to Px + 30 and from Py + 30 to Py + 70.
                             If ch_Teki1_1_V36_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_V36_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 30 Then
