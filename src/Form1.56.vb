@@ -55,6 +55,8 @@ Partial Public Class Form1
                             buf_graphics.DrawImage(Me.PicSt1_Sfs0_2_Val02.Image, pic_rect_aft, pic_rect_bef, System.Drawing.GraphicsUnit.Pixel)
 
                         End If
+                        buf_graphics.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -81,6 +83,8 @@ Partial Public Class Form1
                             buf_graphics.DrawImage(Me.PicSt1_Sfs0_2_Val02.Image, pic_rect_aft, pic_rect_bef, System.Drawing.GraphicsUnit.Pixel)
 
                         End If
+                        buf_graphics.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -105,6 +109,8 @@ Partial Public Class Form1
                         Dim pic_rect_aft As System.Drawing.Rectangle = New System.Drawing.Rectangle(New Point(CInt(Me.ch_Teki1_1_V36_Val0_0_0_x(int_i, int_j) - 5), CInt(Me.ch_Teki1_1_V36_Val0_0_0_y(int_i, int_j) - 17)), New Size(10, 34))
                         Dim pic_rect_bef As System.Drawing.Rectangle = New System.Drawing.Rectangle(New Point(0, 0), New Size(10, 34))
                         buf_graphics.DrawImage(Me.PicSt1_Jfs0_0_Val01.Image, pic_rect_aft, pic_rect_bef, System.Drawing.GraphicsUnit.Pixel)
+                        buf_graphics.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -170,6 +176,8 @@ Partial Public Class Form1
                             buf_graphics.DrawImage(Me.PicSt2_Sfs1_3_Val00.Image, pic_rect_aft, pic_rect_bef, System.Drawing.GraphicsUnit.Pixel)
 
                         End If
+                        buf_graphics.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -219,6 +227,8 @@ Partial Public Class Form1
                             buf_graphics.DrawImage(Me.PicSt3_Sfs2_13_Val01.Image, pic_rect_aft, pic_rect_bef, System.Drawing.GraphicsUnit.Pixel)
 
                         End If
+                        buf_graphics.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -242,6 +252,8 @@ Partial Public Class Form1
                         Dim pic_rect_aft As System.Drawing.Rectangle = New System.Drawing.Rectangle(New Point(CInt(Me.ch_Teki1_1_V36_Val0_0_0_x(int_i, int_j) - 10), CInt(Me.ch_Teki1_1_V36_Val0_0_0_y(int_i, int_j) - 22)), New Size(20, 44))
                         Dim pic_rect_bef As System.Drawing.Rectangle = New System.Drawing.Rectangle(New Point(0, 0), New Size(20, 44))
                         buf_graphics.DrawImage(Me.PicSt3_Sfs2_13_Val01.Image, pic_rect_aft, pic_rect_bef, System.Drawing.GraphicsUnit.Pixel)
+                        buf_graphics.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -307,6 +319,8 @@ Partial Public Class Form1
                             buf_graphics.DrawImage(Me.PicSt4_Sfs3_7_Val00.Image, pic_rect_aft, pic_rect_bef, System.Drawing.GraphicsUnit.Pixel)
 
                         End If
+                        buf_graphics.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -356,6 +370,8 @@ Partial Public Class Form1
                             buf_graphics.DrawImage(Me.PicSt5_Sfs1_6_Val02.Image, pic_rect_aft, pic_rect_bef, System.Drawing.GraphicsUnit.Pixel)
 
                         End If
+                        buf_graphics.Dispose()
+                        m.Dispose()
 
                     End If
 
@@ -392,6 +408,8 @@ Partial Public Class Form1
                             buf_graphics.DrawImage(Me.PicSt5_Sfs3_1_Val01.Image, pic_rect_aft, pic_rect_bef, System.Drawing.GraphicsUnit.Pixel)
 
                         End If
+                        buf_graphics.Dispose()
+                        m.Dispose()
 
                     End If
 
