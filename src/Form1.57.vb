@@ -35,6 +35,8 @@ Partial Public Class Form1
                         ' of each, 7 and 21. The source box is the same size, so the top-left
                         ' 14x42 pixels of the image are copied without scaling.
                         g.DrawImage(PicSt1_Sfs0_2_Val02.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(j, i) - 7, ch_Teki1_1_V36_Val0_0_1_y(j, i) - 21), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next j
@@ -48,6 +50,8 @@ Partial Public Class Form1
                         If j >= 22 And j <= 27 Then
                             g.DrawImage(PicSt1_Sfs0_2_Val02.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(j, i) - 7, ch_Teki1_1_V36_Val0_0_1_y(j, i) - 21), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next j
@@ -60,6 +64,8 @@ Partial Public Class Form1
                         g.Transform = matrix
                         ' The box is centred the same way, here 10x34 with offsets of 5 and 17.
                         g.DrawImage(PicSt1_Jfs0_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(j, i) - 5, ch_Teki1_1_V36_Val0_0_1_y(j, i) - 17), New Size(10, 34)), New Rectangle(New Point(0, 0), New Size(10, 34)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next j
@@ -91,6 +97,8 @@ Partial Public Class Form1
                         If j >= 53 And j <= 55 Then
                             g.DrawImage(PicSt2_Sfs1_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(j, i) - 7, ch_Teki1_1_V36_Val0_0_1_y(j, i) - 21), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next j
@@ -117,6 +125,8 @@ Partial Public Class Form1
                         If j >= 41 And j <= 43 Then
                             g.DrawImage(PicSt3_Sfs2_13_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(j, i) - 10, ch_Teki1_1_V36_Val0_0_1_y(j, i) - 22), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next j
@@ -129,6 +139,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = matrix
                         g.DrawImage(PicSt3_Sfs2_13_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(j, i) - 10, ch_Teki1_1_V36_Val0_0_1_y(j, i) - 22), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next j
@@ -158,6 +170,8 @@ Partial Public Class Form1
                         If j = 27 Then
                             g.DrawImage(PicSt4_Sfs3_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(j, i) - 7, ch_Teki1_1_V36_Val0_0_1_y(j, i) - 19), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next j
@@ -181,6 +195,8 @@ Partial Public Class Form1
                         If j >= 14 And j <= 17 Then
                             g.DrawImage(PicSt5_Sfs1_6_Val02.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(j, i) - 10, ch_Teki1_1_V36_Val0_0_1_y(j, i) - 21), New Size(20, 42)), New Rectangle(New Point(0, 0), New Size(20, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next j
@@ -199,6 +215,8 @@ Partial Public Class Form1
                         If j = 34 Then
                             g.DrawImage(PicSt5_Sfs3_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(j, i) - 8, ch_Teki1_1_V36_Val0_0_1_y(j, i) - 21), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next j
