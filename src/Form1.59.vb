@@ -39,6 +39,8 @@ Partial Public Class Form1
                         gr.DrawImage(PicZak1_Val00.Image,
                         New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 7), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 22)), New Size(14, 44)),
                 New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
@@ -55,6 +57,8 @@ Partial Public Class Form1
                         gr.DrawImage(PicSt1_Jfs0_0_Val00.Image,
                         New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 10), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 19)), New Size(20, 38)),
                 New Rectangle(New Point(0, 0), New Size(20, 38)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
@@ -81,6 +85,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 7), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 21)), New Size(14, 42)),
                             New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
                         End If
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
@@ -106,6 +112,8 @@ Partial Public Class Form1
                                   New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 10), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 24)), New Size(20, 48)),
                                   New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
                         End If
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
@@ -124,6 +132,8 @@ Partial Public Class Form1
                         gr.DrawImage(PicSt3_Hou0_0_Val00.Image,
                         New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 10), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 19)), New Size(20, 38)),
                 New Rectangle(New Point(0, 0), New Size(20, 38)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
@@ -138,6 +148,8 @@ Partial Public Class Form1
                         gr.DrawImage(PicSt3_Hou0_0_Val00.Image,
                         New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 10), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 19)), New Size(20, 38)),
                 New Rectangle(New Point(0, 0), New Size(20, 38)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
@@ -152,6 +164,8 @@ Partial Public Class Form1
                         gr.DrawImage(PicSt3_Hou0_0_Val00.Image,
                         New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 10), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 19)), New Size(20, 38)),
                 New Rectangle(New Point(0, 0), New Size(20, 38)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
@@ -178,6 +192,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 7), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 20)), New Size(14, 40)),
                     New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
                         End If
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
@@ -195,6 +211,8 @@ Partial Public Class Form1
                         gr.DrawImage(PicSt4_HouTuno1_0_Val00.Image,
                         New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 7), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 21)), New Size(14, 42)),
                     New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
@@ -215,6 +233,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 10), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 19)), New Size(20, 38)),
                     New Rectangle(New Point(0, 0), New Size(20, 38)), GraphicsUnit.Pixel)
                         End If
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
@@ -231,6 +251,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 10), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 19)), New Size(20, 38)),
                     New Rectangle(New Point(0, 0), New Size(20, 38)), GraphicsUnit.Pixel)
                         End If
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
@@ -247,6 +269,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(N0, N1) - 8), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(N0, N1) - 19)), New Size(16, 38)),
                     New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
                         End If
+                        gr.Dispose()
+                        Mat2.Dispose()
                     End If
                 Next
             Next
