@@ -43,6 +43,8 @@ Partial Public Class Form1
                         ' so the 12 x 44 image lands centred on (x, y) and turns about its own
                         ' centre. Source and target are the same size, so nothing is scaled.
                         gr.DrawImage(PicSt1_Fbs0_11_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j, i) - 6), CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j, i) - 22)), New Size(12, 44)), New Rectangle(New Point(0, 0), New Size(12, 44)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        D00.Dispose()
                     End If
                 Next
             Next
@@ -66,6 +68,8 @@ Partial Public Class Form1
                         gr = Graphics.FromImage(CanvasWork)
                         gr.Transform = D00
                         gr.DrawImage(PicSt2_Sfs0_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j, i) - 9), CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j, i) - 21)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        D00.Dispose()
                     End If
                 Next
             Next
@@ -89,6 +93,8 @@ Partial Public Class Form1
                         If j = 56 Then
                             gr.DrawImage(PicSt2_Fbs1_11_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j, i) - 8), CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j, i) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
                         End If
+                        gr.Dispose()
+                        D00.Dispose()
                     End If
                 Next
             Next
@@ -112,6 +118,8 @@ Partial Public Class Form1
                         gr = Graphics.FromImage(CanvasWork)
                         gr.Transform = D00
                         gr.DrawImage(PicSt3_Sfs0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j, i) - 8), CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j, i) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        D00.Dispose()
                     End If
                 Next
             Next
@@ -127,6 +135,8 @@ Partial Public Class Form1
                         gr = Graphics.FromImage(CanvasWork)
                         gr.Transform = D00
                         gr.DrawImage(PicSt3_Sfs0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j, i) - 8), CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j, i) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        D00.Dispose()
                     End If
                 Next
             Next
@@ -162,6 +172,8 @@ Partial Public Class Form1
                         If j = 27 Then
                             gr.DrawImage(PicSt4_Sfs3_8_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j, i) - 9), CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j, i) - 18)), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
                         End If
+                        gr.Dispose()
+                        D00.Dispose()
                     End If
                 Next
             Next
@@ -191,6 +203,8 @@ Partial Public Class Form1
                         If j >= 14 And j <= 17 Then
                             gr.DrawImage(PicSt5_Sfs1_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j, i) - 8), CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j, i) - 25)), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), GraphicsUnit.Pixel)
                         End If
+                        gr.Dispose()
+                        D00.Dispose()
                     End If
                 Next
             Next
@@ -211,6 +225,8 @@ Partial Public Class Form1
                         If j = 34 Then
                             gr.DrawImage(PicSt5_Sfs3_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j, i) - 9), CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j, i) - 19)), New Size(18, 38)), New Rectangle(New Point(0, 0), New Size(18, 38)), GraphicsUnit.Pixel)
                         End If
+                        gr.Dispose()
+                        D00.Dispose()
                     End If
                 Next
             Next
@@ -226,6 +242,8 @@ Partial Public Class Form1
                         gr = Graphics.FromImage(CanvasWork)
                         gr.Transform = D00
                         gr.DrawImage(PicSt5_Fbs4_14_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j, i) - 13), CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j, i) - 20)), New Size(26, 40)), New Rectangle(New Point(0, 0), New Size(26, 40)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        D00.Dispose()
                     End If
                 Next
             Next
