@@ -117,6 +117,8 @@ Partial Public Class Form1
                                                   New Size(14, 40)), _
                                         New Rectangle(New Point(0, 0), New Size(14, 40)), _
                                         GraphicsUnit.Pixel)
+                    g.Dispose()
+                    kaku.Dispose()
                 End If
             Next
         Next
