@@ -29,6 +29,7 @@ Partial Public Class Form1
 	            ' the 12 by 44 sprite is centred on x, y (6 and 22). The rotation centre and the
 	            ' image centre are then the same point.
 	            gr.DrawImage(PicSt1_Fbs0_11_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 6), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 22)), New Size(12, 44)), New Rectangle(New Point(0, 0), New Size(12, 44)), GraphicsUnit.Pixel)
+	            gr.Dispose() : m.Dispose()
 	        End If
 				Next
 	    Next 
@@ -43,6 +44,7 @@ Partial Public Class Form1
 						Dim gr As Graphics = Graphics.FromImage(CanvasWork)
 	            gr.Transform = m
 	            gr.DrawImage(PicSt2_Sfs0_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 21)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+	            gr.Dispose() : m.Dispose()
 	        End If
 				Next
 	    Next 
@@ -59,6 +61,7 @@ Partial Public Class Form1
 	            If i >= 53 And i <= 55 Then gr.DrawImage(PicSt2_Sfs1_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
               
 	            If i = 56 Then gr.DrawImage(PicSt2_Fbs1_11_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+	            gr.Dispose() : m.Dispose()
 	        End If
 				Next
 	    Next 
@@ -74,6 +77,7 @@ Partial Public Class Form1
 						Dim gr As Graphics = Graphics.FromImage(CanvasWork)
 	            gr.Transform = m
 	            gr.DrawImage(PicSt3_Sfs0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+	            gr.Dispose() : m.Dispose()
 	        End If
 				Next
 	    Next 
@@ -86,6 +90,7 @@ Partial Public Class Form1
 						Dim gr As Graphics = Graphics.FromImage(CanvasWork)
 	            gr.Transform = m
 	            gr.DrawImage(PicSt3_Sfs0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+	            gr.Dispose() : m.Dispose()
 	        End If
 				Next
 	    Next 
@@ -109,6 +114,7 @@ Partial Public Class Form1
 	            If i = 26 Then gr.DrawImage(PicSt4_Sfs2_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
               
 	            If i = 27 Then gr.DrawImage(PicSt4_Sfs3_8_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 18)), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
+	            gr.Dispose() : m.Dispose()
 	        End If
 				Next
 	    Next 
@@ -126,6 +132,7 @@ Partial Public Class Form1
 	            If i >= 10 And i <= 13 Then gr.DrawImage(PicSt5_Sfs0_7_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 19)), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
               
 	            If i >= 14 And i <= 17 Then gr.DrawImage(PicSt5_Sfs1_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 25)), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), GraphicsUnit.Pixel)
+	            gr.Dispose() : m.Dispose()
 	        End If
 				Next
 	    Next 
@@ -140,6 +147,7 @@ Partial Public Class Form1
 	            If i = 33 Then gr.DrawImage(PicSt5_Sfs2_8_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
               
 	            If i = 34 Then gr.DrawImage(PicSt5_Sfs3_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 19)), New Size(18, 38)), New Rectangle(New Point(0, 0), New Size(18, 38)), GraphicsUnit.Pixel)
+	            gr.Dispose() : m.Dispose()
 	        End If
 				Next
 	    Next 
@@ -152,6 +160,7 @@ Partial Public Class Form1
 						Dim gr As Graphics = Graphics.FromImage(CanvasWork)
 	            gr.Transform = m
 	            gr.DrawImage(PicSt5_Fbs4_14_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 13), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 20)), New Size(26, 40)), New Rectangle(New Point(0, 0), New Size(26, 40)), GraphicsUnit.Pixel)
+	            gr.Dispose() : m.Dispose()
 	        End If
 				Next
 	    Next 
