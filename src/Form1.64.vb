@@ -83,6 +83,8 @@ Partial Public Class Form1
                         ' the sprite spins in place. It takes the top-left 14 by 40 pixels of the
                         ' image.
                         g.DrawImage(Me.PicSt4_Sfs0_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_R_Val1_0_0_x(j, i) - 7, ch_Teki1_1_V18_108_En_R_Val1_0_0_y(j, i) - 20), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        rt.Dispose()
                     End If
                 Next i
             Next j
