@@ -36,9 +36,8 @@ Partial Public Class Form1
                     ' The hit test runs after the off-screen reset, so a shot parked in this same
                     ' pass is tested at its parked position. Shots at x <= 0 are never tested.
                     If ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) > 0 Then
-                        ' Testing continues while the ship is active or not yet hit. Once BonBon
-                        ' is 1, further hits in the same pass only set it to 1 again.
-                        If (ch_Jiki1_1_Active = 1) Or (ch_Jiki1_1_BonBon = 0) Then
+                        ' Testing runs only while the ship is active and not yet hit.
+                        If (ch_Jiki1_1_Active = 1) And (ch_Jiki1_1_BonBon = 0) Then
                             ' The hit box is 30 wide and 40 tall, offset from (Px, Py). With Px =
                             ' 100 and Py = 200, a shot hits for x 120..150 and y 230..270.
                             If (ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) >= ch_Jiki1_1_Px + 20) And (ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) <= ch_Jiki1_1_Px + 50) Then

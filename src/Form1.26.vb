@@ -193,9 +193,9 @@ Partial Public Class Form1
                     ' The hit test runs after the removal step, so a shot parked this frame is
                     ' tested at its parking point. Shots at x of 0 or less are never tested.
                     If ch_Teki1_1_C_V2_Val0_0_0_x(i, j) > 0 Then
-                        ' A hit is checked when either the player active flag is 1 or BonBon is
+                        ' A hit is checked only when the player active flag is 1 and BonBon is
                         ' still 0.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 by 40 px, from Px + 20 to Px + 50 and from Py + 30
                             ' to Py + 70. A hit only sets BonBon to 1. The shot stays active and
                             ' can hit again.

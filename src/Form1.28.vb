@@ -188,7 +188,7 @@ Partial Public Class Form1
                     End If
                     If ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) > 0 Then
                         '自機X座標が指定範囲なら
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
                                 '自機Y座標が指定範囲なら
                                 If ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then

@@ -77,9 +77,9 @@ Partial Public Class Form1
                     '/////////////////////////////////////////////////////////////////////////////////////
                     'ボンバーを置いたかどうか//////////////////////////////////////////////////
                     If (ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) > 0) Then
-                        ' The hit is checked while the ship is active, or while no hit has yet
+                        ' The hit is checked while the ship is active and no hit has yet
                         ' been marked.
-                        If (ch_Jiki1_1_Active = 1) Or (ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1) And (ch_Jiki1_1_BonBon = 0) Then
                             ' The hit box is 30 px wide (Px + 20 to Px + 50) and 40 px tall (Py +
                             ' 30 to Py + 70), relative to the ship's position.
                             If (ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20) And (ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50) Then
@@ -325,7 +325,7 @@ Partial Public Class Form1
                     '/////////////////////////////////////////////////////////////////////////////////////
                     'ボンバーを置いたかどうか//////////////////////////////////////////////////
                     If (ch_Teki1_1_C_V3_Val0_0_0_x(i, j) > 0) Then
-                        If (ch_Jiki1_1_Active = 1) Or (ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1) And (ch_Jiki1_1_BonBon = 0) Then
                             If (ch_Teki1_1_C_V3_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20) And (ch_Teki1_1_C_V3_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50) Then
                                 If (ch_Teki1_1_C_V3_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30) And (ch_Teki1_1_C_V3_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 70) Then
                                     ch_Jiki1_1_BonBon = 1

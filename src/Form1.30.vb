@@ -349,7 +349,7 @@ Partial Public Class Form1
                     If ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) > 0 Then
                         ' Only the bullet's centre point is tested, and only where x > 0. A hit
                         ' just raises ch_Jiki1_1_BonBon; nothing here clears it.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 × 40 pixels: x from Px + 20 to Px + 50, y from Py
                             ' + 30 to Py + 70.
                             If ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) <= ch_Jiki1_1_Px + 50 Then

@@ -293,11 +293,11 @@ Partial Public Class Form1
                     ' 敵(中キャラ)キャラが、味方キャラと接触した場合	
                     If ch_Teki1_1_C_R_V3_Val0_0_0_x(ie0, ie1) > 0.0# Then
                         ' Only shots with positive x are tested, and only while the ship is active
-                        ' or not yet hit. A shot freed just above is still tested on this call, at
+                        ' and not yet hit. A shot freed just above is still tested on this call, at
                         ' its parked position. A shot point inside the box from Px + 20 to Px + 50
                         ' and Py + 30 to Py + 70 (30 by 40 pixels) marks the ship hit; nothing
                         ' here clears the flag again.
-                        If ch_Jiki1_1_Active = 1 Or
+                        If ch_Jiki1_1_Active = 1 And
                             ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_C_R_V3_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And
                                 ch_Teki1_1_C_R_V3_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then

@@ -74,9 +74,9 @@ Partial Public Class Form1
                     ' Py + 70). A hit only sets the player flag; the bullet stays active and keeps
                     ' moving.
                     If ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) > 0 Then
-                        ' The test is skipped only when the player is inactive and already marked
+                        ' The test is skipped when the player is inactive or already marked
                         ' hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1
@@ -244,7 +244,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V4_Val0_0_0_active(ie0, ie1) = 0
                     End If
                     If ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

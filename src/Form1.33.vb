@@ -184,9 +184,9 @@ Partial Public Class Form1
                         ' position; only x > 0 is tested.
                         If ch_Teki1_1_C_V5_Val0_0_0_x(i0, i1) > 0 Then
 
-                            ' A hit counts while the ship is active or not yet hit. BonBon only
+                            ' A hit counts while the ship is active and not yet hit. BonBon only
                             ' goes from 0 to 1 here, and the bullet stays active after a hit.
-                            If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                            If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                                 ' The hit box is inclusive, 31 by 41 px, spanning Px+20 to Px+50
                                 ' and Py+30 to Py+70. With the ship at (100, 300), a bullet at
                                 ' (120, 330) hits.

@@ -109,7 +109,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_L_V5_Val0_0_0_active(i, m) = 0
                     End If
                     If ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1
@@ -516,7 +516,7 @@ Partial Public Class Form1
                     ' bullets left of the screen edge. A hit sets the ship's BonBon flag and does
                     ' not remove the bullet, so it can set the flag again on later frames.
                     If ch_Teki1_1_C_R_V5_Val0_0_0_x(i, m) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 × 40 pixels, offset from the ship's origin.
                             ' Example: with Px 100 and Py 200, a bullet hits when x is 120 to 150
                             ' and y is 230 to 270.

@@ -325,7 +325,7 @@ Partial Public Class Form1
 
                     ' The hit test runs after the removal check in the same frame.
                     If ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide (Px + 20 to Px + 50) and 40 px tall (Py +
                             ' 30 to Py + 70). A hit sets BonBon but leaves the shot active, so it
                             ' keeps flying.

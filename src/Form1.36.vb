@@ -181,8 +181,8 @@ Partial Public Class Form1
                     ' tested at its parked position. Only bullets with x above 0 are tested.
                     If ch_Teki1_1_Arm_L_V3_Val1_0_0_x(ii, kk) > 0 Then
 
-                        ' The hit is tested while the ship is active or not yet marked as hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The hit is tested while the ship is active and not yet marked as hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             ' The hit box is the 30 x 40 region from (Px + 20, Py + 30) to (Px +
                             ' 50, Py + 70), tested against the bullet's centre point.
@@ -511,7 +511,7 @@ Partial Public Class Form1
 
                     If ch_Teki1_1_Arm_R_V3_Val0_0_0_x(ii, kk) > 0 Then
 
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             If ch_Teki1_1_Arm_R_V3_Val0_0_0_x(ii, kk) >= ch_Jiki1_1_Px + 20 _
                                 And ch_Teki1_1_Arm_R_V3_Val0_0_0_x(ii, kk) <= ch_Jiki1_1_Px + 50 Then

@@ -205,7 +205,7 @@ Partial Public Class Form1
                     End If
                     ' Projectiles at x <= 0 are never tested against the ship.
                     If ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box spans x from Px + 20 to Px + 50 and y from Py + 30 to Py
                             ' + 70, a 30 by 40 area inside the ship's origin.
                             If ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then

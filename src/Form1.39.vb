@@ -96,10 +96,10 @@ Partial Public Class Form1
                     ' This test also runs on a bullet retired just above, using its parked
                     ' coordinates. A bullet at x 0 or less never hits.
                     If ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) > 0 Then
-                        ' Either condition enables the test. The hit box is 30 by 40 pixels: Px +
+                        ' Both conditions must hold for the test. The hit box is 30 by 40 pixels: Px +
                         ' 20 to Px + 50 across, and Py + 30 to Py + 70 down. A hit leaves the
                         ' bullet active; only the window test retires it.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

@@ -64,7 +64,7 @@ Partial Public Class Form1
 						' This test runs in the same pass as the cull above, so a bullet culled
 						' this frame is still tested once at its parked position. Bullets at x <=
 						' 0 are never tested.
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then                                                 'Jiki
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then                                                 'Jiki
 							' The hit box is 30 by 40 px, x from Px+20 to Px+50 and y from Py+30
 							' to Py+70, both ends inclusive. For example, a ship at (100, 200) is
 							' hit by a bullet anywhere from (120, 230) to (150, 270).
@@ -367,7 +367,7 @@ Partial Public Class Form1
 					End If: If ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) > 0 Then                                                    'Jiki
 						' As on the left arm, a bullet culled this frame is tested here at its
 						' parked position, and x <= 0 skips the test.
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then                                                 'Jiki
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then                                                 'Jiki
 							If ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then                 'Jiki
 								If ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 70 Then              'Jiki
 									ch_Jiki1_1_BonBon = 1                                                                              'Jiki

@@ -254,7 +254,7 @@ Partial Public Class Form1
                     ' A hit only sets ch_Jiki1_1_BonBon to 1. The player logic elsewhere acts on
                     ' it, and nothing here clears it.
                     If ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(a0, a1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 x 40 px, offset (20, 30) from the player's
                             ' position. It is tested against the shot's centre point only.
                             If ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(a0, a1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(a0, a1) <= ch_Jiki1_1_Px + 50 Then
@@ -442,7 +442,7 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(a0, a1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(a0, a1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

@@ -142,9 +142,8 @@ Partial Public Class Form1
                     ' The hit test runs after the bounds check, on the position reached this
                     ' frame. Bullets at x <= 0 are never tested.
                     If (ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) > 0) Then
-                        ' Because of the Or, the test runs whenever the ship is active, even after
-                        ' a hit was already recorded. A repeat hit only sets BonBon to 1 again.
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        ' The test runs only while the ship is active and no hit is recorded yet.
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             ' The bullet is treated as a point and tested against a 30 by 40 box:
                             ' x from Px + 20 to Px + 50, and y from Py + 30 to Py + 70.
                             If (ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) <= ch_Jiki1_1_Px + 50) Then
@@ -290,7 +289,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Setuno_R_V1_Val0_0_0_active(i, M) = 0
                     End If
                     If (ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) > 0) Then
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             If (ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) <= ch_Jiki1_1_Px + 50) Then
                                 If (ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) <= ch_Jiki1_1_Py + 70) Then
                                     ch_Jiki1_1_BonBon = 1

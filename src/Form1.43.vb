@@ -78,8 +78,8 @@ Partial Public Class Form1
                         ch_Teki1_1_Setuno_R_V1_Val1_0_0_dy(j, i) = 0
                         ch_Teki1_1_Setuno_R_V1_Val1_0_0_active(j, i) = 0
                     End If
-                    ' A hit counts while the ship is active or not yet exploded.
-                    If (ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(j, i) > 0 And (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0)) Then
+                    ' A hit counts while the ship is active and not yet exploded.
+                    If (ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(j, i) > 0 And (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0)) Then
                         ' The hit box is 30 by 40 pixels, offset 20 right and 30 down from the
                         ' ship's Px, Py.
                         If (ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(j, i) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(j, i) <= ch_Jiki1_1_Px + 50) Then
@@ -201,7 +201,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Setuno_R_V1_Val2_0_0_dy(j, i) = 0
                         ch_Teki1_1_Setuno_R_V1_Val2_0_0_active(j, i) = 0
                     End If
-                    If (ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) > 0 And (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0)) Then
+                    If (ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) > 0 And (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0)) Then
                         If (ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) <= ch_Jiki1_1_Px + 50) Then
                             If (ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) <= ch_Jiki1_1_Py + 70) Then
                                 ch_Jiki1_1_BonBon = 1
@@ -326,7 +326,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Setuno_L_V3_Val0_0_0_dy(j, i) = 0
                         ch_Teki1_1_Setuno_L_V3_Val0_0_0_active(j, i) = 0
                     End If
-                    If (ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) > 0 And (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0)) Then
+                    If (ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) > 0 And (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0)) Then
                         If (ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) <= ch_Jiki1_1_Px + 50) Then
                             If (ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) <= ch_Jiki1_1_Py + 70) Then
                                 ch_Jiki1_1_BonBon = 1

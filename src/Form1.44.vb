@@ -106,7 +106,7 @@ Partial Public Class Form1
                     ' The hit test runs after parking, so a shot that left the bounds this frame
                     ' is tested at its parked position. Shots with x <= 0 are never tested.
                     If ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The shot's centre point is tested against a 30 x 40 box offset (20,
                             ' 30) from the player's position. A hit does not clear the shot, so
                             ' later frames set BonBon to 1 again.
@@ -288,7 +288,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Setuno_L_V6_Val0_0_0_active(Kazu0, Kazu1) = 0
                     End If
                     If ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

@@ -36,9 +36,9 @@ Partial Public Class Form1
 
                     '四角当たり判定　左端座標
                     If ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(i, j) > 0 Then
-                        ' The test runs while the ship is active or not yet hit. Once BonBon is 1
-                        ' and the ship is inactive, no further hits are checked.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The test runs while the ship is active and not yet hit. Once BonBon is 1
+                        ' or the ship is inactive, no further hits are checked.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 by 40 pixels, x from Px + 20 to Px + 50 and y from
                             ' Py + 30 to Py + 70. Only the bullet's anchor point is tested, not
                             ' its sprite. These routines set BonBon to 1 and never clear it.
@@ -255,7 +255,7 @@ Partial Public Class Form1
                     End If
                     '四角当たり判定　左端座標
                     If ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' This uses the same 30 by 40 box and single-point test as the other
                             ' volley.
                             If ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then

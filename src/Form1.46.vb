@@ -315,9 +315,9 @@ Partial Public Class Form1
 					
 					' 当たり判定
 					If ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) > 0 Then
-						' Once the ship is hit (BonBon = 1), it is only tested again while Active
-						' is 1.
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						' The ship is tested only while Active is 1 and it is not yet hit (BonBon
+						' = 0).
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							' The ship's hit box is x from Px+20 to Px+50 and y from Py+30 to
 							' Py+70. Only the shot's centre point is tested.
 							If ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
@@ -365,7 +365,7 @@ Partial Public Class Form1
 					
 					' 当たり判定
 					If ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) > 0 Then
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							If ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
 								If ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 70 Then
 									ch_Jiki1_1_BonBon = 1

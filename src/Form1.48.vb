@@ -112,8 +112,8 @@ Partial Public Class Form1
                     ' The hit test still runs this tick on the parked coordinates, because nothing
                     ' skips it after a cull.
                     If ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) > 0 Then
-                        ' The player can be hit while active or while not yet hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The player can be hit only while active and not yet hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit window spans Px+20 to Px+50 and Py+30 to Py+70. For Px = 100
                             ' and Py = 200, an enemy centre inside x 120-150 and y 230-270 hits.
                             ' The enemy itself stays active.

@@ -182,7 +182,7 @@ Partial Public Class Form1
                     If ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) > 0 Then
                         ' Pickup still runs for a shot deactivated earlier in this pass, at its
                         ' parked position. The x > 0 test does not exclude the parked point.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' Pickup zone is a 30 by 40 box at Px+20..Px+50, Py+30..Py+70. Nothing
                             ' here clears ch_Jiki1_1_BonBon once it is set.
                             If ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then

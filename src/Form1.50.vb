@@ -282,8 +282,8 @@ Partial Public Class Form1
                     End If
                     ' Shots at x of 0 or less are never tested for a hit.
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) > 0 Then
-                        ' The hit test runs while the ship is active or not yet hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The hit test runs while the ship is active and not yet hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 wide and 40 tall, from Px+20 to Px+50 and from
                             ' Py+30 to Py+70. The bounds are inclusive.
                             If ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) >= ch_Jiki1_1_Px + 20 And

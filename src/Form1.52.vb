@@ -80,7 +80,7 @@ Partial Public Class Form1
 
                     ' A shot freed just above is still tested here, but from its parked position.
                     If ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 pixels wide (Px + 20 to Px + 50) and 40 tall (Py +
                             ' 30 to Py + 70), inclusive at both ends.
                             If ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) <= ch_Jiki1_1_Px + 50 Then

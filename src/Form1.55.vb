@@ -257,9 +257,8 @@ Partial Public Class Form1
                     ' this frame is tested at its parked position. Only bullets with x > 0 are
                     ' tested, so a bullet left of x = 0 never hits.
                     If (ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) > 0) Then
-                        ' The test runs while the ship is active, and also while it is inactive
-                        ' but not yet hit.
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        ' The test runs only while the ship is active and not yet hit.
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
 
                             ' The box is inclusive on both axes: 11 px wide by 41 px tall.
                             If (ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) >= ch_Jiki1_1_Px + 20 And

@@ -176,9 +176,9 @@ Partial Public Class Form1
                     End If
                     'VC175
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) > 0 Then
-                        ' A hit counts only while the player is active or has not already been
+                        ' A hit counts only while the player is active and has not already been
                         ' hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The bullet centre (x+5, y+5) must fall inside the player box, which
                             ' runs 30 wide from Px+20 and 40 high from Py+30.
                             If ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) + 5 >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) + 5 <= ch_Jiki1_1_Px + 20 + 30 Then

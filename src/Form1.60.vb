@@ -348,9 +348,9 @@ Partial Public Class Form1
                     ' This test runs in the same pass, right after the bounds check. Bullets at x
                     ' <= 0 never register a hit.
                     If ch_Teki1_1_V18_108_En_L_Val0_0_0_x(i, j) > 0 Then
-                        ' Once the player is marked hit, no further hits are set while
-                        ' ch_Jiki1_1_Active is not 1.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' Once the player is marked hit, or while ch_Jiki1_1_Active is not 1, no
+                        ' further hits are set.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' Hitbox: the bullet centre must lie within Px+20 to Px+50 and Py+30
                             ' to Py+70, an area 30 pixels wide and 40 tall. A hit only sets
                             ' ch_Jiki1_1_BonBon, and the bullet keeps flying.

@@ -61,7 +61,7 @@ Partial Public Class Form1
                     ' Bullets at or left of x = 0 are never tested against the player.
                     If ch_Teki1_1_V18_108_En_L_Val1_0_0_x(i1, i2) > 0 Then
                         'ボーナス判定（ボーナス中は中止）
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The test uses the bullet point (x+5, y+5) against a 30 x 40 box from
                             ' (Px+20, Py+30) to (Px+50, Py+70).
                             If ch_Teki1_1_V18_108_En_L_Val1_0_0_x(i1, i2) + 5 >= ch_Jiki1_1_Px + 20 And _
@@ -442,7 +442,7 @@ Partial Public Class Form1
                     ' at its parked position.
                     If ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i1, i2) > 0 Then
                         'ボーナス判定（ボーナス中は中止）
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box matches the left-hand set, and it is offset from the aim
                             ' point (Px+30, Py+30) used when firing.
                             If ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i1, i2) + 5 >= ch_Jiki1_1_Px + 20 And _

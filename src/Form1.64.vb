@@ -33,8 +33,8 @@ Partial Public Class Form1
                     ' A bullet parked in this same pass still reaches the test below, at x = B270
                     ' + 2550.
                     If ch_Teki1_1_V18_108_En_R_Val1_0_0_x(j, i) > 0 Then
-                        ' If the ship is inactive and already flagged, no test is made.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' If the ship is inactive or already flagged, no test is made.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             ' The test point is the bullet position plus 5 on each axis, against a
                             ' 30 by 40 box inside the ship's sprite. With Px = 100 and Py = 200,

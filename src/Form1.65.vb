@@ -166,9 +166,9 @@ Partial Public Class Form1
                     End If
                     ' Bullets at x <= 0 never hit the ship.
                     If (Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) > 0) Then
-                        ' VB Or evaluates both sides. The hit test runs when the ship is active or
+                        ' VB And evaluates both sides. The hit test runs when the ship is active and
                         ' BonBon is still 0.
-                        If (Me.ch_Jiki1_1_Active = 1 Or Me.ch_Jiki1_1_BonBon = 0) Then
+                        If (Me.ch_Jiki1_1_Active = 1 And Me.ch_Jiki1_1_BonBon = 0) Then
                             ' The hit box is the ship position offset by 20..50 in x and 30..70 in
                             ' y, inclusive. A hit only sets BonBon to 1; the bullet stays active
                             ' and keeps moving.

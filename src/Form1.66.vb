@@ -249,7 +249,7 @@ Partial Public Class Form1
                     ' This test also runs on the frame a bullet retires, and then it uses the
                     ' parked position.
                     If ch_Teki1_1_YW_V2_Val1_0_0_x(i0, i1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 wide (Px+20 to Px+50) and 40 tall (Py+30 to
                             ' Py+70), measured from the ship's origin.
                             If ch_Teki1_1_YW_V2_Val1_0_0_x(i0, i1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_YW_V2_Val1_0_0_x(i0, i1) <= ch_Jiki1_1_Px + 50 Then

@@ -126,9 +126,8 @@ Partial Public Class Form1
                     End If
                     'Jiki1
                     If ch_Teki1_1_YW_V2_Val2_0_0_x(Kazu0, Kazu1) > 0 Then
-                        ' Because this is an Or, the box test runs when the ship is active, and
-                        ' also whenever BonBon is still 0.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The box test runs only when the ship is active and BonBon is still 0.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 wide and 40 tall, offset from the ship's origin: x
                             ' from Px+20 to Px+50 and y from Py+30 to Py+70.
                             If ch_Teki1_1_YW_V2_Val2_0_0_x(Kazu0, Kazu1) >= ch_Jiki1_1_Px + 20 And

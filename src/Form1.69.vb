@@ -123,11 +123,10 @@ Partial Public Class Form1
                     End If
                     ' The hit test runs after this tick's move and bounds test, so it judges the
                     ' new position, and only positive x is tested. The player can be hit while
-                    ' Active is 1 or BonBon is still 0. The hit box is 30 px wide (Px+20 to Px+50)
-                    ' and 40 px tall (Py+30 to Py+70). If a second bullet sets BonBon to 1 again,
-                    ' nothing changes.
+                    ' Active is 1 and BonBon is still 0. The hit box is 30 px wide (Px+20 to Px+50)
+                    ' and 40 px tall (Py+30 to Py+70).
                     If ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

@@ -41,9 +41,9 @@ Partial Public Class Form1
                     ' This test still runs for a slot freed just above. Its parked x is positive,
                     ' so that position is still compared with the ship.
                     If ch_Teki1_1_YW_BW_V2_Val1_0_0_x(ie0, ie1) > 0.0 Then
-                        ' The test is skipped only when the ship is inactive and already marked
+                        ' The test is skipped when the ship is inactive or already marked
                         ' hit. Once BonBon is 1, nothing in these routines clears it.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide (Px + 20 to Px + 50) and 40 px tall (Py +
                             ' 30 to Py + 70), tested against the projectile centre.
                             If ch_Teki1_1_YW_BW_V2_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_YW_BW_V2_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
@@ -300,7 +300,7 @@ Partial Public Class Form1
                         ch_Teki1_1_YW_BW_V2_Val2_0_0_active(ie0, ie1) = 0
                     End If
                     If ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) > 0.0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_YW_BW_V2_Val2_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_YW_BW_V2_Val2_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

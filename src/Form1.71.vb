@@ -161,9 +161,9 @@ Partial Public Class Form1
                     End If
                     ' Only bullets to the right of x = 0 are tested against the ship.
                     If ch_Teki1_1_YW_BW_V2_Val3_0_0_x(i, j) > 0 Then
-                        ' This passes when either the ship is active or its BonBon flag is still
+                        ' This passes when the ship is active and its BonBon flag is still
                         ' 0.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 by 40 pixels: Px + 20 to Px + 50 and Py + 30 to Py
                             ' + 70, measured from the ship's origin. A hit sets the flag but
                             ' leaves the bullet active.
@@ -384,7 +384,7 @@ Partial Public Class Form1
                         ch_Teki1_1_YW_BW_V2_Val4_0_0_active(i, j) = 0
                     End If
                     If ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

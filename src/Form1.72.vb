@@ -193,10 +193,9 @@ Partial Public Class Form1
                     '[CheckBonBon]
                     '-------------------------------------------------------------------------
                     If ch_Teki1_1_YW_BW_V2_Val5_0_0_x(Kazu0, Kazu1) > 0 Then
-                        ' Because this test uses Or, the hit check also runs while the ship is
-                        ' active even when BonBon is already 1. VB And and Or always evaluate both
-                        ' sides.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The hit check runs only while the ship is active and BonBon is still 0.
+                        ' VB And and Or always evaluate both sides.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is a 30 by 40 pixel window offset from the ship's Px and
                             ' Py: x from +20 to +50 and y from +30 to +70. Only the shot's centre
                             ' point is tested.
@@ -385,7 +384,7 @@ Partial Public Class Form1
                     '[CheckBonBon]
                     '-------------------------------------------------------------------------
                     If ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

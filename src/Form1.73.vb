@@ -212,8 +212,8 @@ Partial Public Class Form1
                     End If
 
                     If (ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(ie0, ie1) > 0) Then
-                        ' Tested while the player is active or not yet flagged as hit.
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        ' Tested while the player is active and not yet flagged as hit.
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             ' The hit box is relative to the player's Px and Py: 30 pixels wide
                             ' from Px + 20 and 40 pixels tall from Py + 30. Only the shot's centre
                             ' point is tested.
@@ -474,7 +474,7 @@ Partial Public Class Form1
                     End If
 
                     If (ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) > 0) Then
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             If (ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And _
                                     ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50) Then
                                 If (ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And _

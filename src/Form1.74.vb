@@ -133,9 +133,9 @@ Partial Public Class Form1
 						ch_Teki1_1_BW_Setuno_V2_Val2_0_0_active(j, j1) = 0
 					End If
 					
-					' The player stays hit-testable while active, or while not yet marked hit.
+					' The player stays hit-testable while active and not yet marked hit.
 					If ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(j, j1) > 0 Then
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							' The hit box is 30 wide by 40 high, offset from the player's corner.
 							' The bullet stays active after a hit.
 							If ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(j, j1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(j, j1) <= ch_Jiki1_1_Px + 50 Then

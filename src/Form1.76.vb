@@ -383,9 +383,9 @@ Partial Public Class Form1
                     If ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) > 0 Then
                         ' The hit test still runs in this same update for a craft just parked
                         ' above, using its parked position. Craft at x 0 or to its left are
-                        ' never tested. The test runs when the player is alive or is not
+                        ' never tested. The test runs when the player is alive and is not
                         ' already exploding.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' Only the craft's single point is tested, not its size. The hit
                             ' area is 30 by 40 and offset from (Px, Py): x from Px+20 to Px+50
                             ' and y from Py+30 to Py+70, edges included.

@@ -441,9 +441,9 @@ Partial Public Class Form1
                     ' This test also runs on the frame a bullet is removed, and it then uses the
                     ' parked position.
                     If ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) > 0 Then
-                        ' Because of Or, the test runs while the ship is active, or while it has
+                        ' The test runs while the ship is active and it has
                         ' not yet been hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 by 40 pixels, from Px + 20 to Px + 50 and from Py
                             ' + 30 to Py + 70, with the edges included.
                             If ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then

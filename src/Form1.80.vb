@@ -113,9 +113,9 @@ Partial Public Class Form1
 
                     ' Bullets at x <= 0 are never tested against the ship.
                     If (ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) > 0.0) Then
-                        ' The test runs while the ship is active or not yet hit. BonBon is only
+                        ' The test runs while the ship is active and not yet hit. BonBon is only
                         ' ever set to 1 here; clearing it is left to the caller.
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             ' The hit box is 30 px wide (Px + 20 to Px + 50) and 40 px tall (Py +
                             ' 30 to Py + 70), measured from the bullet centre.
                             If (ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50) Then

@@ -65,9 +65,9 @@ Partial Public Class Form1
                     End If
                     ' The hit test runs only for bullets right of x = 0.
                     If ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) > 0.0# Then
-                        ' The test applies while the ship is active or not yet hit. BonBon = 1
-                        ' marks the ship as hit, and later hits leave it at 1.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The test applies while the ship is active and not yet hit. BonBon = 1
+                        ' marks the ship as hit, and no later hit is tested until it is cleared.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide (Px + 20 to Px + 50) by 40 px tall (Py +
                             ' 30 to Py + 70). It is tested against the bullet's centre point.
                             If ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
@@ -354,7 +354,7 @@ Partial Public Class Form1
                         ch_Teki1_1_BW_V2_Val4_0_0_active(ie0, ie1) = 0
                     End If
                     If ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) > 0.0# Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

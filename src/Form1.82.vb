@@ -181,10 +181,10 @@ Partial Public Class Form1
 
                     '自機との当たり判定
                     If ch_Teki1_1_BW_V2_Val5_0_0_x(ie0, ie1) > 0 Then
-                        ' The test runs whenever either flag allows it. It uses the position after
+                        ' The test runs only when both flags allow it. It uses the position after
                         ' the cull. The box is 30 wide (Px+20 to Px+50) and 40 tall (Py+30 to
                         ' Py+70).
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_BW_V2_Val5_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And
                                ch_Teki1_1_BW_V2_Val5_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_BW_V2_Val5_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And
@@ -424,7 +424,7 @@ Partial Public Class Form1
 
                     '自機との当たり判定
                     If ch_Teki1_1_BW_V2_Val6_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_BW_V2_Val6_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And
                                ch_Teki1_1_BW_V2_Val6_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_BW_V2_Val6_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And

@@ -41,11 +41,11 @@ Partial Public Class Form1
                     ' Only bullets with x > 0 are tested, so a bullet in the left margin (0 down
                     ' to -330) never hits the ship.
                     If (ch_Teki1_1_BW_V2_Val7_0_0_x(i, j) > 0) Then
-                        ' The test runs while the ship is active, or while it has not yet been
+                        ' The test runs while the ship is active and it has not yet been
                         ' flagged. The hit box is x from Px + 20 to Px + 50 and y from Py + 30 to
                         ' Py + 70, a 30 by 40 px area tested against the bullet's centre point
                         ' only.
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             If (ch_Teki1_1_BW_V2_Val7_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 _
                                 And ch_Teki1_1_BW_V2_Val7_0_0_x(i, j) <= ch_Jiki1_1_Px + 50) Then
                                 If (ch_Teki1_1_BW_V2_Val7_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 _
@@ -252,7 +252,7 @@ Partial Public Class Form1
                         ch_Teki1_1_BW_V2_Val8_0_0_active(i, j) = 0
                     End If
                     If (ch_Teki1_1_BW_V2_Val8_0_0_x(i, j) > 0) Then
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             If (ch_Teki1_1_BW_V2_Val8_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 _
                                 And ch_Teki1_1_BW_V2_Val8_0_0_x(i, j) <= ch_Jiki1_1_Px + 50) Then
                                 If (ch_Teki1_1_BW_V2_Val8_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 _
@@ -414,7 +414,7 @@ Partial Public Class Form1
                         ch_Teki1_1_BW_L_V2_Val0_0_0_active(i, j) = 0
                     End If
                     If (ch_Teki1_1_BW_L_V2_Val0_0_0_x(i, j) > 0) Then
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             If (ch_Teki1_1_BW_L_V2_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 _
                                 And ch_Teki1_1_BW_L_V2_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50) Then
                                 If (ch_Teki1_1_BW_L_V2_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 _

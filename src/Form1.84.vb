@@ -91,7 +91,7 @@ Partial Public Class Form1
                     ' The hit box is 30×40 px, spanning Px+20..Px+50 and Py+30..Py+70. Only the
                     ' bullet centre is tested, and only while x > 0.
                     If ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n) <= ch_Jiki1_1_Px + 50 Then
                                 ' The hit only sets the explosion flag. The bullet stays active
                                 ' and keeps moving.
@@ -345,7 +345,7 @@ Partial Public Class Form1
                         ch_Teki1_1_BW_L_V3_Val0_0_0_active(m, n) = 0
                     End If
                     If ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) <= ch_Jiki1_1_Py + 70 Then ch_Jiki1_1_BonBon = 1
                             End If

@@ -227,7 +227,7 @@ Partial Public Class Form1
                     ' This test also runs on the frame a missile is retired, using the parked
                     ' position.
                     If ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide (Px+20 to Px+50) and 40 px tall (Py+30 to
                             ' Py+70), tested against the missile's center point. A hit only sets
                             ' BonBon; the missile stays active and keeps flying.

@@ -54,7 +54,7 @@ Partial Public Class Form1
                     End If
                     ' Bullets at x <= 0 are never tested against the player.
                     If ch_Teki1_1_BW_L_V5_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit test uses the bullet centre inside a 30 by 40 box offset
                             ' from the player position: x from Px+20 to Px+50 and y from Py+30 to
                             ' Py+70.
@@ -308,7 +308,7 @@ Partial Public Class Form1
                         ch_Teki1_1_BW_R_V5_Val0_0_0_active(i, j) = 0
                     End If
                     If ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

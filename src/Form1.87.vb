@@ -99,7 +99,7 @@ Partial Public Class Form1
 
                     '自機と自機本体が重なった時
                     If ch_Teki1_1_BW_L_V7_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             ' The hit test checks only the bullet's centre point against a 30 by
                             ' 40 box. The box spans Px+20..Px+50 and Py+30..Py+70.
@@ -425,7 +425,7 @@ Partial Public Class Form1
 
                     '自機と自機本体が重なった時
                     If ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             If (ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And
                                 ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50) Then

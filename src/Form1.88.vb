@@ -126,9 +126,9 @@ Partial Public Class Form1
                     ' 30) from the ship's Px, Py. It runs for every active bullet of all 65
                     ' enemies.
                     If ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) > 0 Then
-                        ' The test is skipped only when the ship is inactive and BonBon is already
+                        ' The test is skipped when the ship is inactive or BonBon is already
                         ' nonzero. A hit only sets BonBon to 1; the bullet keeps flying.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1
@@ -338,7 +338,7 @@ Partial Public Class Form1
                         ch_Teki1_1_BW_R_V9_Val0_0_0_active(i, j) = 0
                     End If
                     If ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_BW_R_V9_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_BW_R_V9_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

@@ -217,10 +217,10 @@ Partial Public Class Form1
                     ' The hit test below still runs in this pass even if the shot was just parked
                     ' above.
                     If ch_Teki1_1_Arm_R_V3_Val1_0_0_x(Kazu0, Kazu1) > 0 Then
-                        ' Because of Or, the test applies while the ship is active or while it is
+                        ' The test applies while the ship is active and it is
                         ' not yet marked hit. A hit does not retire the shot, so it can set the
                         ' flag again on later frames.
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             ' The ship's hit box is the shot's centre point inside x Px+20..Px+50
                             ' and y Py+30..Py+70, a 30 by 40 px area. The sprite size does not
                             ' matter.

@@ -55,7 +55,11 @@ Public Class PlayTests
                 f.Tick()
             Loop
             Assert.Equal(2, CInt(f.Field("ch_Jiki1_1_Active")))
-            f.Tick(200)
+            ' Shots still fly over the parked ship while the game-over picture shows; none may hit it.
+            For n = 1 To 200
+                f.Tick()
+                If CInt(f.Field("ch_Jiki1_1_Active")) = 2 Then Assert.Equal(0, lives())
+            Next
             Assert.Equal(1, CInt(f.Field("ch_Jiki1_1_Active")))
             Assert.Equal(5, lives())
         End Using
