@@ -12,7 +12,6 @@ Friend Module Game
     Private Const Members As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
 
     Function Start() As Form1
-        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         Dim f As New Form1()
         f.Show()
         Return f

@@ -17,8 +17,7 @@ Public Class StartTests
     <Fact>
     Sub AStartFromAnotherFolderStillFindsThePictures()
         Environment.CurrentDirectory = IO.Path.GetTempPath()
-        Using f As New Form1()
-            f.Show()
+        Using f = Start()
             Assert.NotNull(f.Control(Of PictureBox)("PicTitle00").Image)
             f.Tick(2)
         End Using
