@@ -215,6 +215,8 @@ Partial Public Class Form1
                         If (ie0 = 38) Then
                             g.DrawImage(Me.PicSt1_Sfs4_7_Val00.Image, New Rectangle(New Point(Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) - 23, Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) - 27), New Size(46, 54)), New Rectangle(New Point(0, 0), New Size(46, 54)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -227,6 +229,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(Me.PicSt1_Fbs0_5_Val00.Image, New Rectangle(New Point(Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) - 13, Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) - 20), New Size(26, 40)), New Rectangle(New Point(0, 0), New Size(26, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -241,6 +245,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(Me.PicSt2_Sfs0_6_Val02.Image, New Rectangle(New Point(Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) - 10, Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) - 22), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -259,6 +265,8 @@ Partial Public Class Form1
                         If (ie0 = 56) Then
                             g.DrawImage(Me.PicSt2_Fbs1_6_Val00.Image, New Rectangle(New Point(Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) - 12, Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) - 24), New Size(24, 48)), New Rectangle(New Point(0, 0), New Size(24, 48)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -273,6 +281,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(Me.PicSt3_Sfs1_6_Val00.Image, New Rectangle(New Point(Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) - 19, Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) - 25), New Size(38, 50)), New Rectangle(New Point(0, 0), New Size(38, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -287,6 +297,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(Me.PicSt4_Sfs2_4_Val01.Image, New Rectangle(New Point(Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) - 22, Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) - 23), New Size(44, 46)), New Rectangle(New Point(0, 0), New Size(44, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -299,6 +311,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(Me.PicSt4_Fbs3_4_Val00.Image, New Rectangle(New Point(Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) - 9, Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) - 27), New Size(18, 54)), New Rectangle(New Point(0, 0), New Size(18, 54)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -313,6 +327,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(Me.PicSt5_Sfs2_6_Val02.Image, New Rectangle(New Point(Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) - 13, Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) - 22), New Size(26, 44)), New Rectangle(New Point(0, 0), New Size(26, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -325,6 +341,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(Me.PicSt5_Fbs4_8_Val00.Image, New Rectangle(New Point(Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) - 13, Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) - 28), New Size(26, 56)), New Rectangle(New Point(0, 0), New Size(26, 56)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
