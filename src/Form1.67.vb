@@ -27,6 +27,8 @@ Partial Public Class Form1
                         ' so it is centred on the pivot. The source is the same size, so the image
                         ' is copied 1:1 without scaling.
                         g.DrawImage(PicSt2_Sfs0_6_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val1_0_0_x(ie0, ie1) - 10), CInt(ch_Teki1_1_YW_V2_Val1_0_0_y(ie0, ie1) - 22)), New Size(20, 20 * 2 + 4)), New Rectangle(New Point(0, 0), New Size(20, 20 * 2 + 4)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -48,6 +50,8 @@ Partial Public Class Form1
                         If (ie0 = 56) Then
                             g.DrawImage(PicSt2_Fbs1_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val1_0_0_x(ie0, ie1) - 12), CInt(ch_Teki1_1_YW_V2_Val1_0_0_y(ie0, ie1) - 24)), New Size(24, 24 * 2)), New Rectangle(New Point(0, 0), New Size(24, 24 * 2)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -65,6 +69,8 @@ Partial Public Class Form1
                         g.Transform = myMatrix
 
                         g.DrawImage(PicSt4_Sfs3_7_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val1_0_0_x(ie0, ie1) - 8), CInt(ch_Teki1_1_YW_V2_Val1_0_0_y(ie0, ie1) - 21)), New Size(16, 21 * 2)), New Rectangle(New Point(0, 0), New Size(16, 21 * 2)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -80,6 +86,8 @@ Partial Public Class Form1
                         g.Transform = myMatrix
 
                         g.DrawImage(PicSt4_Fbs3_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val1_0_0_x(ie0, ie1) - 9), CInt(ch_Teki1_1_YW_V2_Val1_0_0_y(ie0, ie1) - 27)), New Size(18, 27 * 2)), New Rectangle(New Point(0, 0), New Size(18, 27 * 2)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -97,6 +105,8 @@ Partial Public Class Form1
                         g.Transform = myMatrix
 
                         g.DrawImage(PicSt5_Sfs2_6_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val1_0_0_x(ie0, ie1) - 13), CInt(ch_Teki1_1_YW_V2_Val1_0_0_y(ie0, ie1) - 22)), New Size(13 * 2, 22 * 2)), New Rectangle(New Point(0, 0), New Size(13 * 2, 22 * 2)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -112,6 +122,8 @@ Partial Public Class Form1
                         g.Transform = myMatrix
 
                         g.DrawImage(PicSt5_Fbs4_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val1_0_0_x(ie0, ie1) - 13), CInt(ch_Teki1_1_YW_V2_Val1_0_0_y(ie0, ie1) - 28)), New Size(13 * 2, 28 * 2)), New Rectangle(New Point(0, 0), New Size(13 * 2, 28 * 2)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
 
                     End If
                 Next ie1
