@@ -186,6 +186,8 @@ Partial Public Class Form1
                                 New Size(10 + 10, 22 + 22)),
                             New Rectangle(New Point(0, 0), New Size(10 + 10, 22 + 22)),
                             GraphicsUnit.Pixel)
+                        imgBitmapWork.Dispose()
+                        mxWork.Dispose()
                     End If
                 Next Kazu1
                 Kazu0 += 1
@@ -220,6 +222,8 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(12 + 12, 24 + 24)),
                                 GraphicsUnit.Pixel)
                         End If
+                        imgBitmapWork.Dispose()
+                        mxWork.Dispose()
                     End If
                 Next Kazu1
                 Kazu0 += 1
@@ -244,6 +248,8 @@ Partial Public Class Form1
                                 New Size(8 + 8, 19 + 19)),
                             New Rectangle(New Point(0, 0), New Size(8 + 8, 19 + 19)),
                             GraphicsUnit.Pixel)
+                        imgBitmapWork.Dispose()
+                        mxWork.Dispose()
                     End If
                 Next Kazu1
                 Kazu0 += 1
@@ -265,6 +271,8 @@ Partial Public Class Form1
                                 New Size(7 + 7, 19 + 19)),
                             New Rectangle(New Point(0, 0), New Size(7 + 7, 19 + 19)),
                             GraphicsUnit.Pixel)
+                        imgBitmapWork.Dispose()
+                        mxWork.Dispose()
                     End If
                 Next Kazu1
                 Kazu0 += 1
@@ -286,6 +294,8 @@ Partial Public Class Form1
                                 New Size(9 + 9, 27 + 27)),
                             New Rectangle(New Point(0, 0), New Size(9 + 9, 27 + 27)),
                             GraphicsUnit.Pixel)
+                        imgBitmapWork.Dispose()
+                        mxWork.Dispose()
                     End If
                 Next Kazu1
                 Kazu0 += 1
@@ -310,6 +320,8 @@ Partial Public Class Form1
                                 New Size(13 + 13, 22 + 22)),
                             New Rectangle(New Point(0, 0), New Size(13 + 13, 22 + 22)),
                             GraphicsUnit.Pixel)
+                        imgBitmapWork.Dispose()
+                        mxWork.Dispose()
                     End If
                 Next Kazu1
                 Kazu0 += 1
@@ -331,6 +343,8 @@ Partial Public Class Form1
                                 New Size(13 + 13, 28 + 28)),
                             New Rectangle(New Point(0, 0), New Size(13 + 13, 28 + 28)),
                             GraphicsUnit.Pixel)
+                        imgBitmapWork.Dispose()
+                        mxWork.Dispose()
                     End If
                 Next Kazu1
                 Kazu0 += 1
