@@ -157,6 +157,8 @@ Partial Public Class Form1
                         ' rectangle on (x, y), which puts it on the rotation pivot. Only the
                         ' top-left 20x50 pixels of the source image are used.
                         g.DrawImage(PicSt1_Sfs2_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) - 10), CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) - 25)), New Size(20, 50)), New Rectangle(0, 0, 20, 50), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tfx.Dispose()
                     End If
                 Next
             Next
@@ -168,6 +170,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = tfx
                         g.DrawImage(PicSt1_Fbs0_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) - 9), CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) - 23)), New Size(18, 46)), New Rectangle(0, 0, 18, 46), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tfx.Dispose()
                     End If
                 Next
             Next
@@ -182,6 +186,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = tfx
                         g.DrawImage(PicSt2_Sfs0_6_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) - 8), CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) - 22)), New Size(16, 44)), New Rectangle(0, 0, 16, 44), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tfx.Dispose()
                     End If
                 Next
             Next
@@ -193,6 +199,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = tfx
                         g.DrawImage(PicSt2_Fbs1_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) - 8), CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) - 24)), New Size(16, 48)), New Rectangle(0, 0, 16, 48), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tfx.Dispose()
                     End If
                 Next
             Next
@@ -207,6 +215,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = tfx
                         g.DrawImage(PicSt5_Sfs2_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) - 10), CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) - 24)), New Size(20, 48)), New Rectangle(0, 0, 20, 48), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tfx.Dispose()
                     End If
                 Next
             Next
@@ -218,6 +228,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = tfx
                         g.DrawImage(PicSt5_Fbs4_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) - 17), CInt(ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) - 25)), New Size(34, 50)), New Rectangle(0, 0, 34, 50), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tfx.Dispose()
                     End If
                 Next
             Next
