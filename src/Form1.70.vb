@@ -75,6 +75,8 @@ Partial Public Class Form1
                         ' The 16 × 44 destination rectangle is centred on the projectile, matching
                         ' the rotation point.
                         g.DrawImage(PicSt2_Sfs0_6_Val03.Image, New Rectangle(New Point(ch_Teki1_1_YW_BW_V2_Val1_0_0_x(i, j) - 8, ch_Teki1_1_YW_BW_V2_Val1_0_0_y(i, j) - 22), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        r.Dispose()
                     End If
                 Next
             Next
@@ -88,6 +90,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = r
                         g.DrawImage(PicSt2_Fbs1_6_Val01.Image, New Rectangle(New Point(ch_Teki1_1_YW_BW_V2_Val1_0_0_x(i, j) - 8, ch_Teki1_1_YW_BW_V2_Val1_0_0_y(i, j) - 24), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        r.Dispose()
                     End If
                 Next
             Next
@@ -104,6 +108,8 @@ Partial Public Class Form1
                         g.Transform = r
                         ' The stage 5 image is 20 × 48 and centred the same way.
                         g.DrawImage(PicSt5_Sfs2_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_YW_BW_V2_Val1_0_0_x(i, j) - 10, ch_Teki1_1_YW_BW_V2_Val1_0_0_y(i, j) - 24), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        r.Dispose()
                     End If
                 Next
             Next
@@ -329,6 +335,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = r
                         g.DrawImage(PicSt2_Sfs0_6_Val03.Image, New Rectangle(New Point(ch_Teki1_1_YW_BW_V2_Val2_0_0_x(i, j) - 8, ch_Teki1_1_YW_BW_V2_Val2_0_0_y(i, j) - 22), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        r.Dispose()
                     End If
                 Next
             Next
@@ -341,6 +349,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = r
                         g.DrawImage(PicSt2_Fbs1_6_Val01.Image, New Rectangle(New Point(ch_Teki1_1_YW_BW_V2_Val2_0_0_x(i, j) - 8, ch_Teki1_1_YW_BW_V2_Val2_0_0_y(i, j) - 24), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        r.Dispose()
                     End If
                 Next
             Next
@@ -357,6 +367,8 @@ Partial Public Class Form1
                         g.Transform = r
                         ' The stage 5 image here is 22 × 46, centred on the projectile.
                         g.DrawImage(PicSt5_Sfs2_6_Val04.Image, New Rectangle(New Point(ch_Teki1_1_YW_BW_V2_Val2_0_0_x(i, j) - 11, ch_Teki1_1_YW_BW_V2_Val2_0_0_y(i, j) - 23), New Size(22, 46)), New Rectangle(New Point(0, 0), New Size(22, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        r.Dispose()
                     End If
                 Next
             Next
