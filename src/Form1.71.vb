@@ -204,6 +204,8 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Teki1_1_YW_BW_V2_Val3_0_0_x(i, j) - 8, ch_Teki1_1_YW_BW_V2_Val3_0_0_y(i, j) - 22), New Size(16, 44)),
                        New Rectangle(New Point(0, 0), New Size(16, 44)),
                        GraphicsUnit.Pixel)
+                        g_06.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -219,6 +221,8 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Teki1_1_YW_BW_V2_Val3_0_0_x(i, j) - 8, ch_Teki1_1_YW_BW_V2_Val3_0_0_y(i, j) - 24), New Size(16, 48)),
                        New Rectangle(New Point(0, 0), New Size(16, 48)),
                        GraphicsUnit.Pixel)
+                        g_06.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -416,6 +420,8 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) - 8, ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) - 22), New Size(16, 44)),
                        New Rectangle(New Point(0, 0), New Size(16, 44)),
                        GraphicsUnit.Pixel)
+                        g_06.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -430,6 +436,8 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) - 8, ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) - 24), New Size(16, 48)),
                        New Rectangle(New Point(0, 0), New Size(16, 48)),
                        GraphicsUnit.Pixel)
+                        g_06.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
