@@ -231,6 +231,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(PicSt2_Sfs0_6_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_BW_V2_Val5_0_0_x(Kazu0, Kazu1) - 8), CInt(ch_Teki1_1_YW_BW_V2_Val5_0_0_y(Kazu0, Kazu1) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -409,6 +411,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         g.DrawImage(PicSt2_Sfs0_6_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) - 8), CInt(ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
