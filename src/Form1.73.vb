@@ -268,6 +268,8 @@ Partial Public Class Form1
 
                         g.DrawImage(Me.PicSt1_Sfs2_7_Val01.Image, New Rectangle(p, New Size(20, 46)), _
                              New Rectangle(0, 0, 20, 46), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
 
                 Next
@@ -290,6 +292,8 @@ Partial Public Class Form1
 
                         g.DrawImage(Me.PicSt1_Fbs0_8_Val01.Image, New Rectangle(p, New Size(16, 48)), _
                              New Rectangle(0, 0, 16, 48), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
 
                 Next
@@ -519,6 +523,8 @@ Partial Public Class Form1
                         ' Same as the row 56 drawing in Val0, but with the Val02 image.
                         g.DrawImage(Me.PicSt1_Fbs0_8_Val02.Image, New Rectangle(p, New Size(16, 48)), _
                              New Rectangle(0, 0, 16, 48), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
 
                 Next
