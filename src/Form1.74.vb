@@ -168,6 +168,8 @@ Partial Public Class Form1
 						grph = System.Drawing.Graphics.FromImage(CanvasWork)
 						grph.Transform = matrix
 						grph.DrawImage(Me.PicSt1_Fbs0_8_Val03.Image, New System.Drawing.Rectangle(New Point(CInt(ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(j, j1) - 8), CInt(ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(j, j1) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+						grph.Dispose()
+						matrix.Dispose()
 					End If
 				Next 
 			Next 
