@@ -53,6 +53,8 @@ Partial Public Class Form1
                         ' pixels, so the image is not scaled. The source starts at (0, 0), so only
                         ' that top-left area of the picture is used.
                         pict.DrawImage(PicSt1_Sfs0_2_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        pict.Dispose()
+                        RotMat.Dispose()
                     End If
                 Next
             Next
@@ -65,6 +67,8 @@ Partial Public Class Form1
                         pict.Transform = RotMat
 
                         pict.DrawImage(PicSt1_Sfs0_2_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        pict.Dispose()
+                        RotMat.Dispose()
                     End If
                 Next
             Next
@@ -88,6 +92,8 @@ Partial Public Class Form1
                         If i >= 39 And i <= 54 Then
                             pict.DrawImage(PicSt1_Jfs0_0_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 21)), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
                         End If
+                        pict.Dispose()
+                        RotMat.Dispose()
 
                     End If
                 Next
@@ -133,6 +139,8 @@ Partial Public Class Form1
                         If i = 56 Then
                             pict.DrawImage(PicSt2_Fbs1_12_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 11), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 25)), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
                         End If
+                        pict.Dispose()
+                        RotMat.Dispose()
 
                     End If
                 Next
@@ -163,6 +171,8 @@ Partial Public Class Form1
                         If i >= 37 And i <= 40 Then
                             pict.DrawImage(PicSt3_Sfs1_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 19), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 24)), New Size(38, 48)), New Rectangle(New Point(0, 0), New Size(38, 48)), GraphicsUnit.Pixel)
                         End If
+                        pict.Dispose()
+                        RotMat.Dispose()
 
                     End If
                 Next
@@ -186,6 +196,8 @@ Partial Public Class Form1
                         pict.Transform = RotMat
 
                         pict.DrawImage(PicSt4_HouTuno0_0_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 23)), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
+                        pict.Dispose()
+                        RotMat.Dispose()
                     End If
                 Next
             Next
@@ -198,6 +210,8 @@ Partial Public Class Form1
                         pict.Transform = RotMat
 
                         pict.DrawImage(PicSt4_Sfs0_2_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 21)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                        pict.Dispose()
+                        RotMat.Dispose()
                     End If
                 Next
             Next
@@ -215,6 +229,8 @@ Partial Public Class Form1
                         If i = 27 Then
                             pict.DrawImage(PicSt4_Sfs3_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
                         End If
+                        pict.Dispose()
+                        RotMat.Dispose()
 
                     End If
                 Next
@@ -248,6 +264,8 @@ Partial Public Class Form1
                         If i >= 14 And i <= 17 Then
                             pict.DrawImage(PicSt5_Sfs1_10_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - 23)), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
                         End If
+                        pict.Dispose()
+                        RotMat.Dispose()
 
                     End If
                 Next
