@@ -40,6 +40,8 @@ Partial Public Class Form1
 
                         'FBS1-2
                         g.DrawImage(PicSt2_Hou0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 13, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 20), New Size(26, 40)), New Rectangle(New Point(0, 0), New Size(26, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m2.Dispose()
 
 
                     End If
@@ -65,6 +67,8 @@ Partial Public Class Form1
 
                         'FBS1-2
                         g.DrawImage(PicSt2_Sfs0_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 10, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 22), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m2.Dispose()
 
 
                     End If
@@ -97,6 +101,8 @@ Partial Public Class Form1
                         If i = 56 Then
                             g.DrawImage(PicSt2_Fbs1_12_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 11, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 25), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m2.Dispose()
 
                     End If
                 Next
@@ -129,6 +135,8 @@ Partial Public Class Form1
                         If i >= 37 And i <= 40 Then
                             g.DrawImage(PicSt3_Sfs1_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 23, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 29), New Size(46, 58)), New Rectangle(New Point(0, 0), New Size(46, 58)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m2.Dispose()
 
                     End If
                 Next
@@ -156,6 +164,8 @@ Partial Public Class Form1
 
                         'sfs1-2
                         g.DrawImage(PicSt4_Sfs0_2_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 8, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 21), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m2.Dispose()
 
                     End If
                 Next
@@ -187,6 +197,8 @@ Partial Public Class Form1
                         If i = 27 Then
                             g.DrawImage(PicSt4_Sfs3_7_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 8, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 20), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m2.Dispose()
 
                     End If
                 Next
@@ -221,6 +233,8 @@ Partial Public Class Form1
                         If i >= 14 And i <= 17 Then
                             g.DrawImage(PicSt5_Sfs1_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 11, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 23), New Size(22, 46)), New Rectangle(New Point(0, 0), New Size(22, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m2.Dispose()
 
                     End If
                 Next
