@@ -153,6 +153,8 @@ Partial Public Class Form1
                         ' The 20x44 sprite is offset by half its size (-10, -22), so (x, y) is its
                         ' centre. Every other draw call keeps the same half-size rule.
                         g.DrawImage(PicSt2_Sfs0_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) - 10), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -168,6 +170,8 @@ Partial Public Class Form1
                         ' centring.
                         If (ie0 >= 53 And ie0 <= 55) Then g.DrawImage(PicSt2_Sfs1_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) - 9), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) - 23)), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
                         If (ie0 = 56) Then g.DrawImage(PicSt2_Fbs1_12_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) - 11), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) - 25)), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -185,6 +189,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicSt4_Sfs0_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) - 8), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -204,6 +210,8 @@ Partial Public Class Form1
                         ' On stage 5, rows 10–13 and 14–17 use different sprites.
                         If (ie0 >= 10 And ie0 <= 13) Then g.DrawImage(PicSt5_Sfs0_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) - 9), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) - 20)), New Size(18, 40)), New Rectangle(New Point(0, 0), New Size(18, 40)), GraphicsUnit.Pixel)
                         If (ie0 >= 14 And ie0 <= 17) Then g.DrawImage(PicSt5_Sfs1_6_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) - 9), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) - 22)), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
