@@ -107,6 +107,8 @@ Partial Public Class Form1
                         ' The 20 x 44 destination is offset by half its size (10, 22), so the
                         ' sprite is centred on x, y.
                         Bitmap_Teki_g.DrawImage(PicSt2_Sfs0_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) - 10.0#, ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) - 22.0#), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        Bitmap_Teki_g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
                 ie0 += 1
@@ -124,6 +126,8 @@ Partial Public Class Form1
                         ' half the size: 9, 23 and 11, 25.
                         If ie0 >= 53 And ie0 <= 55 Then Bitmap_Teki_g.DrawImage(PicSt2_Sfs1_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) - 9.0#, ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) - 23.0#), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
                         If ie0 = 56 Then Bitmap_Teki_g.DrawImage(PicSt2_Fbs1_12_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) - 11.0#, ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) - 25.0#), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
+                        Bitmap_Teki_g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
                 ie0 += 1
@@ -141,6 +145,8 @@ Partial Public Class Form1
                         Bitmap_Teki_g = Graphics.FromImage(CanvasWork)
                         Bitmap_Teki_g.Transform = myMatrix
                         Bitmap_Teki_g.DrawImage(PicSt5_Sfs0_7_Val03.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) - 7.0#, ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) - 21.0#), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        Bitmap_Teki_g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
                 ie0 += 1
@@ -383,6 +389,8 @@ Partial Public Class Form1
                         Bitmap_Teki_g = Graphics.FromImage(CanvasWork)
                         Bitmap_Teki_g.Transform = myMatrix
                         Bitmap_Teki_g.DrawImage(PicSt2_Sfs0_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) - 10.0#, ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) - 22.0#), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        Bitmap_Teki_g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
                 ie0 += 1
@@ -398,6 +406,8 @@ Partial Public Class Form1
                         Bitmap_Teki_g.Transform = myMatrix
                         If ie0 >= 53 And ie0 <= 55 Then Bitmap_Teki_g.DrawImage(PicSt2_Sfs1_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) - 9.0#, ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) - 23.0#), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
                         If ie0 = 56 Then Bitmap_Teki_g.DrawImage(PicSt2_Fbs1_12_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) - 11.0#, ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) - 25.0#), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
+                        Bitmap_Teki_g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
                 ie0 += 1
