@@ -238,6 +238,8 @@ Partial Public Class Form1
                             New Rectangle(0, 0, 22, 50),
                             GraphicsUnit.Pixel
                         )
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
@@ -470,6 +472,8 @@ Partial Public Class Form1
                             New Rectangle(0, 0, 22, 50),
                             GraphicsUnit.Pixel
                         )
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
                 Next
