@@ -83,6 +83,8 @@ Partial Public Class Form1
                                   New Rectangle(New Point(0, 0),
                                                 New Size(22, 50)),
                                   GraphicsUnit.Pixel)
+                        g.Dispose()
+                        cMatrix.Dispose()
                     End If
                 Next
             Next
@@ -282,6 +284,8 @@ Partial Public Class Form1
                                   New Rectangle(New Point(0, 0),
                                                 New Size(22, 50)),
                                   GraphicsUnit.Pixel)
+                        g.Dispose()
+                        cMatrix.Dispose()
                     End If
                 Next
             Next
@@ -444,6 +448,8 @@ Partial Public Class Form1
                                   New Rectangle(New Point(0, 0),
                                                 New Size(20, 44)),
                                   GraphicsUnit.Pixel)
+                        g.Dispose()
+                        cMatrix.Dispose()
                     End If
                 Next
             Next
