@@ -126,6 +126,8 @@ Partial Public Class Form1
                         Gx.Transform = myMaxtrix
                         ' Source and destination sizes are equal, so the sprite is drawn unscaled.
                         Gx.DrawImage(PicSt3_Sfs2_13_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n) - 10), CInt(ch_Teki1_1_BW_R_V2_Val0_0_0_y(m, n) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        Gx.Dispose()
+                        myMaxtrix.Dispose()
 
                     End If
                 Next n
@@ -371,6 +373,8 @@ Partial Public Class Form1
                         Gx = Graphics.FromImage(CanvasWork)
                         Gx.Transform = myMaxtrix
                         Gx.DrawImage(PicSt3_Sfs2_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) - 10), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) - 29)), New Size(20, 58)), New Rectangle(New Point(0, 0), New Size(20, 58)), GraphicsUnit.Pixel)
+                        Gx.Dispose()
+                        myMaxtrix.Dispose()
 
                     End If
                 Next n
@@ -392,6 +396,8 @@ Partial Public Class Form1
                         Gx = Graphics.FromImage(CanvasWork)
                         Gx.Transform = myMatrix
                         Gx.DrawImage(PicSt4_HouTuno0_0_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) - 9), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) - 23)), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
+                        Gx.Dispose()
+                        myMatrix.Dispose()
 
                     End If
                 Next n
@@ -407,6 +413,8 @@ Partial Public Class Form1
                         Gx = Graphics.FromImage(CanvasWork)
                         Gx.Transform = myMaxtrix
                         Gx.DrawImage(PicSt4_Sfs1_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) - 7), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) - 22)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
+                        Gx.Dispose()
+                        myMaxtrix.Dispose()
 
                     End If
                 Next n
@@ -426,6 +434,8 @@ Partial Public Class Form1
                         Gx = Graphics.FromImage(CanvasWork)
                         Gx.Transform = myMaxtrix
                         Gx.DrawImage(PicSt5_Sfs3_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) - 9), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) - 21)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                        Gx.Dispose()
+                        myMaxtrix.Dispose()
 
                     End If
                 Next n
