@@ -262,6 +262,8 @@ Partial Public Class Form1
                             g1.Transform = m_Matrix1
                             g1.DrawImage(PicSt3_Sfs2_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_x(i, i1) - 20 / 2),
                                                                        CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_y(i, i1) - 58 / 2)), New Size(20, 58)), New Rectangle(New Point(0, 0), New Size(20, 58)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            m_Matrix1.Dispose()
                         End If
                 Next i1
             Next i
@@ -276,6 +278,8 @@ Partial Public Class Form1
                             g1.Transform = m_Matrix1
                             g1.DrawImage(PicSt4_HouTuno0_0_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_x(i, i1) - 18 / 2),
                                                                        CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_y(i, i1) - 46 / 2)), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            m_Matrix1.Dispose()
                         End If
                 Next i1
             Next i
@@ -290,6 +294,8 @@ Partial Public Class Form1
                             g1.Transform = m_Matrix1
                             g1.DrawImage(PicSt4_Sfs1_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_x(i, i1) - 14 / 2),
                                                                        CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_y(i, i1) - 44 / 2)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            m_Matrix1.Dispose()
                         End If
                 Next i1
             Next i
@@ -304,6 +310,8 @@ Partial Public Class Form1
                             g1.Transform = m_Matrix1
                             g1.DrawImage(PicSt5_Sfs3_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_x(i, i1) - 18 / 2),
                                                                        CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_y(i, i1) - 42 / 2)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            m_Matrix1.Dispose()
                         End If
                 Next i1
             Next i
