@@ -95,6 +95,8 @@ Partial Public Class Form1
                                      New Rectangle(New Point(ch_Teki1_1_BW_L_V5_Val0_0_0_x(i, j) - 10, ch_Teki1_1_BW_L_V5_Val0_0_0_y(i, j) - 29), New Size(20, 58)), _
                                      New Rectangle(New Point(0, 0), New Size(20, 58)), _
                                      GraphicsUnit.Pixel)
+                        G2.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -114,6 +116,8 @@ Partial Public Class Form1
                                      New Rectangle(New Point(ch_Teki1_1_BW_L_V5_Val0_0_0_x(i, j) - 9, ch_Teki1_1_BW_L_V5_Val0_0_0_y(i, j) - 23), New Size(18, 46)), _
                                      New Rectangle(New Point(0, 0), New Size(18, 46)), _
                                      GraphicsUnit.Pixel)
+                        G2.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -337,6 +341,8 @@ Partial Public Class Form1
                                      New Rectangle(New Point(ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) - 10, ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) - 29), New Size(20, 58)), _
                                      New Rectangle(New Point(0, 0), New Size(20, 58)), _
                                      GraphicsUnit.Pixel)
+                        G2.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -354,6 +360,8 @@ Partial Public Class Form1
                                      New Rectangle(New Point(ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) - 9, ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) - 23), New Size(18, 46)), _
                                      New Rectangle(New Point(0, 0), New Size(18, 46)), _
                                      GraphicsUnit.Pixel)
+                        G2.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
