@@ -154,6 +154,8 @@ Partial Public Class Form1
                         ' centred on (x, y).
                         g.DrawImage(PicSt3_Sfs2_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V7_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_BW_L_V7_Val0_0_0_y(i, j) - 29)), New Size(20, 58)),
                                     New Rectangle(0, 0, 20, 58), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Affine_Kaiten.Dispose()
 
                     End If
 
@@ -181,6 +183,8 @@ Partial Public Class Form1
                         ' The offsets of -10 and -23 centre the 20×46 sprite on (x, y).
                         g.DrawImage(PicSt5_Sfs3_3_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V7_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_BW_L_V7_Val0_0_0_y(i, j) - 23)), New Size(20, 46)),
                                     New Rectangle(0, 0, 20, 46), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Affine_Kaiten.Dispose()
 
                     End If
 
@@ -471,6 +475,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicSt3_Sfs2_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_BW_R_V7_Val0_0_0_y(i, j) - 29)), New Size(20, 58)),
                                     New Rectangle(0, 0, 20, 58), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Affine_Kaiten.Dispose()
 
                     End If
 
@@ -497,6 +503,8 @@ Partial Public Class Form1
 
                         g.DrawImage(PicSt5_Sfs3_3_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_BW_R_V7_Val0_0_0_y(i, j) - 23)), New Size(20, 46)),
                                     New Rectangle(0, 0, 20, 46), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Affine_Kaiten.Dispose()
 
                     End If
 
