@@ -158,6 +158,8 @@ Partial Public Class Form1
                     ' The 20x58 destination is centred on (x, y), which is also the pivot, so the
                     ' sprite turns in place.
                     g6.DrawImage(PicSt3_Sfs2_2_Val00.Image, New Rectangle(CType(ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) - 10, Integer), CType(ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) - 29, Integer), 20, 58), New Rectangle(0, 0, 20, 58), GraphicsUnit.Pixel)
+                    g6.Dispose()
+                    mtx5.Dispose()
                 End If
             Next
         Next
@@ -174,6 +176,8 @@ Partial Public Class Form1
                     g6.Transform = mtx5
                     ' The stage 4 sprite is 22x62, again centred on (x, y).
                     g6.DrawImage(PicSt4_Fbs3_11_Val01.Image, New Rectangle(CType(ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) - 11, Integer), CType(ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) - 31, Integer), 22, 62), New Rectangle(0, 0, 22, 62), GraphicsUnit.Pixel)
+                    g6.Dispose()
+                    mtx5.Dispose()
                 End If
             Next
         Next
@@ -362,6 +366,8 @@ Partial Public Class Form1
                     Dim g6 As Graphics = Graphics.FromImage(CanvasWork)
                     g6.Transform = mtx5
                     g6.DrawImage(PicSt3_Sfs2_2_Val00.Image, New Rectangle(CType(ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) - 10, Integer), CType(ch_Teki1_1_BW_R_V9_Val0_0_0_y(i, j) - 29, Integer), 20, 58), New Rectangle(0, 0, 20, 58), GraphicsUnit.Pixel)
+                    g6.Dispose()
+                    mtx5.Dispose()
                 End If
             Next
         Next
@@ -377,6 +383,8 @@ Partial Public Class Form1
                     Dim g6 As Graphics = Graphics.FromImage(CanvasWork)
                     g6.Transform = mtx5
                     g6.DrawImage(PicSt4_Fbs3_11_Val01.Image, New Rectangle(CType(ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) - 11, Integer), CType(ch_Teki1_1_BW_R_V9_Val0_0_0_y(i, j) - 31, Integer), 22, 62), New Rectangle(0, 0, 22, 62), GraphicsUnit.Pixel)
+                    g6.Dispose()
+                    mtx5.Dispose()
                 End If
             Next
         Next
