@@ -620,15 +620,21 @@ Partial Public Class Form1
         ' x 195. Ticks 1 to 40 draw nothing.
         If 41 <= ch_GameOver_Scnt And ch_GameOver_Scnt <= 80 Then
             ' D400 H200 -> D10xt5 H5xt5
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG + 200 - 1 * 5 * (ch_GameOver_Scnt - 41), (B480 - 70 - 130) / 2 + 70 + 30 - (2.5 * (ch_GameOver_Scnt - 41))), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+            Using gr As Graphics = Graphics.FromImage(CanvasWork)
+                gr.DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG + 200 - 1 * 5 * (ch_GameOver_Scnt - 41), (B480 - 70 - 130) / 2 + 70 + 30 - (2.5 * (ch_GameOver_Scnt - 41))), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+            End Using
         ElseIf 81 <= ch_GameOver_Scnt And ch_GameOver_Scnt <= 140 Then
             ' Hold phase, counter 81 to 140 (60 ticks): full 400 x 200, centred on the same
             ' point the zoom used. It goes straight from 390 x 195 on tick 80 to full size
             ' here.
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG, (B480 - 200) / 2), New Size(400, 200)), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+            Using gr As Graphics = Graphics.FromImage(CanvasWork)
+                gr.DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG, (B480 - 200) / 2), New Size(400, 200)), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+            End Using
         ElseIf 141 <= ch_GameOver_Scnt And ch_GameOver_Scnt <= 180 Then
             ' D400 H200 -> D100-4xt5 H50-2xt5
-            Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG + 1 * 5 * (ch_GameOver_Scnt - 141), (B480 - 70 - 130) / 2 + (1 * 2.5 * (ch_GameOver_Scnt - 141))), New Size(400 - 2 * 5 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+            Using gr As Graphics = Graphics.FromImage(CanvasWork)
+                gr.DrawImage(Img, New Rectangle(New Point((B270 - 400) / 2 + WG + 1 * 5 * (ch_GameOver_Scnt - 141), (B480 - 70 - 130) / 2 + (1 * 2.5 * (ch_GameOver_Scnt - 141))), New Size(400 - 2 * 5 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+            End Using
         ElseIf 181 <= ch_GameOver_Scnt Then
             ' Tick 181 draws nothing and ends the sequence. Setting ch_Jiki1_1_Active below 2
             ' stops DisplayGameOver1_1_1 from counting, and the counter starts again from 0
