@@ -14,6 +14,7 @@ Partial Public Class Form1
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 164 + Suu200 Then
             Dim CanvasGraphicGrp As Graphics = Graphics.FromImage(CanvasWork)
             CanvasGraphicGrp.DrawImage(ImageCg2, WG + 50, 90, 540, 540)
+            CanvasGraphicGrp.Dispose()
         End If
 
         ' The size shrinks by 15 per frame while x and y grow by 7.5, keeping the centre at (WG +
@@ -30,6 +31,7 @@ Partial Public Class Form1
             ' its own. Sharing one would rotate the later draws too.
             CanvasGraphicGrp.Transform = _matrix '座標変換したい場合
             CanvasGraphicGrp.DrawImage(ImageCg2, WG + 50 + 7.5F * (m_GameTime - (164 + Suu200)), 90 + 7.5F * (m_GameTime - (164 + Suu200)), 540 - 15 * (m_GameTime - (164 + Suu200)), 540 - 15 * (m_GameTime - (164 + Suu200)))
+            CanvasGraphicGrp.Dispose()
         End If
 
         ' Grows from zero around (640, 360) by 15 pixels and 10 degrees per frame. At t = 36 it is
@@ -41,11 +43,13 @@ Partial Public Class Form1
             Dim CanvasGraphicGrp As Graphics = Graphics.FromImage(CanvasWork)
             CanvasGraphicGrp.Transform = _matrix '座標変換したい場合
             CanvasGraphicGrp.DrawImage(ImageCg1, 640 - 7.5F * (m_GameTime - (1 + Suu200)), 360 - 7.5F * (m_GameTime - (1 + Suu200)), 15 * (m_GameTime - (1 + Suu200)), 15 * (m_GameTime - (1 + Suu200)))
+            CanvasGraphicGrp.Dispose()
         End If
 
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 50 + Suu200 Then
             Dim CanvasGraphicGrp As Graphics = Graphics.FromImage(CanvasWork)
             CanvasGraphicGrp.DrawImage(ImageCg1, WG + 50, 90, 540, 540)
+            CanvasGraphicGrp.Dispose()
         End If
         ' Slide-out: 0 goes left and 2 right at 70 px per frame, 1 goes up and 3 down at 50. By t
         ' = 70 the offset is 19*70 = 1330 or 19*50 = 950. Any other M_St makes ImageCg1 vanish
@@ -54,18 +58,22 @@ Partial Public Class Form1
             If M_St = 0 Then
                 Dim CanvasGraphicGrp As Graphics = Graphics.FromImage(CanvasWork)
                 CanvasGraphicGrp.DrawImage(ImageCg1, WG + 50 - 70 * (m_GameTime - (51 + Suu200)), 90, 540, 540)
+                CanvasGraphicGrp.Dispose()
             End If
             If M_St = 1 Then
                 Dim CanvasGraphicGrp As Graphics = Graphics.FromImage(CanvasWork)
                 CanvasGraphicGrp.DrawImage(ImageCg1, WG + 50, 90 - 50 * (m_GameTime - (51 + Suu200)), 540, 540)
+                CanvasGraphicGrp.Dispose()
             End If
             If M_St = 2 Then
                 Dim CanvasGraphicGrp As Graphics = Graphics.FromImage(CanvasWork)
                 CanvasGraphicGrp.DrawImage(ImageCg1, WG + 50 + 70 * (m_GameTime - (51 + Suu200)), 90, 540, 540)
+                CanvasGraphicGrp.Dispose()
             End If
             If M_St = 3 Then
                 Dim CanvasGraphicGrp As Graphics = Graphics.FromImage(CanvasWork)
                 CanvasGraphicGrp.DrawImage(ImageCg1, WG + 50, 90 + 50 * (m_GameTime - (51 + Suu200)), 540, 540)
+                CanvasGraphicGrp.Dispose()
             End If
         End If
 
@@ -141,119 +149,148 @@ Partial Public Class Form1
             Dim Pt001v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("STAFF ROLL", Fnt20, Sb01, Pt001v)
+            Canvas.Dispose()
         Else
             Dim Pt001v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("STAFF ROLL", Fnt20, Sb01, Pt001v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
             Dim Pt002v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 160 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Programing   J. Sample", Fnt20, Sb01, Pt002v)
+            Canvas.Dispose()
         Else
             Dim Pt002v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Programing   J. Sample", Fnt20, Sb01, Pt002v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
             Dim Pt003v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 320 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("CG   Jiro Sample", Fnt20, Sb01, Pt003v)
+            Canvas.Dispose()
         Else
             Dim Pt003v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("CG   Jiro Sample", Fnt20, Sb01, Pt003v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
             Dim Pt004v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 480 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("BGM  Example Composer", Fnt20, Sb01, Pt004v)
+            Canvas.Dispose()
         Else
             Dim Pt004v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("BGM  Example Composer", Fnt20, Sb01, Pt004v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
             Dim Pt005v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 640 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Produce  Example Producer", Fnt20, Sb01, Pt005v)
+            Canvas.Dispose()
         Else
             Dim Pt005v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Produce  Example Producer", Fnt20, Sb01, Pt005v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
             Dim Pt006v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 800 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Text  Example Writer", Fnt20, Sb01, Pt006v)
+            Canvas.Dispose()
         Else
             Dim Pt006v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Text  Example Writer", Fnt20, Sb01, Pt006v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
             Dim Pt007v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 960 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Test Play   Example Tester", Fnt20, Sb01, Pt007v)
+            Canvas.Dispose()
         Else
             Dim Pt007v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Test Play   Example Tester", Fnt20, Sb01, Pt007v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
             Dim Pt008v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1120 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Hp  BLUEFINCH HOME", Fnt20, Sb01, Pt008v)
+            Canvas.Dispose()
         Else
             Dim Pt008v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Hp  BLUEFINCH HOME", Fnt20, Sb01, Pt008v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
             Dim Pt009v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1280 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Hp  BLUEFINCH SHOOTERS", Fnt20, Sb01, Pt009v)
+            Canvas.Dispose()
         Else
             Dim Pt009v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Hp  BLUEFINCH SHOOTERS", Fnt20, Sb01, Pt009v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
             Dim Pt010v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1440 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Hp  BLUEFINCH MUSIC", Fnt20, Sb01, Pt010v)
+            Canvas.Dispose()
         Else
             Dim Pt010v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Hp  BLUEFINCH MUSIC", Fnt20, Sb01, Pt010v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
             Dim Pt011v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1600 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Blog  BLUEFINCH JOURNAL", Fnt20, Sb01, Pt011v)
+            Canvas.Dispose()
         Else
             Dim Pt011v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Blog  BLUEFINCH JOURNAL", Fnt20, Sb01, Pt011v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
             Dim Pt012v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1760 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Ci-en  BLUEFINCH", Fnt20, Sb01, Pt012v)
+            Canvas.Dispose()
         Else
             Dim Pt012v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("Ci-en  BLUEFINCH", Fnt20, Sb01, Pt012v)
+            Canvas.Dispose()
         End If
         If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
             Dim Pt013v As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1920 + Rnd.Next(10) - Rnd.Next(10))
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("(c)2026  BLUEFINCH", Fnt20, Sb01, Pt013v)
+            Canvas.Dispose()
         Else
             Dim Pt013v As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawString("(c)2026  BLUEFINCH", Fnt20, Sb01, Pt013v)
+            Canvas.Dispose()
         End If
+        Fnt20.Dispose()
+        Fnt30.Dispose()
+        Sb01.Dispose()
 
 
     End Sub
@@ -321,6 +358,7 @@ Partial Public Class Form1
                              New Size(360, 800)),
                              New Rectangle(New Point(0, 0), New Size(360, 800)),
                              GraphicsUnit.Pixel)
+            Canvas.Dispose()
         End If
         If m_GameTime >= 401 And m_GameTime <= 1200 Then
             Dim Canvas = Graphics.FromImage(CanvasWork)
@@ -331,6 +369,7 @@ Partial Public Class Form1
                              New Size(360, 800)),
                              New Rectangle(New Point(0, 0), New Size(360, 800)),
                              GraphicsUnit.Pixel)
+            Canvas.Dispose()
         End If
         ' Slides left 3 px per frame, reaching 3*399 = 1197 px left of the rest position at frame
         ' 1600. After that it is not drawn at all.
@@ -343,6 +382,7 @@ Partial Public Class Form1
                              New Size(360, 800)),
                              New Rectangle(New Point(0, 0), New Size(360, 800)),
                              GraphicsUnit.Pixel)
+            Canvas.Dispose()
         End If
 
     End Sub
