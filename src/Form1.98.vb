@@ -19,58 +19,59 @@ Partial Public Class Form1
         Dim PosY1 As Integer
         ' Shifts the whole top gauge block down 30 px, and 450 px more after F4 (m_Gage_Y).
         PosY1 = 30 + m_Gage_Y
+        Dim G As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
         Dim P1 As Pen = New Pen(Cl1, 2)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawEllipse(P1, 15 + S_WG, 25 + PosY1, 110, 110)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawEllipse(P1, 20 + S_WG, 30 + PosY1, 100, 100)
+        G.DrawEllipse(P1, 15 + S_WG, 25 + PosY1, 110, 110)
+        G.DrawEllipse(P1, 20 + S_WG, 30 + PosY1, 100, 100)
         Dim P2 As Pen = New Pen(Cl1, 10)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawEllipse(P2, 30 + S_WG, 40 + PosY1, 80, 80)
+        G.DrawEllipse(P2, 30 + S_WG, 40 + PosY1, 80, 80)
         ' The needle angle is 270 degrees plus 3.6 degrees per count, so it points straight up at
         ' 0 and makes one full turn every 100 counts, e.g. count 25 points right; radius 50 from
         ' the ellipse centre (70, 80 + PosY1).
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(P1, 70 + S_WG, 80 + PosY1, CInt(70 + S_WG + (50 * Math.Cos(Math.PI * (1.5 + (3.6 * ch_Jiki1_1_BonBon_Cnt) / 180)))), CInt(80 + PosY1 + (50 * Math.Sin(Math.PI * (1.5 + (3.6 * ch_Jiki1_1_BonBon_Cnt) / 180)))))
+        G.DrawLine(P1, 70 + S_WG, 80 + PosY1, CInt(70 + S_WG + (50 * Math.Cos(Math.PI * (1.5 + (3.6 * ch_Jiki1_1_BonBon_Cnt) / 180)))), CInt(80 + PosY1 + (50 * Math.Sin(Math.PI * (1.5 + (3.6 * ch_Jiki1_1_BonBon_Cnt) / 180)))))
         Dim F5 As Font = New Font("Geneva", 12, FontStyle.Bold)
         Dim VCl1 As SolidBrush = New SolidBrush(Cl1)
         Dim Point1 As PointF = (New Point(130 + S_WG, 50 + PosY1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI LIFE", F5, VCl1, Point1)
+        G.DrawString("JIKI LIFE", F5, VCl1, Point1)
         Dim P9 As Pen = New Pen(System.Drawing.Color.DarkOrange, 16)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(P9, 130 + S_WG, 80 + PosY1, 130 + S_WG + 120, 80 + PosY1)
+        G.DrawLine(P9, 130 + S_WG, 80 + PosY1, 130 + S_WG + 120, 80 + PosY1)
         Dim PN As Pen = New Pen(Cl1, 16)
         ' Counts 0..100 shrink the bar from 120 px to 0 (count 50 gives 60 px); the orange line
         ' drawn just before stays visible behind the emptied part.
-        If ch_Jiki1_1_BonBon_Cnt >= 0 And ch_Jiki1_1_BonBon_Cnt <= 100 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(PN, 130 + S_WG, 80 + PosY1, CInt(130 + S_WG + 120 - 1.2 * ch_Jiki1_1_BonBon_Cnt), 80 + PosY1)
+        If ch_Jiki1_1_BonBon_Cnt >= 0 And ch_Jiki1_1_BonBon_Cnt <= 100 Then G.DrawLine(PN, 130 + S_WG, 80 + PosY1, CInt(130 + S_WG + 120 - 1.2 * ch_Jiki1_1_BonBon_Cnt), 80 + PosY1)
         ' Counts 101..200 grow the bar back from 0 to 119 px (count 200 gives 1.2 * 99 = 118.8);
         ' outside 0..200 only the orange background shows.
-        If ch_Jiki1_1_BonBon_Cnt >= 101 And ch_Jiki1_1_BonBon_Cnt <= 200 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(PN, 130 + S_WG, 80 + PosY1, CInt(130 + S_WG + 1.2 * (ch_Jiki1_1_BonBon_Cnt - 101)), 80 + PosY1)
+        If ch_Jiki1_1_BonBon_Cnt >= 101 And ch_Jiki1_1_BonBon_Cnt <= 200 Then G.DrawLine(PN, 130 + S_WG, 80 + PosY1, CInt(130 + S_WG + 1.2 * (ch_Jiki1_1_BonBon_Cnt - 101)), 80 + PosY1)
 
         Dim F6 As Font = New Font("Geneva", 12, FontStyle.Bold)
         Dim VCl3 As SolidBrush = New SolidBrush(Cl1)
         Dim Point3 As PointF = (New Point(330 + S_WG, 50 + PosY1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString("GAME TIME", F6, VCl3, Point3)
+        G.DrawString("GAME TIME", F6, VCl3, Point3)
         Dim P13 As Pen = New Pen(System.Drawing.Color.Blue, 12)
         ' The blue background starts 10 px left of the progress bar and spans 210 px.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(P13, 320 + S_WG, 80 + PosY1, 330 + S_WG + 200, 80 + PosY1)
+        G.DrawLine(P13, 320 + S_WG, 80 + PosY1, 330 + S_WG + 200, 80 + PosY1)
         Dim P6 As Pen = New Pen(Cl1, 4)
         ' The bar grows 0.03 px per tick with no upper clamp, so it reaches the 200 px end of the
         ' blue line near tick 6667 and runs past it after that; the caller only draws from tick
         ' 201, so it starts at 6 px.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(P6, 330 + S_WG, 80 + PosY1, CInt(330 + S_WG + 0.03 * m_GameTime), 80 + PosY1)
+        G.DrawLine(P6, 330 + S_WG, 80 + PosY1, CInt(330 + S_WG + 0.03 * m_GameTime), 80 + PosY1)
 
         Dim F7 As Font = New Font("Geneva", 10, FontStyle.Bold)
         Dim VCl4 As SolidBrush = New SolidBrush(Cl1)
         Dim Point4 As PointF = (New Point(330 + S_WG, 90 + PosY1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString("PROCESS", F7, VCl4, Point4)
+        G.DrawString("PROCESS", F7, VCl4, Point4)
 
         Dim F8 As Font = New Font("Geneva", 10, FontStyle.Bold)
         Dim VCl5 As SolidBrush = New SolidBrush(Cl1)
         ' These labels and bars are placed relative to B480, 70 and 40 px above it, rather than at
         ' fixed rows.
         Dim Point5 As PointF = (New Point(20 + S_WG, B480 - 70))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString("SHOT : " & Str(ch_Jiki1_1_Shot1_1_Py_St), F8, VCl5, Point5)
+        G.DrawString("SHOT : " & Str(ch_Jiki1_1_Shot1_1_Py_St), F8, VCl5, Point5)
         Dim P14 As Pen = New Pen(Cl1, 16)
         ' Shot values 0..30 grow the bar 6 px per step up to 180 px; values 31..60 shrink it from
         ' 180 back to 6 px, so the gauge rises and falls; other values draw no bar.
-        If ch_Jiki1_1_Shot1_1_Py_St >= 0 And ch_Jiki1_1_Shot1_1_Py_St <= 30 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(P14, 20 + S_WG, B480 - 40, 20 + S_WG + 6 * ch_Jiki1_1_Shot1_1_Py_St, B480 - 40)
-        If ch_Jiki1_1_Shot1_1_Py_St >= 31 And ch_Jiki1_1_Shot1_1_Py_St <= 60 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(P14, 20 + S_WG, B480 - 40, (20 + S_WG + 180 - 6 * (ch_Jiki1_1_Shot1_1_Py_St - 31)), B480 - 40)
+        If ch_Jiki1_1_Shot1_1_Py_St >= 0 And ch_Jiki1_1_Shot1_1_Py_St <= 30 Then G.DrawLine(P14, 20 + S_WG, B480 - 40, 20 + S_WG + 6 * ch_Jiki1_1_Shot1_1_Py_St, B480 - 40)
+        If ch_Jiki1_1_Shot1_1_Py_St >= 31 And ch_Jiki1_1_Shot1_1_Py_St <= 60 Then G.DrawLine(P14, 20 + S_WG, B480 - 40, (20 + S_WG + 180 - 6 * (ch_Jiki1_1_Shot1_1_Py_St - 31)), B480 - 40)
 
         Dim F10 As Font = New Font("Geneva", 12, FontStyle.Bold)
         Dim VCl10 As SolidBrush = New SolidBrush(Cl1)
@@ -80,12 +81,16 @@ Partial Public Class Form1
         ' every bar lands on the same line in the same colour, so the visible length is the
         ' longest of them.
         For ch_Teki1_1_I As Integer = 0 To 64
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("BAKUHATU", F10, VCl10, Point10)
+            G.DrawString("BAKUHATU", F10, VCl10, Point10)
             ' Counts 0..10 grow a bar 18 px per step up to 180 px; counts 11..20 shrink it from
             ' 180 to 18 px.
-            If ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) >= 0 And ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) <= 10 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(P20, 420 + S_WG, B480 - 40, 420 + S_WG + 18 * ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I), B480 - 40)
-            If ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) >= 11 And ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) <= 20 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawLine(P20, 420 + S_WG, B480 - 40, (420 + S_WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) - 11)), B480 - 40)
+            If ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) >= 0 And ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) <= 10 Then G.DrawLine(P20, 420 + S_WG, B480 - 40, 420 + S_WG + 18 * ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I), B480 - 40)
+            If ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) >= 11 And ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) <= 20 Then G.DrawLine(P20, 420 + S_WG, B480 - 40, (420 + S_WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) - 11)), B480 - 40)
         Next ch_Teki1_1_I
+        P1.Dispose() : P2.Dispose() : P9.Dispose() : PN.Dispose() : P13.Dispose() : P6.Dispose() : P14.Dispose() : P20.Dispose()
+        F5.Dispose() : F6.Dispose() : F7.Dispose() : F8.Dispose() : F10.Dispose()
+        VCl1.Dispose() : VCl3.Dispose() : VCl4.Dispose() : VCl5.Dispose() : VCl10.Dispose()
+        G.Dispose()
 
     End Sub
 
