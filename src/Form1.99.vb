@@ -13,11 +13,13 @@ Partial Public Class Form1
         ' time begins.
         If m_GameTime >= -599 And m_GameTime <= 0 Then
 
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicGameSelect00.Image, WG, 0, B270, B480)
-            ' The cursor box is 92 x 44 (1871-1779 by 563-519). m_Boss_Game_On selects one of two
-            ' positions, and any value other than 0 or 1 draws no cursor.
-            If m_Boss_Game_On = 0 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicGameSelect01.Image, WG + 481, 459, (1871 - 1779), 563 - 519)
-            If m_Boss_Game_On = 1 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicGameSelect01.Image, WG + 486, 529, (1871 - 1779), 563 - 519)
+            Using gs As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gs.DrawImage(Me.PicGameSelect00.Image, WG, 0, B270, B480)
+                ' The cursor box is 92 x 44 (1871-1779 by 563-519). m_Boss_Game_On selects one of two
+                ' positions, and any value other than 0 or 1 draws no cursor.
+                If m_Boss_Game_On = 0 Then gs.DrawImage(Me.PicGameSelect01.Image, WG + 481, 459, (1871 - 1779), 563 - 519)
+                If m_Boss_Game_On = 1 Then gs.DrawImage(Me.PicGameSelect01.Image, WG + 486, 529, (1871 - 1779), 563 - 519)
+            End Using
 
         End If
 
@@ -67,6 +69,8 @@ Partial Public Class Form1
             ' so the image shrinks toward a fixed centre line. At t = 36: x = CInt(318.6) = 319, y
             ' = 0, width = B1280 - 637.2 rounded, height = B480*2 - 720.
             g.DrawImage(Img00, CInt(0 + 8.85 * (m_GameTime + 1200)), CInt(-360 + 10 * (m_GameTime + 1200)), CInt(B1280 - 17.7 * (m_GameTime + 1200)), B480 * 2 - 20 * (m_GameTime + 1200))
+            g.Dispose()
+            tranmat2.Dispose()
         End If
         If m_GameTime >= -1163 And m_GameTime <= -1000 Then
             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img00, WG, 0, B270, B480)
@@ -79,8 +83,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DisplayTitle00_Kabegami00(ByVal CanvasWork As System.Drawing.Bitmap, ByVal Img00 As System.Drawing.Image)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        Using gk As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            gk.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+            gk.DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        End Using
 
     End Sub
     ''' <summary>
@@ -94,8 +100,10 @@ Partial Public Class Form1
                 DisplayTitle00_Kabegami00(CanvasWork, Me.PicKabegami00.Image)
             Else
                 ' This fill uses fixed coordinates 0 and 960 with width 320, not WG and B270.
-                System.Drawing.Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, 320, B480)
-                System.Drawing.Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 960, 0, 320, B480)
+                Using gf As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    gf.FillRectangle(Brushes.Black, 0, 0, 320, B480)
+                    gf.FillRectangle(Brushes.Black, 960, 0, 320, B480)
+                End Using
             End If
         End If
         If m_Screen_No = 1 Then
@@ -114,11 +122,13 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Display_Ptn_Back_Wide_0_0(ByVal CanvasWork As System.Drawing.Bitmap, ByVal Img00 As System.Drawing.Image)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py - B480), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py - B480), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        Using gb As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            gb.DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py - B480), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+            gb.DrawImage(Img00, New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py - B480), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+            gb.DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+            gb.DrawImage(Img00, New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        End Using
 
     End Sub
     ''' <summary>
