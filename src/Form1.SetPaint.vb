@@ -40,6 +40,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         ' The 12x38 sprite is offset by half its size so it is centred on (x, y).
                         g.DrawImage(PicSt1_Sfs2_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_x(Kazu0, Kazu1) - 6), CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_y(Kazu0, Kazu1) - 19)), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -52,6 +54,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
                         g.DrawImage(PicSt1_Fbs0_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_x(Kazu0, Kazu1) - 20), CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_y(Kazu0, Kazu1) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 0), New Size(40, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -66,6 +70,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
                         g.DrawImage(PicSt3_Sfs0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_x(Kazu0, Kazu1) - 7), CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_y(Kazu0, Kazu1) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -83,6 +89,8 @@ Partial Public Class Form1
                         ' on (x, y).
                         If Kazu0 = 26 Then g.DrawImage(PicSt4_Sfs2_3_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_x(Kazu0, Kazu1) - 8), CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_y(Kazu0, Kazu1) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
                         If Kazu0 = 27 Then g.DrawImage(PicSt4_Sfs3_7_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_x(Kazu0, Kazu1) - 10), CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_y(Kazu0, Kazu1) - 20)), New Size(20, 40)), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -257,6 +265,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
                         g.DrawImage(PicSt1_Fbs0_11_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V3_Val1_0_0_x(Kazu0, Kazu1) - 33), CInt(ch_Teki1_1_Arm_R_V3_Val1_0_0_y(Kazu0, Kazu1) - 35)), New Size(66, 70)), New Rectangle(New Point(0, 0), New Size(66, 70)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
