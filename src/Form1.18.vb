@@ -60,6 +60,7 @@ Partial Public Class Form1
                             g1.DrawImage(PicZak1_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 3, ch_Teki1_1_Py(i) - 5 + 8 - 4 * ch_Teki1_1_BkfCnt1_1(i)), New Size(36, 4 * ch_Teki1_1_BkfCnt1_1(i))), New Rectangle(New Point(0, 0), New Size(36, 40)), GraphicsUnit.Pixel) '背景
                             ' This is drawn after the strip so the body covers it.
                             g1.DrawImage(PicZak1.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
+                            g1.Dispose()
 
                         End If
 
@@ -82,9 +83,11 @@ Partial Public Class Form1
                             ' gives a 10 px strip starting at Py - 18.
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_0_Bkf00.Image, ch_Teki1_1_Px(i) + 9, ch_Teki1_1_Py(i) - 15 + 7 - 5 * ch_Teki1_1_BkfCnt1_1(i), 12, 5 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.Dispose()
 
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
+                            g1J1.Dispose()
 
                             '本体 左
                             g1J1 = Graphics.FromImage(CanvasWork)
@@ -94,17 +97,21 @@ Partial Public Class Form1
                             ' bottom stays at Py - 28 while it grows upward 7 px per BkfCnt1_1
                             ' step.
                             g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.Dispose()
                             g1J1 = Graphics.FromImage(CanvasWork)
                             ' The side body is drawn after its strip so it covers the strip where
                             ' opaque. The x expressions of the strip and the body share the spread
                             ' terms, so they must change together.
                             g1J1.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J1.Dispose()
 
                             '本体 右
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.Dispose()
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J1.Dispose()
 
                         End If
 
@@ -127,29 +134,37 @@ Partial Public Class Form1
                             ' arm hatches and arms added below.
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_0_Bkf00.Image, ch_Teki1_1_Px(i) + 9, ch_Teki1_1_Py(i) - 15 + 7 - 5 * ch_Teki1_1_BkfCnt1_1(i), 12, 5 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.Dispose()
 
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
+                            g1J1.Dispose()
 
                             '本体 左
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.Dispose()
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J1.Dispose()
 
                             '本体 右
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.Dispose()
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J1.Dispose()
 
                             '（上下アームあり）
                             g1J1 = Graphics.FromImage(CanvasWork)
                             ' Hatches spread at half the side parts' rate, 0.4 * Rt1_2 against
                             ' 0.8, so they trail the sides as the vehicle opens out.
                             g1J1.DrawImage(PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 37, 40, 50)    '上下アームハッチ [左]
+                            g1J1.Dispose()
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 37, 40, 50)    '上下アームハッチ [右]
+                            g1J1.Dispose()
 
                             '上下アームダメージ＆ハッチダメージPic（二重）　　※ハッチ falseは無し 
                             g1J1 = Graphics.FromImage(CanvasWork)
@@ -160,12 +175,16 @@ Partial Public Class Form1
                             ' px in, half the 50 px arm, as it widens. Its bottom stays 16 px
                             ' below the arm's top.
                             g1J1.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.Dispose()
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
+                            g1J1.Dispose()
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.Dispose()
                             g1J1 = Graphics.FromImage(CanvasWork)
                             g1J1.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
+                            g1J1.Dispose()
 
                         End If
 
@@ -206,6 +225,7 @@ Partial Public Class Form1
                             '本体 右
                             g1J2.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J2.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
+                            g1J2.Dispose()
 
                         End If
 
@@ -252,6 +272,7 @@ Partial Public Class Form1
                             g1J2.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
                             g1J2.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J2.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
+                            g1J2.Dispose()
 
                         End If
 
@@ -308,6 +329,7 @@ Partial Public Class Form1
 
                             '真左アーム
                             g1J3.DrawImage(PicSt1_Sfs2_2.Image, CInt(ch_Teki1_1_Px(i) - 11 - 26 - 0.2 * ch_Teki1_1_Rt1_2(i) - 0.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 5 + 26 + 13 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 52, 76)
+                            g1J3.Dispose()
 
                             '上下アーム　左アーム倒れ
                             Dim g1J4 As System.Drawing.Graphics      '配置
@@ -324,6 +346,7 @@ Partial Public Class Form1
 
                             '真右アーム
                             g1J4.DrawImage(PicSt1_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 11 + 26 + 0.2 * ch_Teki1_1_Rt1_2(i) + 0.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 5 + 26 + 13 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 52, 76)
+                            g1J4.Dispose()
 
                             '上下アーム　右アームハッチ倒れ 
                             Dim g1J5 As System.Drawing.Graphics
@@ -340,6 +363,7 @@ Partial Public Class Form1
 
                             '左アームハッチ
                             g1J5.DrawImage(PicSt1_Sfs2_1.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 5 + 26 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 40, 40)
+                            g1J5.Dispose()
 
                             '上下アーム　左アームハッチ倒れ
                             Dim g1J6 As System.Drawing.Graphics
@@ -353,6 +377,7 @@ Partial Public Class Form1
 
                             '右アームハッチ
                             g1J6.DrawImage(PicSt1_Sfs2_1.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 5 + 26 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 40, 40)
+                            g1J6.Dispose()
 
                             '-----------------------------------------
                             '背景上
@@ -364,13 +389,16 @@ Partial Public Class Form1
                             ' stay upright; only the parts drawn through the matrices tilt. The
                             ' tracks are drawn after the arms and hatches, so they cover them.
                             g1.DrawImage(PicZak1.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
+                            g1.Dispose()
                             '左右キャタピラ上下 - 円盤左右部
                             g1 = Graphics.FromImage(CanvasWork)
                             ' The tracks spread by 0.2 * Rt1_2 + 1.2 * Rt1_3; Rt1_3 = 5 moves each
                             ' one 6 px outward.
                             g1.DrawImage(PicSt1_Sfs2_4.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 5 - 34, 40, 60)
+                            g1.Dispose()
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.DrawImage(PicSt1_Sfs2_4.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 5 - 34, 40, 60)
+                            g1.Dispose()
 
                             'タンク本体 - ダメージ(BkfCnt1_2) + 通常Pic
                             g1 = Graphics.FromImage(CanvasWork)
@@ -379,8 +407,10 @@ Partial Public Class Form1
                             ' whole chain of terms, so they must change together or the leads turn
                             ' about a point off their body.
                             g1.DrawImage(PicSt1_Sfs2_9.Image, CInt(ch_Teki1_1_Px(i) - 11 - 26 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i) - 0.5 * ch_Teki1_1_Rt1_5(i) - 28), ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5, 52, 116)
+                            g1.Dispose()
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.DrawImage(PicSt1_Sfs2_10.Image, CInt(ch_Teki1_1_Px(i) - 11 + 26 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i) + 0.5 * ch_Teki1_1_Rt1_5(i) + 28), ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5, 52, 116)
+                            g1.Dispose()
 
                             'リード　下部
                             Dim g1J7 As System.Drawing.Graphics
@@ -397,6 +427,7 @@ Partial Public Class Form1
 
                             '左下リード
                             g1J7.DrawImage(PicSt1_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i) - 0.5 * ch_Teki1_1_Rt1_5(i) - 28 - 19), ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5 + 71, 40, 120)
+                            g1J7.Dispose()
 
                             'リード　下部
                             Dim g1J8 As System.Drawing.Graphics
@@ -410,6 +441,7 @@ Partial Public Class Form1
 
                             '右下リード
                             g1J8.DrawImage(PicSt1_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i) + 0.5 * ch_Teki1_1_Rt1_5(i) + 28 + 19), ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5 + 71, 40, 120)
+                            g1J8.Dispose()
 
 
                             'パレット　左
@@ -428,6 +460,7 @@ Partial Public Class Form1
 
                             '左大パレット
                             g1J9.DrawImage(PicSt1_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 5 - 34 - 16, 140, 50)
+                            g1J9.Dispose()
 
                             'パレット　右
                             Dim g1J10 As System.Drawing.Graphics     '配置
@@ -443,6 +476,7 @@ Partial Public Class Form1
 
                             '右大パレット
                             g1J10.DrawImage(PicSt1_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 5 - 34 - 16, 140, 50)
+                            g1J10.Dispose()
 
                             '大砲台　砲台頭　※ch_Teki1_1_Rt1_10(i)で傾率を指定する。aを傾けると言う意味
                             Dim g1J11 As System.Drawing.Graphics      '配置
@@ -460,6 +494,7 @@ Partial Public Class Form1
                             g1J11.DrawImage(PicSt1_Sfs2_8_Bkf00.Image, ch_Teki1_1_Px(i) + 7, ch_Teki1_1_Py(i) - 5 - 21 + 18 - 60 + 6 * ch_Teki1_1_BkfCnt1_1(i), 16, 60 - 6 * ch_Teki1_1_BkfCnt1_1(i))
                             ' This is drawn after the strip so the gun covers it.
                             g1J11.DrawImage(PicSt1_Sfs2_8.Image, ch_Teki1_1_Px(i), ch_Teki1_1_Py(i) - 5 - 21, 30, 40)
+                            g1J11.Dispose()
 
                             '左大砲台　砲台　※ch_Teki1_1_Rt1_10(i)で傾率を指定する。aを傾けると言う意味
                             Dim g1J12 As System.Drawing.Graphics      '配置
@@ -498,6 +533,7 @@ Partial Public Class Form1
                             g1J12.DrawImage(PicSt1_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i) - 0.5 * ch_Teki1_1_Rt1_5(i)), _
                                     ch_Teki1_1_Py(i) - 5 - 34 - 16 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i), _
                                     60, 170)
+                            g1J12.Dispose()
 
 
                             '右大砲台　砲台　※ch_Teki1_1_Rt1_10(i)で傾率を指定する。aを傾けると言う意味
@@ -527,6 +563,7 @@ Partial Public Class Form1
                             g1J14.DrawImage(PicSt1_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i) + 0.5 * ch_Teki1_1_Rt1_5(i)), _
                                     ch_Teki1_1_Py(i) - 5 - 34 - 16 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i), _
                                     60, 170)
+                            g1J14.Dispose()
 
                         End If
 
@@ -553,6 +590,7 @@ Partial Public Class Form1
                             ' The gun body and side parts use fresh untransformed Graphics; only
                             ' the arm pallets below are rotated.
                             g1J8.DrawImage(PicJiki1.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
+                            g1J8.Dispose()
 
                             'BkfCntで高さを抑える(可変)
                             '左　ダメージPic + 通常Pic
@@ -561,22 +599,28 @@ Partial Public Class Form1
                             ' at Py - 22. The sides spread at 0.5 * Rt1_2, slower than the tanks'
                             ' 0.8.
                             g1J8.DrawImage(PicSt1_Sfs3_1_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 23 + 16 - 9 * ch_Teki1_1_BkfCnt1_1(i), 14, 9 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J8.Dispose()
                             g1J8 = Graphics.FromImage(CanvasWork)
                             g1J8.DrawImage(PicSt1_Sfs3_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 23, 50, 60)
+                            g1J8.Dispose()
 
                             '右　ダメージPic + 通常Pic
                             g1J8 = Graphics.FromImage(CanvasWork)
                             g1J8.DrawImage(PicSt1_Sfs3_1_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 23 + 16 - 9 * ch_Teki1_1_BkfCnt1_1(i), 14, 9 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J8.Dispose()
                             g1J8 = Graphics.FromImage(CanvasWork)
                             g1J8.DrawImage(PicSt1_Sfs3_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 23, 50, 60)
+                            g1J8.Dispose()
 
                             'ダメージPic 通常Pic
                             g1J8 = Graphics.FromImage(CanvasWork)
                             ' The side pallets move out by 0.5 * Rt1_2 + 3.2 * Rt1_3. The rotated
                             ' arm pallets below use the same terms, so both must change together.
                             g1J8.DrawImage(PicSt1_Sfs3_2.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.5 * ch_Teki1_1_Rt1_2(i) - 3.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 23 + 26, 120, 50)
+                            g1J8.Dispose()
                             g1J8 = Graphics.FromImage(CanvasWork)
                             g1J8.DrawImage(PicSt1_Sfs3_3.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.5 * ch_Teki1_1_Rt1_2(i) + 3.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 23 + 26, 120, 50)
+                            g1J8.Dispose()
 
                             '機銃　接続アーム
                             If i = 38 Then
@@ -587,9 +631,11 @@ Partial Public Class Form1
                                 ' Only slot 38 carries the connecting arms, the waiting big guns
                                 ' and the centre piece; slots 33-37 skip them.
                                 g1J8.DrawImage(PicSt1_Sfs4_6.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 36, 50, 120)
+                                g1J8.Dispose()
                                 '右　ダメージPic 通常Pic
                                 g1J8 = Graphics.FromImage(CanvasWork)
                                 g1J8.DrawImage(PicSt1_Sfs4_6.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 36, 50, 120)
+                                g1J8.Dispose()
 
                                 '　　　　　　　　　　砲頭上　　砲頭下　　接続アーム
                                 '待機用の大砲台左本体砲頭上　下接続アームPic
@@ -597,9 +643,11 @@ Partial Public Class Form1
                                 ' Rt1_4 moves the waiting guns outward 7.1 px per step on top of
                                 ' the pallet spread.
                                 g1J8.DrawImage(PicSt1_Sfs4_7.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(i) - 3.2 * ch_Teki1_1_Rt1_3(i) - 7.1 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 23 + 26 - 55, 60, 160)
+                                g1J8.Dispose()
                                 '右　待機用の大砲台右本体砲頭上 砲頭下　接続アームPic
                                 g1J8 = Graphics.FromImage(CanvasWork)
                                 g1J8.DrawImage(PicSt1_Sfs4_8.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(i) + 3.2 * ch_Teki1_1_Rt1_3(i) + 7.1 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 23 + 26 - 55, 60, 160)
+                                g1J8.Dispose()
 
                                 '中央　ダメージPic 通常Pic
                                 g1J8 = Graphics.FromImage(CanvasWork)
@@ -607,8 +655,10 @@ Partial Public Class Form1
                                 ' is 60 - 6 * BkfCnt1_1 tall with its bottom fixed at Py - 89: 60
                                 ' px at count 0 and gone at 10.
                                 g1J8.DrawImage(PicSt1_Sfs4_6_Bkf00.Image, ch_Teki1_1_Px(i) + 8, ch_Teki1_1_Py(i) - 15 - 86 + 12 - 60 + 6 * ch_Teki1_1_BkfCnt1_1(i), 14, 60 - 6 * ch_Teki1_1_BkfCnt1_1(i))
+                                g1J8.Dispose()
                                 g1J8 = Graphics.FromImage(CanvasWork)
                                 g1J8.DrawImage(PicSt1_Sfs4_6.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15 - 86, 50, 120)
+                                g1J8.Dispose()
 
                                 '待機用の大砲台左砲頭　ch_Teki1_1_BkfCnt1_1対応。ch_Teki1_1_Rt1_7逆順対応の([0]3→[1]2→[2]1→[3]0)×(BkfCnt1_1のDrawImage毎で加算) 4
                                 ' - Drawtu3でBkfCnt1_1を1→2→3→4としており、この場合三段で四枚目が空位置のDrawtuとなっている。これを反対に加算する。
@@ -625,18 +675,22 @@ Partial Public Class Form1
                                                                                          ch_Teki1_1_Py(i) - 15 - 86 - 39 + 28 - 170 + 17 * ch_Teki1_1_BkfCnt1_1(i), _
                                                                                          CInt(80 - 6 - 6 - 6.8 * ch_Teki1_1_BkfCnt1_1(i)), _
                                                                                          170 - 17 * ch_Teki1_1_BkfCnt1_1(i))
+                                g1J8.Dispose()
 
                                 g1J8 = Graphics.FromImage(CanvasWork)
                                 g1J8.DrawImage(PicSt1_Sfs4_9.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 86 - 39, 80, 120)
+                                g1J8.Dispose()
                                 '右　ダメージPic 通常Pic
                                 g1J8 = Graphics.FromImage(CanvasWork)
                                 g1J8.DrawImage(PicSt1_Sfs4_9_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.3 * ch_Teki1_1_Rt1_2(i) + 6 + 3.4 * ch_Teki1_1_BkfCnt1_1(i)), _
                                                                                          ch_Teki1_1_Py(i) - 15 - 86 - 39 + 28 - 170 + 17 * ch_Teki1_1_BkfCnt1_1(i), _
                                                                                          CInt(80 - 6 - 6 - 6.8 * ch_Teki1_1_BkfCnt1_1(i)), _
                                                                                          170 - 17 * ch_Teki1_1_BkfCnt1_1(i))
+                                g1J8.Dispose()
 
                                 g1J8 = Graphics.FromImage(CanvasWork)
                                 g1J8.DrawImage(PicSt1_Sfs4_9.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 86 - 39, 80, 120)
+                                g1J8.Dispose()
 
                             End If
 
@@ -674,6 +728,7 @@ Partial Public Class Form1
                                                      ch_Teki1_1_Py(i) - 15 - 23 + 26 + 16 + 41, 20, 42)  'PowerMaxからの差分
 
                             End If
+                            g1J9.Dispose()
 
                             'ダメージPic 通常Pic
                             '----------------------------
@@ -703,6 +758,7 @@ Partial Public Class Form1
                                                      ch_Teki1_1_Py(i) - 15 - 23 + 26 + 16 + 41, 20, 42)  'PowerMaxからの差分
 
                             End If
+                            g1J10.Dispose()
 
                         End If
 
@@ -743,6 +799,7 @@ Partial Public Class Form1
                                 g1J3A.DrawImage(PicSt1_Jfs0_1.Image, ch_Teki1_1_Px(i) + 2, ch_Teki1_1_Py(i) - 15 + 40, 26, 66)     '26=14+6+6
 
                             End If
+                            g1J3A.Dispose()
 
                         End If
 
@@ -797,6 +854,7 @@ Partial Public Class Form1
                                 g1J14.DrawImage(PicSt1_Jfs0_1.Image, ch_Teki1_1_Px(i) + 2, ch_Teki1_1_Py(i) - 15 + 40, 26, 66)     '26=14+6+6
 
                             End If
+                            g1J14.Dispose()
 
 
                         End If

@@ -111,6 +111,7 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
                             End If
+                            g2.Dispose()
 
                         End If
 
@@ -150,6 +151,7 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
                             End If
+                            g2.Dispose()
 
                         End If
 
@@ -184,6 +186,7 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
                             End If
+                            g2.Dispose()
 
                         End If
 
@@ -220,6 +223,7 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
                             End If
+                            g2.Dispose()
 
                         End If
 
@@ -264,10 +268,13 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(Me.PicSt2_Hou0_5.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.6) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 + 69 + 47, 14, 46)
                             End If
+                            g2.Dispose()
 
 
                             '横ファイア砲０
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.6) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 40 + 69, 50, 120)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Hou0_3.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.6) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 40 + 69, 50, 120)
+                            End Using
 
                             '横ファイア砲６(ノズル)
                             Dim g3 As System.Drawing.Graphics
@@ -284,9 +291,12 @@ Partial Public Class Form1
                             Else
                                 g3.DrawImage(Me.PicSt2_Hou0_5.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.6) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 + 69 + 47, 14, 46)
                             End If
+                            g3.Dispose()
 
                             '上ファイア砲０
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_4.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.1) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 40 - 69, 50, 120)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Hou0_4.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.1) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 40 - 69, 50, 120)
+                            End Using
 
                             '上ファイア砲６(ノズル)
                             Dim g4 As System.Drawing.Graphics
@@ -307,9 +317,12 @@ Partial Public Class Form1
                             Else
                                 g4.DrawImage(Me.PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.1) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 - 69 + 26, 14, 46)
                             End If
+                            g4.Dispose()
 
                             '上ファイア砲０
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_4.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.1) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 40 - 69, 50, 120)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Hou0_4.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.1) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 40 - 69, 50, 120)
+                            End Using
 
 
                             '上ファイア砲６(ノズル)
@@ -327,6 +340,7 @@ Partial Public Class Form1
                             Else
                                 g5.DrawImage(Me.PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.1) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 - 69 + 26, 14, 46)
                             End If
+                            g5.Dispose()
 
 
                             Dim g6 As System.Drawing.Graphics
@@ -355,6 +369,7 @@ Partial Public Class Form1
                             Else
                                 g6.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
                             End If
+                            g6.Dispose()
 
 
                         End If
@@ -366,10 +381,14 @@ Partial Public Class Form1
                             Call Teki1_1_Kaihei2_8(nn)
 
                             '外套
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0_BKf00.Image, ch_Teki1_1_Px(nn) + 1, ch_Teki1_1_Py(nn) - 15 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(nn), 28, 7 * ch_Teki1_1_BkfCnt1_1(nn))
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Hou1_0_BKf00.Image, ch_Teki1_1_Px(nn) + 1, ch_Teki1_1_Py(nn) - 15 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(nn), 28, 7 * ch_Teki1_1_BkfCnt1_1(nn))
+                            End Using
 
                             '外套
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, ch_Teki1_1_Px(nn) - 10, ch_Teki1_1_Py(nn) - 15, 50, 60)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Hou1_0.Image, ch_Teki1_1_Px(nn) - 10, ch_Teki1_1_Py(nn) - 15, 50, 60)
+                            End Using
 
                             '外套　連結部
                             Dim g2 As System.Drawing.Graphics
@@ -394,6 +413,7 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(Me.PicSt2_Hou1_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn), ch_Teki1_1_Py(nn) - 15 + 45), New Size(15, 70)), New Rectangle(New Point(0, 0), New Size(15, 70)), GraphicsUnit.Pixel)
                             End If
+                            g2.Dispose()
 
                             '外套　連結部
                             Dim g3 As System.Drawing.Graphics
@@ -413,6 +433,7 @@ Partial Public Class Form1
                             Else
                                 g3.DrawImage(Me.PicSt2_Hou1_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) + 15, ch_Teki1_1_Py(nn) - 15 + 45), New Size(15, 70)), New Rectangle(New Point(15, 0), New Size(15, 70)), GraphicsUnit.Pixel)
                             End If
+                            g3.Dispose()
 
                         End If
 
@@ -525,6 +546,7 @@ Partial Public Class Form1
                                 g2.DrawImage(PicSt2_Sfs0_13.Image, CInt(ch_Teki1_1_Px(nn) - 25 - (40) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (3.5) * ch_Teki1_1_Rt1_4(nn) - 47 + 10), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35 + 9 + 36, 60, 80)
 
                             End If
+                            g2.Dispose()
 
                             'ライダー
                             Dim g3 As System.Drawing.Graphics
@@ -549,6 +571,7 @@ Partial Public Class Form1
                             Else
                                 g3.DrawImage(PicSt2_Sfs0_13.Image, CInt(ch_Teki1_1_Px(nn) - 25 + (40) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (3.5) * ch_Teki1_1_Rt1_4(nn) + 47 + 10), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35 + 9 + 36, 60, 80)
                             End If
+                            g3.Dispose()
 
 
                             '縦サーフェス０
@@ -584,6 +607,7 @@ Partial Public Class Form1
                                              ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 42, 34, 50)
 
                             End If
+                            g4.Dispose()
 
 
                             '縦サーフェス０
@@ -613,6 +637,7 @@ Partial Public Class Form1
                                              CInt(ch_Teki1_1_Px(nn) - 25 + (40) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + 15 + 8), _
                                              ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 42, 34, 50)
                             End If
+                            g5.Dispose()
 
                         End If
 
@@ -640,6 +665,7 @@ Partial Public Class Form1
                             g2.DrawImage(Me.PicSt2_Hou2_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) + 6, ch_Teki1_1_Py(nn) - 10 + 14 - 7 * ch_Teki1_1_BkfCnt1_1(nn)), New Size(18, 7 * ch_Teki1_1_BkfCnt1_1(nn))), New Rectangle(New Point(0, 0), New Size(18, 56)), GraphicsUnit.Pixel)
 
                             g2.DrawImage(Me.PicSt2_Hou2_0.Image, ch_Teki1_1_Px(nn) - 10, ch_Teki1_1_Py(nn) - 10, 50, 50)
+                            g2.Dispose()
 
 
                             Dim g3 As System.Drawing.Graphics
@@ -661,6 +687,7 @@ Partial Public Class Form1
                             Else
                                 g3.DrawImage(Me.PicSt2_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) - 4, ch_Teki1_1_Py(nn) - 10 + 45), New Size(19, 78)), New Rectangle(New Point(0, 0), New Size(19, 78)), GraphicsUnit.Pixel)
                             End If
+                            g3.Dispose()
 
                             Dim g4 As System.Drawing.Graphics
                             Dim mtx_R4 As New System.Drawing.Drawing2D.Matrix
@@ -677,6 +704,7 @@ Partial Public Class Form1
                             Else
                                 g4.DrawImage(Me.PicSt2_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) - 4 + 19, ch_Teki1_1_Py(nn) - 10 + 45), New Size(19, 78)), New Rectangle(New Point(19, 0), New Size(19, 78)), GraphicsUnit.Pixel)
                             End If
+                            g4.Dispose()
 
                         End If
 
@@ -723,6 +751,7 @@ Partial Public Class Form1
                             g0.Transform = mtx_R0
 
                             g0.DrawImage(Me.PicSt2_Hou3_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 + 21, 50, 100)
+                            g0.Dispose()
 
                             Dim gm2 As System.Drawing.Graphics
                             Dim mtxm_R2 As New System.Drawing.Drawing2D.Matrix
@@ -734,10 +763,12 @@ Partial Public Class Form1
                             gm2.Transform = mtxm_R2
 
                             gm2.DrawImage(Me.PicSt2_Hou3_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 + 21, 50, 100)
+                            gm2.Dispose()
 
 
                             'ライダー
                             g2.DrawImage(Me.PicSt2_Hou2_0.Image, ch_Teki1_1_Px(nn) - 10, ch_Teki1_1_Py(nn) - 10, 50, 50)
+                            g2.Dispose()
 
 
                             '発射管０－２
@@ -767,6 +798,7 @@ Partial Public Class Form1
                                 Else
                                     g4.DrawImage(Me.PicSt2_Hou3_3.Image, ch_Teki1_1_Px(nn) - 16, ch_Teki1_1_Py(nn) - 10 - 41 + 49, 62, 68)
                                 End If
+                                g4.Dispose()
 
                             End If
 
@@ -791,6 +823,7 @@ Partial Public Class Form1
                                 Else
                                     g4.DrawImage(Me.PicSt2_Hou3_3.Image, ch_Teki1_1_Px(nn) - 16, ch_Teki1_1_Py(nn) - 10 - 41 + 49, 62, 68)
                                 End If
+                                g4.Dispose()
 
 
                             End If
@@ -821,6 +854,7 @@ Partial Public Class Form1
                             g2.Transform = mtx_R2
 
                             g2.DrawImage(Me.PicSt2_Sfs1_2.Image, ch_Teki1_1_Px(nn) - 15 - 30 - (ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 37 + 92, 60, 286)
+                            g2.Dispose()
 
 
                             Dim g3 As System.Drawing.Graphics
@@ -833,50 +867,77 @@ Partial Public Class Form1
                             g3.Transform = mtx_R3
 
                             g3.DrawImage(Me.PicSt2_Sfs1_2.Image, ch_Teki1_1_Px(nn) - 15 + 30 + (ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 37 + 92, 60, 286)
+                            g3.Dispose()
 
 
                             'サーフェス１(船体)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt2_Sfs1_0.Image, ch_Teki1_1_Px(nn) - 10, ch_Teki1_1_Py(nn) - 10, 50, 50)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(Me.PicSt2_Sfs1_0.Image, ch_Teki1_1_Px(nn) - 10, ch_Teki1_1_Py(nn) - 10, 50, 50)
+                            End Using
 
 
                             '縦サーフェス0-2片側１　バルカン1(補正)　20 -> 0 -> -20
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_1_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn) + 16), ch_Teki1_1_Py(nn) - 10 - 37 + ch_Back1_0_0_Obj00_MAX - 12 * ch_Teki1_1_BkfCnt1_1(nn), 18, 12 * ch_Teki1_1_BkfCnt1_1(nn))
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs1_1_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn) + 16), ch_Teki1_1_Py(nn) - 10 - 37 + ch_Back1_0_0_Obj00_MAX - 12 * ch_Teki1_1_BkfCnt1_1(nn), 18, 12 * ch_Teki1_1_BkfCnt1_1(nn))
+                            End Using
 
                             '縦サーフェス0-2片側１
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt2_Sfs1_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 37, 50, 120)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(Me.PicSt2_Sfs1_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 37, 50, 120)
+                            End Using
 
                             '縦サーフェス0-2片側１　バルカン1(補正)　20 -> 0 -> -20
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_1_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.4) * ch_Teki1_1_Rt1_2(nn) + 16), ch_Teki1_1_Py(nn) - 10 - 37 + ch_Back1_0_0_Obj00_MAX - 12 * ch_Teki1_1_BkfCnt1_1(nn), 18, 12 * ch_Teki1_1_BkfCnt1_1(nn))
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs1_1_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.4) * ch_Teki1_1_Rt1_2(nn) + 16), ch_Teki1_1_Py(nn) - 10 - 37 + ch_Back1_0_0_Obj00_MAX - 12 * ch_Teki1_1_BkfCnt1_1(nn), 18, 12 * ch_Teki1_1_BkfCnt1_1(nn))
+                            End Using
 
                             '縦サーフェス0-2片側１
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt2_Sfs1_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 37, 50, 120)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(Me.PicSt2_Sfs1_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 37, 50, 120)
+                            End Using
 
 
                             'メイン縦サーフェス0-1　バルカン2(補正)　20 -> 0
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_2_Bkf00.Image, ch_Teki1_1_Px(nn) - 2, ch_Teki1_1_Py(nn) - 10 - 37 - 94 + 46 - 11 * ch_Teki1_1_BkfCnt1_1(nn), 34, 11 * ch_Teki1_1_BkfCnt1_1(nn))
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs1_2_Bkf00.Image, ch_Teki1_1_Px(nn) - 2, ch_Teki1_1_Py(nn) - 10 - 37 - 94 + 46 - 11 * ch_Teki1_1_BkfCnt1_1(nn), 34, 11 * ch_Teki1_1_BkfCnt1_1(nn))
+                            End Using
 
                             'メイン縦サーフェス0-1
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_2.Image, ch_Teki1_1_Px(nn) - 15, ch_Teki1_1_Py(nn) - 10 - 37 - 94, 60, 286)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs1_2.Image, ch_Teki1_1_Px(nn) - 15, ch_Teki1_1_Py(nn) - 10 - 37 - 94, 60, 286)
+                            End Using
 
                             '縦サーフェス０大化３　メインエンジン部左
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_3.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn) - (3.9) * ch_Teki1_1_Rt1_3(nn)), ch_Teki1_1_Py(nn) - 10 - 37 - 26, 50, 100)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs1_3.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn) - (3.9) * ch_Teki1_1_Rt1_3(nn)), ch_Teki1_1_Py(nn) - 10 - 37 - 26, 50, 100)
+                            End Using
 
                             '縦サーフェス０側面
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_4.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.4) * ch_Teki1_1_Rt1_2(nn) + (3.9) * ch_Teki1_1_Rt1_3(nn)), ch_Teki1_1_Py(nn) - 10 - 37 - 26, 50, 100)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs1_4.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.4) * ch_Teki1_1_Rt1_2(nn) + (3.9) * ch_Teki1_1_Rt1_3(nn)), ch_Teki1_1_Py(nn) - 10 - 37 - 26, 50, 100)
+                            End Using
 
 
                             '縦サーフェス０側面調整+30
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_5.Image, CInt(ch_Teki1_1_Px(nn) - (50 + 3) - (68) - (1.4) * ch_Teki1_1_Rt1_2(nn) - (3.9) * ch_Teki1_1_Rt1_3(nn) - (14)), ch_Teki1_1_Py(nn) - 10 - 37 - 26 - 42, 136, 120)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs1_5.Image, CInt(ch_Teki1_1_Px(nn) - (50 + 3) - (68) - (1.4) * ch_Teki1_1_Rt1_2(nn) - (3.9) * ch_Teki1_1_Rt1_3(nn) - (14)), ch_Teki1_1_Py(nn) - 10 - 37 - 26 - 42, 136, 120)
+                            End Using
 
                             '縦サーフェス０側面調整+30
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_6.Image, CInt(ch_Teki1_1_Px(nn) - (50 + 3) + (68) + (1.4) * ch_Teki1_1_Rt1_2(nn) + (3.9) * ch_Teki1_1_Rt1_3(nn) + (14)), ch_Teki1_1_Py(nn) - 10 - 37 - 26 - 42, 136, 120)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs1_6.Image, CInt(ch_Teki1_1_Px(nn) - (50 + 3) + (68) + (1.4) * ch_Teki1_1_Rt1_2(nn) + (3.9) * ch_Teki1_1_Rt1_3(nn) + (14)), ch_Teki1_1_Py(nn) - 10 - 37 - 26 - 42, 136, 120)
+                            End Using
 
 
                             '縦サーフェス０側面調整+30
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_7.Image, CInt(ch_Teki1_1_Px(nn) - 18 - (35 - 2) - (1.4) * ch_Teki1_1_Rt1_2(nn) - (3.9) * ch_Teki1_1_Rt1_3(nn) - (10)), ch_Teki1_1_Py(nn) - 10 - 37 - 26 - 114, 66, 156)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs1_7.Image, CInt(ch_Teki1_1_Px(nn) - 18 - (35 - 2) - (1.4) * ch_Teki1_1_Rt1_2(nn) - (3.9) * ch_Teki1_1_Rt1_3(nn) - (10)), ch_Teki1_1_Py(nn) - 10 - 37 - 26 - 114, 66, 156)
+                            End Using
 
                             '縦サーフェス０側面調整+30
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs1_8.Image, CInt(ch_Teki1_1_Px(nn) - 18 + (35 - 2) + (1.4) * ch_Teki1_1_Rt1_2(nn) + (3.9) * ch_Teki1_1_Rt1_3(nn) + (10)), ch_Teki1_1_Py(nn) - 10 - 37 - 26 - 114, 66, 156)
+                            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs1_8.Image, CInt(ch_Teki1_1_Px(nn) - 18 + (35 - 2) + (1.4) * ch_Teki1_1_Rt1_2(nn) + (3.9) * ch_Teki1_1_Rt1_3(nn) + (10)), ch_Teki1_1_Py(nn) - 10 - 37 - 26 - 114, 66, 156)
+                            End Using
 
 
                             '縦サーフェス２片側
@@ -905,6 +966,7 @@ Partial Public Class Form1
                             Else
                                 g4.DrawImage(Me.PicSt2_Sfs1_10.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn) + 5 + 3), ch_Teki1_1_Py(nn) - 10 - 37 + 26 + 37, 34, 58)
                             End If
+                            g4.Dispose()
 
 
                             '縦サーフェス２片側
@@ -927,6 +989,7 @@ Partial Public Class Form1
                             Else
                                 g5.DrawImage(Me.PicSt2_Sfs1_10.Image, CInt(ch_Teki1_1_Px(nn) - 10 + 25 + (1.4) * ch_Teki1_1_Rt1_2(nn) + 5 + 3), ch_Teki1_1_Py(nn) - 10 - 37 + 26 + 37, 34, 58)
                             End If
+                            g5.Dispose()
 
 
                         End If

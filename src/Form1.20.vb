@@ -38,7 +38,9 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_St3_Bkf.DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
                             End Using
                             'ステルス翼１(後ろ)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 45, 70, 120)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 45, 70, 120)
+                            End Using
 
                             'ステルス機体(後ろ)          '30
                             Dim Graphics_Teki1_1_St3_0 As Graphics
@@ -79,6 +81,7 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_St3_0.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7, ch_Teki1_1_Py(i) - 20 + 60, 44, 76)
                             End If
+                            Graphics_Teki1_1_St3_0.Dispose()
 
                         End If                                                                          '----------
 
@@ -90,7 +93,9 @@ Partial Public Class Form1
                             Call Teki1_1_Kaihei9_10(i)
                             '翼１(後ろ)　両翼／翼２(後ろ)　両翼／翼３(後ろ)　両翼
                             'ステルス翼１(後ろ)　ｄk  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_3.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i)), (ch_Teki1_1_Py(i) - 45 + 65), 70, 140)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Hou0_3.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i)), (ch_Teki1_1_Py(i) - 45 + 65), 70, 140)
+                            End Using
 
 
                             '主背部　非表示
@@ -117,9 +122,12 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_St3_1_1.DrawImage(PicSt3_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i) + 25), ch_Teki1_1_Py(i) - 45 + 65 + 50, 20, 36)
                             End If
+                            Graphics_Teki1_1_St3_1_1.Dispose()
 
                             'ステルス翼１(後ろ)　ｄk  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_3.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i)), (ch_Teki1_1_Py(i) - 45 + 65), 70, 140)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Hou0_3.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i)), (ch_Teki1_1_Py(i) - 45 + 65), 70, 140)
+                            End Using
 
                             'ステルス機体(後ろ)  回転移
                             Dim Graphics_Teki1_1_St3_1_2 As Graphics
@@ -137,9 +145,12 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_St3_1_2.DrawImage(PicSt3_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i) + 25), ch_Teki1_1_Py(i) - 45 + 65 + 50, 20, 36)
                             End If
+                            Graphics_Teki1_1_St3_1_2.Dispose()
 
                             'ステルス翼２(後ろ)      両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_4.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 1.4 * ch_Teki1_1_Rt1_2(i)), (ch_Teki1_1_Py(i) - 45 - 96), 70, 140)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Hou0_4.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 1.4 * ch_Teki1_1_Rt1_2(i)), (ch_Teki1_1_Py(i) - 45 - 96), 70, 140)
+                            End Using
 
                             '副背部　非表示
                             'ステルス機体(後ろ)  回転移
@@ -158,9 +169,12 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_St3_1_3.DrawImage(PicSt3_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 1.4 * ch_Teki1_1_Rt1_2(i) + 25), (ch_Teki1_1_Py(i) - 45 - 96 + 55), 20, 36)
                             End If
+                            Graphics_Teki1_1_St3_1_3.Dispose()
 
                             'ステルス翼２(後ろ)      両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_4.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 1.4 * ch_Teki1_1_Rt1_2(i)), (ch_Teki1_1_Py(i) - 45 - 96), 70, 140)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Hou0_4.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 1.4 * ch_Teki1_1_Rt1_2(i)), (ch_Teki1_1_Py(i) - 45 - 96), 70, 140)
+                            End Using
 
                             'ステルス機体(後ろ)  回転移
                             Dim Graphics_Teki1_1_St3_1_4 As Graphics
@@ -175,11 +189,16 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_St3_1_4.DrawImage(PicSt3_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 1.4 * ch_Teki1_1_Rt1_2(i) + 25), (ch_Teki1_1_Py(i) - 45 - 96 + 55), 20, 36)
                             End If
+                            Graphics_Teki1_1_St3_1_4.Dispose()
 
                             'ステルス機体(後ろ)　ｄk   
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             'ステルス機体(後ろ)   エンブレム欠け  両翼　この上に司令部の絵
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 45, 70, 120)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 45, 70, 120)
+                            End Using
 
                             'ステルス機体(後ろ)    ジェット推進  両翼　回転移
                             Dim Graphics_Teki1_1_St3_2_2 As Graphics
@@ -202,6 +221,7 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_St3_2_2.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7, ch_Teki1_1_Py(i) - 20 + 60, 44, 76)
                             End If
+                            Graphics_Teki1_1_St3_2_2.Dispose()
                         End If
 
                         ' Slots 10 to 19 shift every part right by ch_Back1_0_0_Obj00_Rt1_2. That
@@ -209,9 +229,13 @@ Partial Public Class Form1
                         If i >= 10 And i <= 19 Then
                             Call Teki1_1_Kaihei9_10(i)
                             'ステルス機体(後ろ)　ｄk
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4 + ch_Back1_0_0_Obj00_Rt1_2), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4 + ch_Back1_0_0_Obj00_Rt1_2), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             'ステルス機体(後ろ)   エンブレム欠け  両翼　この上に司令部の絵
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(i) - 20 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 45, 70, 120)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(i) - 20 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 45, 70, 120)
+                            End Using
 
                             'ステルス機体(後ろ)   ジェット推進  両翼　回転移
                             Dim Graphics_Teki1_1_St3_2_3 As Graphics
@@ -235,6 +259,7 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_St3_2_3.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 20 + 60, 44, 76)
                             End If
+                            Graphics_Teki1_1_St3_2_3.Dispose()
                         End If
 
                         ' The upper bound is ch_Back1_0_0_Obj00_MAX, not a constant. If it is 30
@@ -244,9 +269,13 @@ Partial Public Class Form1
                         If i >= 20 And i <= ch_Back1_0_0_Obj00_MAX Then
                             Call Teki1_1_Kaihei9_10(i)
                             'ステルス機体(後ろ)　ｄk
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4 - ch_Back1_0_0_Obj00_Rt1_2), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4 - ch_Back1_0_0_Obj00_Rt1_2), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             'ステルス機体(後ろ)   エンブレム欠け  両翼　この上に司令部の絵
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(i) - 20 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 45, 70, 120)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(i) - 20 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 45, 70, 120)
+                            End Using
 
                             'ステルス機体(後ろ)   ジェット推進  両翼　回転移
                             Dim Graphics_Teki1_1_St3_2_4 As Graphics
@@ -270,6 +299,7 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_St3_2_4.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 20 + 60, 44, 76)
                             End If
+                            Graphics_Teki1_1_St3_2_4.Dispose()
 
                         End If
 
@@ -285,64 +315,100 @@ Partial Public Class Form1
                             Call Teki1_1_Kaihei2_8(i)                              '信号②
                             Call Teki1_1_Kaihei9_10(i)                             '信号⑨    
                             'ステルス先端翼ベース(後ろ)  両翼            Sfs0_1　Sfs0_0共用
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_1.Image,
                                                          CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), CInt(ch_Teki1_1_Py(i) - 15 + 43 - 20 + 2 * ch_Teki1_1_Rt1_4(i)), 50, 50)
+                            End Using
                             'ステルス先端翼ベース(後ろ)  両翼            Sfs0_1　Sfs0_0共用
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_1.Image,
                                                          CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), CInt(ch_Teki1_1_Py(i) - 15 + 43 - 20 + 2 * ch_Teki1_1_Rt1_4(i)), 50, 50)
+                            End Using
 
                             '主脚部？　ｄk                        Sfs0_0　bkf00として追加
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0_Bkf00.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_0_Bkf00.Image,
                                                          ch_Teki1_1_Px(i) + 7, ch_Teki1_1_Py(i) - 15 + 16 - 80 + 8 * ch_Teki1_1_BkfCnt1_1(i), 16, 80 - 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             '主脚部？　　　　　　                 Sfs0_0　　　　　   bkf00がないときに
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
+                            End Using
 
                             'ステルス主脚(上　リンク)  両翼　ｄk                        Sfs0_0　bkf01として追加
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0_Bkf01.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_0_Bkf01.Image,
                                                          CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i) + 22 + 16), ch_Teki1_1_Py(i) - 15 - 24 + 16 - 120 + 12 * ch_Teki1_1_BkfCnt1_1(i), 16, 120 - 12 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             'ステルス主脚(上　リンク)  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 24, 60, 60)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 24, 60, 60)
+                            End Using
 
                             'ステルス主脚(上　リンク)  両翼　ｄk
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0_Bkf01.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_0_Bkf01.Image,
                                                          CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i) + 22 - 16), ch_Teki1_1_Py(i) - 15 - 24 + 16 - 120 + 12 * ch_Teki1_1_BkfCnt1_1(i), 16, 120 - 12 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             'ステルス主脚(上　リンク)  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 24, 60, 60)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 24, 60, 60)
+                            End Using
 
                             'ステルス主脚  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_2.Image,
                                CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.5 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 - 43, 60, 120)
+                            End Using
                             'ステルス主脚  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_2.Image,
                                CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.5 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 - 43, 60, 120)
+                            End Using
 
                             'ステルス副脚  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_3.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_3.Image,
                                 CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.5 * ch_Teki1_1_Rt1_3(i) - 3.9 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61, 80, 160)
+                            End Using
                             'ステルス副脚  両翼　
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_3.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_3.Image,
                                 CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.5 * ch_Teki1_1_Rt1_3(i) + 3.9 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61, 80, 160)
+                            End Using
 
                             'n先端部ガンランス＋動力パイプ　両翼
                             '主先端部ガンランス＋動力パイプ（赤）　両端
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_5.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_5.Image,
                                CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.5 * ch_Teki1_1_Rt1_3(i) - 3.9 * ch_Teki1_1_Rt1_4(i) - 3.7 * ch_Teki1_1_Rt1_5(i)), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 + 104, 70, 300)
+                            End Using
                             '主先端部ガンランス＋動力パイプ（赤）　両端
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_5.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_5.Image,
                                CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.5 * ch_Teki1_1_Rt1_3(i) + 3.9 * ch_Teki1_1_Rt1_4(i) + 3.7 * ch_Teki1_1_Rt1_5(i)), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 + 104, 70, 300)
+                            End Using
 
                             'ステルス副脚(リンク)    Sfs0_4　bkf00として追加
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_4_Bkf00.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_4_Bkf00.Image,
                                                          CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.3 * ch_Teki1_1_Rt1_3(i) + 35 + 4.5 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 - 33 + 28 - 200 + 20 * ch_Teki1_1_BkfCnt1_1(i), 90 - 9 * ch_Teki1_1_BkfCnt1_1(i), 200 - 20 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             'ステルス副脚(リンク)    Sfs0_4　bkf00がないときに
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_4.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_4.Image,
                                CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 - 33, 160, 80)
+                            End Using
                             'ステルス副脚(リンク)    Sfs0_4　bkf00として追加
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_4_Bkf00.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_4_Bkf00.Image,
                                                          CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.3 * ch_Teki1_1_Rt1_3(i) + 35 + 4.5 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 - 33 + 28 - 200 + 20 * ch_Teki1_1_BkfCnt1_1(i), 90 - 9 * ch_Teki1_1_BkfCnt1_1(i), 200 - 20 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             'ステルス副脚(リンク)    Sfs0_4　bkf00がないときに
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_4.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_4.Image,
                                CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 - 33, 160, 80)
+                            End Using
 
                             'ステルス副脚　両翼　回転移
                             Dim Graphics_Teki1_1_S0_0 As Graphics
@@ -364,6 +430,7 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_S0_0.DrawImage(PicSt3_Sfs0_7.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.5 * ch_Teki1_1_Rt1_3(i) - 3.9 * ch_Teki1_1_Rt1_4(i) + 15 + 7), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 + 32 + 47, 36, 62)
                             End If
+                            Graphics_Teki1_1_S0_0.Dispose()
 
 
                             'ステルス副脚　両翼　回転移
@@ -385,6 +452,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_S0_1.DrawImage(PicSt3_Sfs0_7.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.5 * ch_Teki1_1_Rt1_3(i) + 3.9 * ch_Teki1_1_Rt1_4(i) + 15 + 7), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 + 32 + 47, 36, 62)
 
                             End If
+                            Graphics_Teki1_1_S0_1.Dispose()
                         End If
 
                         ' Spreads here use weights 0.4, 1.2, 4 and 2 on Rt1_2 to Rt1_4, and
@@ -396,61 +464,97 @@ Partial Public Class Form1
                             Call Teki1_1_Kaihei9_10(i)                            '信号⑨
                             'n　下副脚　ｄk
                             'ステルス機体(前)  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_2.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(i) - 2.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 + 41 + 47, 160, 70)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_2.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(i) - 2.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 + 41 + 47, 160, 70)
+                            End Using
                             'ステルス機体(前)  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_3.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(i) + 2.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 + 41 + 47, 160, 70)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_3.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(i) + 2.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 + 41 + 47, 160, 70)
+                            End Using
 
                             'ステルス機体(前)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_1.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 41, 60, 90)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_1.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 41, 60, 90)
+                            End Using
                             'ステルス機体(前)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_1.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 41, 60, 90)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_1.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 41, 60, 90)
+                            End Using
 
                             'ステルス機体(前)   ジェット推進４
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs0_0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
+                            End Using
 
                             'ステルス上翼　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_4.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 15 - 143, 70, 160)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_4.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 15 - 143, 70, 160)
+                            End Using
 
                             'ステルス機体(前)   湾曲部　両翼  n　Sfs1_5　bkf00として追加
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_5_Bkf00.Image, ch_Teki1_1_Px(i) - ch_Back1_0_0_Obj00_MAX, ch_Teki1_1_Py(i) - 15 - 143 - 25 + 10 - 180 + 18 * ch_Teki1_1_BkfCnt1_1(i), 88, 180 - 18 * ch_Teki1_1_BkfCnt1_1(i))
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_5_Bkf00.Image, ch_Teki1_1_Px(i) - ch_Back1_0_0_Obj00_MAX, ch_Teki1_1_Py(i) - 15 - 143 - 25 + 10 - 180 + 18 * ch_Teki1_1_BkfCnt1_1(i), 88, 180 - 18 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             'ステルス機体(前)   湾曲部　両翼  n　Sfs1_5　bkf00がないときに
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_5.Image, ch_Teki1_1_Px(i) - 65, ch_Teki1_1_Py(i) - 15 - 143 - 25, 160, 80)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_5.Image, ch_Teki1_1_Px(i) - 65, ch_Teki1_1_Py(i) - 15 - 143 - 25, 160, 80)
+                            End Using
 
 
                             'ステルス機体(前)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_0.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs0_0.Image,
                                 CInt(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 24, 60, 60)
+                            End Using
                             'ステルス機体(前)   
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Sfs0_0.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt2_Sfs0_0.Image,
                                 CInt(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 24, 60, 60)
+                            End Using
 
                             'ステルス副脚　　突起部　両翼
                             'n
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_8.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_8.Image,
                                 CInt(ch_Teki1_1_Px(i) - 26 - 41 - 1.2 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 13.3), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 - 163, 82, 190)
+                            End Using
                             'ステルス副脚　　突起部　両翼
                             'n
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_9.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_9.Image,
                                 CInt(ch_Teki1_1_Px(i) - 26 + 41 + 1.2 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 13.3), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 - 163, 82, 190)
+                            End Using
 
                             'ステルス副脚(区分)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_4.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 1.2 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64, 70, 160)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_4.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 1.2 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64, 70, 160)
+                            End Using
                             'ステルス副脚(区分)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_4.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 1.2 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64, 70, 160)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_4.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 1.2 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64, 70, 160)
+                            End Using
 
                             'ステルス後部？両翼  長方形
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_5.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_5.Image,
                                CInt(ch_Teki1_1_Px(i) - 65 - 80 - 1.2 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 2 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34, 160, 80)
+                            End Using
                             'ステルス機体(後部)  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_5.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_5.Image,
                                CInt(ch_Teki1_1_Px(i) - 65 + 80 + 1.2 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 2 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34, 160, 80)
+                            End Using
 
                             'ステルス後部？両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_6.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_6.Image,
                                CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.2 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 2 * ch_Teki1_1_Rt1_4(i) - 112), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 - 126, 80, 260)
+                            End Using
                             'ステルス機体(後部)  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_7.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs1_7.Image,
                                CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.2 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 2 * ch_Teki1_1_Rt1_4(i) + 112), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 - 126, 80, 260)
+                            End Using
 
                             '翼グループ（濃い湾曲・追加）　ｄk 両翼　回転移
                             '動力パイプ（赤）
@@ -473,6 +577,7 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_S1_1.DrawImage(PicSt3_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 1.2 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 2 * ch_Teki1_1_Rt1_4(i) + 50 + 11), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 + 38 + 46, 38, 66)
                             End If
+                            Graphics_Teki1_1_S1_1.Dispose()
 
                             '翼グループ（濃い湾曲・追加）　ｄk 両翼　回転移
                             '動力パイプ（赤）
@@ -492,6 +597,7 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_S1_2.DrawImage(PicSt3_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 1.2 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 2 * ch_Teki1_1_Rt1_4(i) + 50 + 11), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 + 38 + 46, 38, 66)
                             End If
+                            Graphics_Teki1_1_S1_2.Dispose()
                         End If
                         ' Slots 41 to 43 stack six Sfs2_12 segments upward, 30 px apart. The
                         ' segments weight Rt1_10 by 0.2, 0.5, 1.2, 2.4, 3.8 and 5.2, so the higher
@@ -504,81 +610,133 @@ Partial Public Class Form1
                             Call Teki1_1_Kaihei2_8(i)                          '信号②
                             Call Teki1_1_Kaihei9_10(i)                         '信号⑨
                             'n　後方上段翼　両翼                                                      
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 0.2 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12, 20, 30)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 0.2 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12, 20, 30)
+                            End Using
                             'n　後方上段翼　両翼                                                      
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 0.5 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 30, 20, 30)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 0.5 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 30, 20, 30)
+                            End Using
                             'n　後方上段翼　両翼                                                      
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 1.2 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 60, 20, 30)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 1.2 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 60, 20, 30)
+                            End Using
                             'n　後方上段翼　両翼                                                      
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 2.4 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 90, 20, 30)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 2.4 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 90, 20, 30)
+                            End Using
                             'n　後方上段翼　両翼                                                      
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 3.8 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 120, 20, 30)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 3.8 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 120, 20, 30)
+                            End Using
                             'n　後方上段翼　両翼                                                      
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 5.2 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 150, 20, 30)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 5.2 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 150, 20, 30)
+                            End Using
 
                             'n　湾曲部
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_13.Image, CInt(ch_Teki1_1_Px(i) - 15 + 5.4 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 190, 60, 40)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_13.Image, CInt(ch_Teki1_1_Px(i) - 15 + 5.4 * ch_Teki1_1_Rt1_10(i)), ch_Teki1_1_Py(i) - 15 - 91 - 12 - 190, 60, 40)
+                            End Using
 
                             'n
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_2.Image, ch_Teki1_1_Px(i) - 13, ch_Teki1_1_Py(i) - 15 - 91, 56, 120)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_2.Image, ch_Teki1_1_Px(i) - 13, ch_Teki1_1_Py(i) - 15 - 91, 56, 120)
+                            End Using
 
                             'n
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_1.Image, ch_Teki1_1_Px(i) + 1, ch_Teki1_1_Py(i) - 15 + 45, 28, 54)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_1.Image, ch_Teki1_1_Px(i) + 1, ch_Teki1_1_Py(i) - 15 + 45, 28, 54)
+                            End Using
                             'n
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
+                            End Using
 
                             'n　後方副脚　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_3.Image,
                                CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 + 17, 60, 120)
+                            End Using
                             'n　後方副脚　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_3.Image,
                                CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 + 17, 60, 120)
+                            End Using
                             'n　後方副脚根本　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_0.Image,
                                CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 24, 60, 60)
+                            End Using
                             'n　後方副脚根本　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs0_0.Image,
                                CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 24, 60, 60)
+                            End Using
 
                             'n　後方副脚先端翼　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_7.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_7.Image,
                                CInt(ch_Teki1_1_Px(i) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i) - 7.8 * ch_Teki1_1_Rt1_4(i) - 20), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 - 58, 40, 200)
+                            End Using
                             'n　後方副脚先端翼　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_7.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_7.Image,
                                CInt(ch_Teki1_1_Px(i) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i) + 7.8 * ch_Teki1_1_Rt1_4(i) + 178 - 20), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 - 58, 40, 200)
+                            End Using
 
                             'n　後方副脚　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_5.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_5.Image,
                                CInt(ch_Teki1_1_Px(i) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i) - 7.8 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6, 178, 102)
+                            End Using
                             'n　後方副脚　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_6.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_6.Image,
                                CInt(ch_Teki1_1_Px(i) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i) + 7.8 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6, 178, 102)
+                            End Using
 
                             '後方副脚 12角形？リンク  ｄk 　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3_Bkf00.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_3_Bkf00.Image,
                                CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i) + 30 + 3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 24 - 40 - 84 + 38 - 200 + 20 * ch_Teki1_1_BkfCnt1_1(i), 60 - 6 * ch_Teki1_1_BkfCnt1_1(i), 200 - 20 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             '後方副脚 12角形？リンク  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_3.Image,
                                CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i) + 30), ch_Teki1_1_Py(i) - 15 - 24 - 40 - 84, 60, 120)
+                            End Using
                             '後方副脚 12角形？リンク  ｄk  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3_Bkf00.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_3_Bkf00.Image,
                                CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i) + 30 + 3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 24 - 40 - 84 + 38 - 200 + 20 * ch_Teki1_1_BkfCnt1_1(i), 60 - 6 * ch_Teki1_1_BkfCnt1_1(i), 200 - 20 * ch_Teki1_1_BkfCnt1_1(i))
+                            End Using
                             '後方副脚 12角形？リンク    両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_3.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_3.Image,
                                CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i) + 30), ch_Teki1_1_Py(i) - 15 - 24 - 40 - 84, 60, 120)
+                            End Using
 
                             '後方副脚先端部リンク先端部　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_8.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_8.Image,
                                CInt(ch_Teki1_1_Px(i) - 23 - 38 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i) - 7.9 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 24 - 40 - 163, 76, 192)
+                            End Using
                             '後方副脚先端部リンク先端部　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_9.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_9.Image,
                                CInt(ch_Teki1_1_Px(i) - 23 + 38 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i) + 7.9 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 24 - 40 - 163, 76, 192)
+                            End Using
                             '後方副脚  両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_4.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_4.Image,
                                CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 - 40, 120, 60)
+                            End Using
                             '後方副脚　両翼
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_4.Image,
+                            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                                gCanvas.DrawImage(PicSt3_Sfs2_4.Image,
                                CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 24 - 40, 120, 60)
+                            End Using
 
                             '後方副脚先端部リンク先端部からの緑細線ビーム　両翼ｄk
                             Dim Graphics_Teki1_1_S2_1 As Graphics
@@ -599,6 +757,7 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_S2_1.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i) - 7.8 * ch_Teki1_1_Rt1_4(i) + 59 + 10), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 + 25 + 49, 40, 66)
                             End If
+                            Graphics_Teki1_1_S2_1.Dispose()
 
                             '後方副脚先端部リンク先端部からの緑細線ビーム　両翼ｄk
                             Dim Graphics_Teki1_1_S2_2 As Graphics
@@ -616,6 +775,7 @@ Partial Public Class Form1
                             Else
                                 Graphics_Teki1_1_S2_2.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i) + 7.8 * ch_Teki1_1_Rt1_4(i) + 59 + 10), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 + 25 + 49, 40, 66)
                             End If
+                            Graphics_Teki1_1_S2_2.Dispose()
                         End If
 
                         ' Slot 56 is drawn by DisplayTeki_0_56_St3_Fbs_No3 instead of inline

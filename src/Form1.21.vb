@@ -127,6 +127,7 @@ Partial Public Class Form1
                             Else
                                 g.DrawImage(PicSt4_HouTuno0_1.Image, ch_Teki1_1_Px(Icnt) - 4, ch_Teki1_1_Py(Icnt) - 20 + 59, 38, 102)
                             End If
+                            g.Dispose()
                         End If
 
                         '04.エレベーターめがけて大砲発射
@@ -189,6 +190,7 @@ Partial Public Class Form1
                             'ビームガン                  左斜め左下　後ろのバック
                             g.DrawImage(PicSt4_Sfs0_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101, 100, 300)
                             g.DrawImage(PicSt4_Sfs0_3.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101, 100, 300)
+                            g.Dispose()
 
                             '',1.左下の腕ノ丸
                             Dim g1 As System.Drawing.Graphics
@@ -205,6 +207,7 @@ Partial Public Class Form1
                             Else
                                 g1.DrawImage(PicSt4_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44, 38, 58)
                             End If
+                            g1.Dispose()
 
                             'ビームガン                  右斜め左下　後ろのバック
 
@@ -224,6 +227,7 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(PicSt4_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44, 38, 58)
                             End If
+                            g2.Dispose()
                         End If
 
                         ' Slots 25, 26 and 27 are single units, each with its own part layout, but
@@ -452,6 +456,7 @@ Partial Public Class Form1
                             Else
                                 g1.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52, 50, 72)
                             End If
+                            g1.Dispose()
 
                             Dim g2 As System.Drawing.Graphics
                             Dim mtx2 As New System.Drawing.Drawing2D.Matrix
@@ -466,6 +471,7 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52, 50, 72)
                             End If
+                            g2.Dispose()
 
                             'x-BtnBackより
                             'ビームガン上下ブースター後ろから x-MartixBackCnt
@@ -478,6 +484,7 @@ Partial Public Class Form1
                             '中央砲台
                             g.DrawImage(PicSt4_Sfs2_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 - 45 - 1 * 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 9 * ch_Teki1_1_Rt1_5(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 - 60, 90, 270)
                             g.DrawImage(PicSt4_Sfs2_5.Image, CInt(ch_Teki1_1_Px(Icnt) - 30 + 45 + 1 * 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 9 * ch_Teki1_1_Rt1_5(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 - 60, 90, 270)
+                            g.Dispose()
 
                         End If
 
@@ -549,6 +556,7 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56, 48, 52)
                             End If
+                            g2.Dispose()
 
                             Dim g1 As System.Drawing.Graphics
                             Dim mtx1 As New System.Drawing.Drawing2D.Matrix
@@ -563,12 +571,14 @@ Partial Public Class Form1
                             Else
                                 g1.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56, 48, 52)
                             End If
+                            g1.Dispose()
 
                             '前ブースター後ろ
                             g.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 55 - 70 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt) + 61), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125 + 27 - 9 * ch_Teki1_1_BkfCnt1_1(Icnt), 18, 9 * ch_Teki1_1_BkfCnt1_1(Icnt))
                             g.DrawImage(PicSt4_Sfs3_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 55 - 70 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125, 140, 220)
                             g.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 55 + 70 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt) + 61), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125 + 27 - 9 * ch_Teki1_1_BkfCnt1_1(Icnt), 18, 9 * ch_Teki1_1_BkfCnt1_1(Icnt))
                             g.DrawImage(PicSt4_Sfs3_4.Image, CInt(ch_Teki1_1_Px(Icnt) - 55 + 70 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt)), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125, 140, 220)
+                            g.Dispose()
 
                         End If
 
@@ -596,6 +606,7 @@ Partial Public Class Form1
 
                             ' The plate is drawn last so it lies over the body and the leg.
                             g.DrawImage(PicSt4_HouTuno1_2.Image, ch_Teki1_1_Px(Icnt) - 40, ch_Teki1_1_Py(Icnt) - 15 - 20, 110, 34)
+                            g.Dispose()
                         End If
 
                         ' This is the same turret as slots 28-32, with the cover plate from
@@ -617,6 +628,7 @@ Partial Public Class Form1
                             End If
 
                             g.DrawImage(PicSt4_HouTuno1_3.Image, ch_Teki1_1_Px(Icnt) - 40, ch_Teki1_1_Py(Icnt) - 15 - 8, 110, 34)
+                            g.Dispose()
                         End If
 
                         ' This is the same turret again, with the wider 134x38 plate from
@@ -638,6 +650,7 @@ Partial Public Class Form1
                             End If
 
                             g.DrawImage(PicSt4_HouTuno1_4.Image, ch_Teki1_1_Px(Icnt) - 52, ch_Teki1_1_Py(Icnt) - 15 - 20, 134, 38)
+                            g.Dispose()
                         End If
 
                         If Icnt >= 47 And Icnt <= 55 Then
@@ -661,6 +674,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt4_HouTuno1_2.Image, ch_Teki1_1_Px(Icnt) - 40, ch_Teki1_1_Py(Icnt) - 15, 110, 34)
                             g.DrawImage(PicSt4_HouTuno1_4.Image, ch_Teki1_1_Px(Icnt) - 52, ch_Teki1_1_Py(Icnt) - 15 - 20, 134, 38)
                             g.DrawImage(PicSt4_HouTuno1_3.Image, ch_Teki1_1_Px(Icnt) - 40, ch_Teki1_1_Py(Icnt) - 15 - 8, 110, 34)
+                            g.Dispose()
                         End If
 
                         ' Slot 56 is drawn by DisplayTeki_0_56_St4_Fbs_No4 after the two calls, so

@@ -33,6 +33,7 @@ Partial Public Class Form1
                             ' pixels show: none at BkfCnt1_1 = 1, and 18 pixels at 3.
                             g.DrawImage(PicSt5_HouTuno0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 12, ch_Teki1_1_Py(i) - 20 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(i), 54, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20, 70, 70)
+                            g.Dispose()
                             ' Flames flicker only while Py is between 80 and B480 - 100 inclusive.
                             ' Outside that band the same parts are drawn at their resting offset
                             ' with no random lift.
@@ -53,6 +54,7 @@ Partial Public Class Form1
                                 ' nothing is scaled. Rnd.Next(12) lifts the strip by 0 to 11
                                 ' pixels each frame, which makes the flame flicker.
                                 g1.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
+                                g1.Dispose()
                                 Dim g1b As Graphics
                                 Dim mxb As New System.Drawing.Drawing2D.Matrix
                                 ' The mirror of the left barrel. The two angles always sum to
@@ -63,6 +65,7 @@ Partial Public Class Form1
                                 ' Takes the right 20-pixel column of the same image. It draws its
                                 ' own Rnd.Next, so the two flames flicker independently.
                                 g1b.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
+                                g1b.Dispose()
                             Else
                                 ' Outside the band the same two barrels are drawn with the same
                                 ' rotations but no random lift.
@@ -72,12 +75,14 @@ Partial Public Class Form1
                                 g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                                 g1.Transform = mx1
                                 g1.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
+                                g1.Dispose()
                                 Dim g1b As Graphics
                                 Dim mxb As New System.Drawing.Drawing2D.Matrix
                                 mxb.RotateAt(-130 + 13 * ch_Teki1_1_Rt1_2(i), New Point(ch_Teki1_1_Px(i) - 4 + 20 + 10, ch_Teki1_1_Py(i) - 20 + 58))
                                 g1b = System.Drawing.Graphics.FromImage(CanvasWork)
                                 g1b.Transform = mxb
                                 g1b.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
+                                g1b.Dispose()
                             End If
                         End If
                         ' Multi-part walker. Both Kaihei routines are called before any of its
@@ -122,6 +127,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt5_Sfs0_6.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30, 120, 160)
                             g.DrawImage(PicSt5_Sfs0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 49), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 49 - (15 * ch_Teki1_1_BkfCnt1_1(i)), 22, 15 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_Sfs0_6.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30, 120, 160)
+                            g.Dispose()
                             Dim g1 As Graphics
                             Dim mx1 As New System.Drawing.Drawing2D.Matrix
                             ' The pivot is the draw position plus (35, 35), the centre of the
@@ -142,6 +148,7 @@ Partial Public Class Form1
                             Else
                                 g1.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53, 46, 62)
                             End If
+                            g1.Dispose()
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
                             ' The negated angle keeps the right nozzle the mirror image of the
@@ -155,6 +162,7 @@ Partial Public Class Form1
                             Else
                                 g1b.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53, 46, 62)
                             End If
+                            g1b.Dispose()
                         End If
                         ' Second walker layout. Both Kaihei routines are called first.
                         If i >= 14 And i <= 17 Then '14～17
@@ -191,6 +199,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt5_Sfs1_10.Image, ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)), 140, 280)
                             g.DrawImage(PicSt5_Sfs1_10_Bkf00.Image, ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 30 + 40 - (4 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 44 - (22 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i), 22 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_Sfs1_10.Image, ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)), 140, 280)
+                            g.Dispose()
                             Dim g1 As Graphics
                             Dim mx1 As New System.Drawing.Drawing2D.Matrix
                             ' The pivot is the centre of the 70x70 Sfs1_11 image drawn below it.
@@ -203,6 +212,7 @@ Partial Public Class Form1
                             Else
                                 g1.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49, 32, 66)
                             End If
+                            g1.Dispose()
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
                             mxb.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15 + 35, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 35))
@@ -214,6 +224,7 @@ Partial Public Class Form1
                             Else
                                 g1b.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49, 32, 66)
                             End If
+                            g1b.Dispose()
                             Dim g2 As Graphics
                             Dim mx2 As New System.Drawing.Drawing2D.Matrix
                             ' This nozzle is the one at the centre line. Its pivot (Px+15, Py-72)
@@ -227,6 +238,7 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(PicSt5_Sfs1_13.Image, ch_Teki1_1_Px(i) - 20 + 11, ch_Teki1_1_Py(i) - 20 - 193 + 106 + 39, 48, 84)
                             End If
+                            g2.Dispose()
                             Dim g2b As Graphics
                             Dim mx2b As New System.Drawing.Drawing2D.Matrix
                             ' On the two outer nozzles the left one takes the negative angle and
@@ -241,6 +253,7 @@ Partial Public Class Form1
                             Else
                                 g2b.DrawImage(PicSt5_Sfs1_14.Image, ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i) + 35 + 10, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109 + 43, 50, 72)
                             End If
+                            g2b.Dispose()
                             Dim g3 As Graphics
                             Dim mx3 As New System.Drawing.Drawing2D.Matrix
                             mx3.RotateAt((1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 35 + 35, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109 + 35))
@@ -252,6 +265,7 @@ Partial Public Class Form1
                             Else
                                 g3.DrawImage(PicSt5_Sfs1_14.Image, ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 35 + 10, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109 + 43, 50, 72)
                             End If
+                            g3.Dispose()
                         End If
                         ' Same drawing as the 0 to 9 group, repeated for these indices.
                         If i >= 18 And i <= 20 Then '18～20
@@ -259,6 +273,7 @@ Partial Public Class Form1
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(PicSt5_HouTuno0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 12, ch_Teki1_1_Py(i) - 20 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(i), 54, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20, 70, 70)
+                            g.Dispose()
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
                                 Dim g1 As Graphics
                                 Dim mx1 As New System.Drawing.Drawing2D.Matrix
@@ -266,12 +281,14 @@ Partial Public Class Form1
                                 g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                                 g1.Transform = mx1
                                 g1.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
+                                g1.Dispose()
                                 Dim g1b As Graphics
                                 Dim mxb As New System.Drawing.Drawing2D.Matrix
                                 mxb.RotateAt(-130 + 13 * ch_Teki1_1_Rt1_2(i), New Point(ch_Teki1_1_Px(i) - 4 + 20 + 10, ch_Teki1_1_Py(i) - 20 + 58))
                                 g1b = System.Drawing.Graphics.FromImage(CanvasWork)
                                 g1b.Transform = mxb
                                 g1b.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
+                                g1b.Dispose()
                             Else
                                 Dim g1 As Graphics
                                 Dim mx1 As New System.Drawing.Drawing2D.Matrix
@@ -279,12 +296,14 @@ Partial Public Class Form1
                                 g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                                 g1.Transform = mx1
                                 g1.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
+                                g1.Dispose()
                                 Dim g1b As Graphics
                                 Dim mxb As New System.Drawing.Drawing2D.Matrix
                                 mxb.RotateAt(-130 + 13 * ch_Teki1_1_Rt1_2(i), New Point(ch_Teki1_1_Px(i) - 4 + 20 + 10, ch_Teki1_1_Py(i) - 20 + 58))
                                 g1b = System.Drawing.Graphics.FromImage(CanvasWork)
                                 g1b.Transform = mxb
                                 g1b.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
+                                g1b.Dispose()
                             End If
                         End If
                         ' These fixed-angle groups call neither Kaihei routine before drawing.
@@ -311,6 +330,7 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                             End If
+                            g.Dispose()
                         End If
                         If i >= 24 And i <= 26 Then '24～26
                             Dim g As Graphics
@@ -328,6 +348,7 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                             End If
+                            g.Dispose()
                         End If
                         ' The upper end of this group is ch_Back1_0_0_Obj00_MAX, not a literal,
                         ' and its parts are turned 135 degrees.
@@ -346,6 +367,7 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                             End If
+                            g.Dispose()
                         End If
                         If i >= 30 And i <= 32 Then '30～32
                             Dim g As Graphics
@@ -363,6 +385,7 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                             End If
+                            g.Dispose()
                         End If
                         ' Single boss unit. Both Kaihei routines are called first.
                         If i = 33 Then
@@ -397,6 +420,7 @@ Partial Public Class Form1
                             Else
                                 g1.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35, 26, 56)
                             End If
+                            g1.Dispose()
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
                             mxb.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 20, ch_Teki1_1_Py(i) - 55 - 18 + 80 + 25))
@@ -408,6 +432,7 @@ Partial Public Class Form1
                             Else
                                 g1b.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35, 26, 56)
                             End If
+                            g1b.Dispose()
                             ' g still has the identity transform, so these parts are drawn
                             ' unrotated. Being drawn after the nozzles, they cover any overlap
                             ' with them.
@@ -416,6 +441,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt5_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.9 * ch_Teki1_1_Rt1_2(i) + (5 * ch_Teki1_1_Rt1_3(i))), ch_Teki1_1_Py(i) - 55 - 18 - 65, 90, 160)
                             g.DrawImage(PicSt5_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 60 - 75 - 0.9 * ch_Teki1_1_Rt1_2(i) - (5 * ch_Teki1_1_Rt1_3(i)) - (5.4 * ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 55 - 18 - 65 - 93, 150, 300)
                             g.DrawImage(PicSt5_Sfs2_7.Image, CInt(ch_Teki1_1_Px(i) - 60 + 75 + 0.9 * ch_Teki1_1_Rt1_2(i) + (5 * ch_Teki1_1_Rt1_3(i)) + (5.4 * ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 55 - 18 - 65 - 93, 150, 300)
+                            g.Dispose()
                         End If
                         ' Second boss unit. Both Kaihei routines are called first.
                         If i = 34 Then
@@ -452,6 +478,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt5_Sfs3_1.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (8 * ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81, 110, 220)
                             g.DrawImage(PicSt5_Sfs3_7.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22, 200, 100)
                             g.DrawImage(PicSt5_Sfs3_7.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i))), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22, 200, 100)
+                            g.Dispose()
                             Dim g1 As Graphics
                             Dim mx1 As New System.Drawing.Drawing2D.Matrix
                             ' The pivot is the centre of the 70x70 Sfs3_8 drawn below. It shares
@@ -465,6 +492,7 @@ Partial Public Class Form1
                             Else
                                 g1.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43, 44, 62)
                             End If
+                            g1.Dispose()
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
                             mxb.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 35, ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 35))
@@ -476,6 +504,7 @@ Partial Public Class Form1
                             Else
                                 g1b.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43, 44, 62)
                             End If
+                            g1b.Dispose()
                             Dim g2 As Graphics
                             Dim mx2 As New System.Drawing.Drawing2D.Matrix
                             ' Outer pair. As with the 14 to 17 group, the left nozzle turns by the
@@ -489,6 +518,7 @@ Partial Public Class Form1
                             Else
                                 g2.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48, 44, 66)
                             End If
+                            g2.Dispose()
                             Dim g2b As Graphics
                             Dim mx2b As New System.Drawing.Drawing2D.Matrix
                             mx2b.RotateAt((1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 35, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 35))
@@ -500,6 +530,7 @@ Partial Public Class Form1
                             Else
                                 g2b.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48, 44, 66)
                             End If
+                            g2b.Dispose()
                         End If
                         ' Entry 56 is drawn by DisplayTeki_0_56_St5_Fbs_No5. It is handed
                         ' CanvasWork and the index, and is called only after both Kaihei routines.

@@ -249,6 +249,7 @@ Partial Public Class Form1
                         If ie0 >= 14 And ie0 <= 17 Then
                             g.DrawImage(PicSt5_Sfs1_10_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) - 6, ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) - 23), New Size(12, 46)), New Rectangle(0, 0, 12, 46), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
                     End If
                 Next
             Next
@@ -267,6 +268,7 @@ Partial Public Class Form1
                         If ie0 = 34 Then
                             g.DrawImage(PicSt5_Sfs3_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) - 9, ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) - 23), New Size(18, 46)), New Rectangle(0, 0, 18, 46), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
                     End If
                 Next
             Next

@@ -175,43 +175,49 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Ptn_DrawBack0_0_0(ByVal CanvasWork As Bitmap, ByVal Img As Image)
         If m_Back_On = 1 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img, _
+            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                gCanvas.DrawImage(Img, _
                         New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 720), New Size(320, 360)), _
                         New Rectangle(New Point(0, 0), New Size(320, 360)), _
                         GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, _
+                gCanvas.DrawImage(Img, _
                         New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 720), New Size(320, 360)), _
                         New Rectangle(New Point(320, 0), New Size(320, 360)), _
                         GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, _
+                gCanvas.DrawImage(Img, _
                         New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 360), New Size(320, 360)), _
                         New Rectangle(New Point(0, 360), New Size(320, 360)), _
                         GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, _
+                gCanvas.DrawImage(Img, _
                         New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 360), New Size(320, 360)), _
                         New Rectangle(New Point(320, 360), New Size(320, 360)), _
                         GraphicsUnit.Pixel)
+            End Using
 
-            Graphics.FromImage(CanvasWork).DrawImage(Img, _
+            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                gCanvas.DrawImage(Img, _
                         New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py), New Size(320, 360)), _
                         New Rectangle(New Point(0, 0), New Size(320, 360)), _
                         GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, _
+                gCanvas.DrawImage(Img, _
                         New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py), New Size(320, 360)), _
                         New Rectangle(New Point(320, 0), New Size(320, 360)), _
                         GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, _
+                gCanvas.DrawImage(Img, _
                         New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py + 360), New Size(320, 360)), _
                         New Rectangle(New Point(0, 360), New Size(320, 360)), _
                         GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(Img, _
+                gCanvas.DrawImage(Img, _
                         New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py + 360), New Size(320, 360)), _
                         New Rectangle(New Point(320, 360), New Size(320, 360)), _
                         GraphicsUnit.Pixel)
+            End Using
         Else
             ' With the background off, only the play column from WG, B270 wide and B480 high, is
             ' blanked.
-            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, WG, 0, B270, B480)
+            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                gCanvas.FillRectangle(Brushes.Black, WG, 0, B270, B480)
+            End Using
         End If
     End Sub
 
@@ -355,10 +361,12 @@ Partial Public Class Form1
                 If ch_Back1_0_0_Obj00_Active(bi1_1) = 1 Then
                     ' The 342x108 body is placed with its reference point 156 px from the left
                     ' edge and 39 px from the top.
-                    Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Obj00.Image, _
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawImage(PicBack1_0_0_Obj00.Image, _
                         New Rectangle(New Point(ch_Back1_0_0_Obj00_Px(bi1_1) - 156, ch_Back1_0_0_Obj00_Py(bi1_1) - 39), New Size(342, 108)), _
                         New Rectangle(New Point(0, 0), New Size(342, 108)), _
                         GraphicsUnit.Pixel)
+                    End Using
 
                     ' 回転の中心
                     Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -378,6 +386,7 @@ Partial Public Class Form1
                         New Rectangle(New Point(ch_Back1_0_0_Obj00_Px(bi1_1) - 70 - 85 - 320 + 170 + ch_Back1_0_0_Obj00_Rt1_2, ch_Back1_0_0_Obj00_Py(bi1_1) - 70), New Size(170, 170)), _
                         New Rectangle(New Point(0, 0), New Size(170, 170)), _
                         GraphicsUnit.Pixel)
+                    g2.Dispose()
 
                     Dim m2 As New System.Drawing.Drawing2D.Matrix()
                     ' The mirrored pivot is Px + 250 - Rt1_2. The centres sit 470 - 2 * Rt1_2
@@ -393,6 +402,7 @@ Partial Public Class Form1
                     New Rectangle(New Point(ch_Back1_0_0_Obj00_Px(bi1_1) - 70 + 85 + 320 - 170 - ch_Back1_0_0_Obj00_Rt1_2, ch_Back1_0_0_Obj00_Py(bi1_1) - 70), New Size(170, 170)), _
                    New Rectangle(New Point(0, 0), New Size(170, 170)), _
                    GraphicsUnit.Pixel)
+                    g3.Dispose()
                 End If
             Next bi1_1
 

@@ -43,9 +43,11 @@ Partial Public Class Form1
 							Dim gw As Graphics
 							gw = Graphics.FromImage(CanvasWork)
 							gw.DrawImage(PicShot1_0_Stf00.Image, ch_Jiki1_1_Px - 2 * 3, ch_Jiki1_1_Py - ch_Back1_0_0_Obj00_MAX, 62, 38)
+							gw.Dispose()
 							ch_Jiki1_1_Shot1_1_Stf(i) = 0
 						End If
 					End If
+					g.Dispose()
 
 				End If
 
@@ -69,6 +71,7 @@ Partial Public Class Form1
 							Dim gw As Graphics
 							gw = Graphics.FromImage(CanvasWork)
 							gw.DrawImage(PicShot2_0_Stf00.Image, CInt(ch_Jiki1_1_Px - 8 / 2), ch_Jiki1_1_Py - 28, 58, 36)
+							gw.Dispose()
 							ch_Jiki1_1_Shot1_1_Stf(i) = 0
 						End If
 
@@ -83,6 +86,7 @@ Partial Public Class Form1
 						End If
 
 					End If
+					g.Dispose()
 
 				End If
 
@@ -113,6 +117,7 @@ Partial Public Class Form1
 							Dim gw As Graphics
 							gw = Graphics.FromImage(CanvasWork)
 							gw.DrawImage(PicShot3_0_Stf00.Image, CInt(ch_Jiki1_1_Px - 14 / 2), ch_Jiki1_1_Py - ch_Back1_0_0_Obj00_MAX, 64, 38)
+							gw.Dispose()
 							ch_Jiki1_1_Shot1_1_Stf(i) = 0
 						End If
 
@@ -129,6 +134,7 @@ Partial Public Class Form1
 						End If
 
 					End If
+					g.Dispose()
 
 				End If
 
@@ -149,10 +155,12 @@ Partial Public Class Form1
 							Dim gw As Graphics
 							gw = Graphics.FromImage(CanvasWork)
 							gw.DrawImage(PicShot4_0_Stf00.Image, CInt(ch_Jiki1_1_Px - 28 / 2), ch_Jiki1_1_Py - ch_Back1_0_0_Obj00_MAX, 78, 68)
+							gw.Dispose()
 							ch_Jiki1_1_Shot1_1_Stf(i) = 0
 						End If
 
 					End If
+					g.Dispose()
 
 				End If
 
@@ -178,6 +186,7 @@ Partial Public Class Form1
 							g1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) + 24 - 24 / 2), CInt(ch_Teki1_1_Py(j) + 60 / 2), 24, 38)
 							g1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 24 / 2 - 24 / 2), CInt(ch_Teki1_1_Py(j) + 60 / 3), 24, 38)
 							g1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) + 24 / 2 - 24 / 2), CInt(ch_Teki1_1_Py(j) + 60 / 3), 24, 38)
+							g1.Dispose()
 
 							' Clearing Stb here also stops MoveJiki1_1_Stb1_1_Shot1_1 from
 							' spawning particles for this pair, so the call order of the two
@@ -269,7 +278,9 @@ Partial Public Class Form1
 						If ch_Jiki1_1_Stb1_1_Shot1_1_Active(i, j, k) = 1 Then
 							' Particle k takes the k-th 8x8 cell, so the sheet needs eight cells,
 							' 64 px wide.
-							System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicHahenen_0_7.Image, New Rectangle(New Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(i, j, k) - 8 / 2, ch_Jiki1_1_Stb1_1_Shot1_1_Py(i, j, k) - 8 / 2), New Size(8, 8)), New Rectangle(New Point(8 * k, 0), New Size(8, 8)), GraphicsUnit.Pixel)
+							Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+								gCanvas.DrawImage(PicHahenen_0_7.Image, New Rectangle(New Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(i, j, k) - 8 / 2, ch_Jiki1_1_Stb1_1_Shot1_1_Py(i, j, k) - 8 / 2), New Size(8, 8)), New Rectangle(New Point(8 * k, 0), New Size(8, 8)), GraphicsUnit.Pixel)
+							End Using
 						End If
 					Next k
 				Next j
@@ -354,29 +365,45 @@ Partial Public Class Form1
 							' The slot band sets the size: 80x80 cells at x = 80, 160, 240 and 400
 							' shrink to 20, 40, 60 and 80 px, centred on the slot. From slot 65
 							' the bands repeat.
-							System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 20 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 20 / 2), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+								gCanvas.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 20 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 20 / 2), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							End Using
 						End If
 						If j >= 16 And j <= 31 Then
-							System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 40 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 40 / 2), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+								gCanvas.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 40 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 40 / 2), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							End Using
 						End If
 						If j >= 32 And j <= 47 Then
-							System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 60 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 60 / 2), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+								gCanvas.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 60 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 60 / 2), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							End Using
 						End If
 						If j >= 48 And j <= 64 Then
-							System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 80 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 80 / 2), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+								gCanvas.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 80 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 80 / 2), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							End Using
 						End If
 
 						If j >= 65 And j <= 79 Then
-							System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 20 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 20 / 2), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+								gCanvas.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 20 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 20 / 2), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							End Using
 						End If
 						If j >= 80 And j <= 96 Then
-							System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 40 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 40 / 2), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+								gCanvas.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 40 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 40 / 2), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							End Using
 						End If
 						If j >= 98 And j <= 109 Then
-							System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 60 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 60 / 2), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+								gCanvas.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 60 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 60 / 2), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							End Using
 						End If
 						If j >= 110 And j <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
-							System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 80 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 80 / 2), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+								gCanvas.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(j) - 80 / 2, ch_Jiki1_1_Bakuhatuen1_1_0_y(j) - 80 / 2), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+							End Using
 						End If
 
 					End If

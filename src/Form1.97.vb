@@ -38,10 +38,12 @@ Partial Public Class Form1
                 Dim StrBrush_01 As New SolidBrush(Color.Yellow)
                 Dim StrPos_01 As New Point(LEFT_KEI + 110 - 15, KEI_TOP)
                 If m_GameTime >= 221 + VECDIST_SC And m_GameTime <= 1120 - Sa1 + VECDIST_SC Then
-                    If m_Jiki_No = 1 Then Graphics.FromImage(CanvasWork).DrawString("1P SCORE RANKING", fnt_01, StrBrush_01, StrPos_01)
-                    If m_Jiki_No = 2 Then Graphics.FromImage(CanvasWork).DrawString("2P SCORE RANKING", fnt_01, StrBrush_01, StrPos_01)
-                    If m_Jiki_No = 3 Then Graphics.FromImage(CanvasWork).DrawString("3P SCORE RANKING", fnt_01, StrBrush_01, StrPos_01)
-                    If m_Jiki_No = 4 Then Graphics.FromImage(CanvasWork).DrawString("4P SCORE RANKING", fnt_01, StrBrush_01, StrPos_01)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        If m_Jiki_No = 1 Then gCanvas.DrawString("1P SCORE RANKING", fnt_01, StrBrush_01, StrPos_01)
+                        If m_Jiki_No = 2 Then gCanvas.DrawString("2P SCORE RANKING", fnt_01, StrBrush_01, StrPos_01)
+                        If m_Jiki_No = 3 Then gCanvas.DrawString("3P SCORE RANKING", fnt_01, StrBrush_01, StrPos_01)
+                        If m_Jiki_No = 4 Then gCanvas.DrawString("4P SCORE RANKING", fnt_01, StrBrush_01, StrPos_01)
+                    End Using
                 End If
 
                 Dim fnt_02 As New Font("Geneva", 8, FontStyle.Bold)
@@ -83,77 +85,125 @@ Partial Public Class Form1
                     ' Row k shows m_Score minus 322*(k-1), so row 12 is minus 3542. A score under
                     ' 3542 gives negative values in the lower rows. Str puts a leading space
                     ' before a non-negative number.
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_01 : " + Str(m_Score), fnt_02, StrBrush_02, StrPos_01_01)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_01 : " + Str(m_Score), fnt_02, StrBrush_02, StrPos_01_01)
+                    End Using
                 End If
                 If m_GameTime >= 261 + VECDIST_SC And m_GameTime <= 1100 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_02 : " + Str(m_Score - 322), fnt_02, StrBrush_02, StrPos_01_02)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_02 : " + Str(m_Score - 322), fnt_02, StrBrush_02, StrPos_01_02)
+                    End Using
                 End If
                 If m_GameTime >= 281 + VECDIST_SC And m_GameTime <= 1090 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_03 : " + Str(m_Score - 644), fnt_02, StrBrush_02, StrPos_01_03)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_03 : " + Str(m_Score - 644), fnt_02, StrBrush_02, StrPos_01_03)
+                    End Using
                 End If
                 If m_GameTime >= 301 + VECDIST_SC And m_GameTime <= 1080 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_04 : " + Str(m_Score - 966), fnt_02, StrBrush_02, StrPos_01_04)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_04 : " + Str(m_Score - 966), fnt_02, StrBrush_02, StrPos_01_04)
+                    End Using
                 End If
                 If m_GameTime >= 321 + VECDIST_SC And m_GameTime <= 1070 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_05 : " + Str(m_Score - 1288), fnt_02, StrBrush_02, StrPos_01_05)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_05 : " + Str(m_Score - 1288), fnt_02, StrBrush_02, StrPos_01_05)
+                    End Using
                 End If
                 If m_GameTime >= 341 + VECDIST_SC And m_GameTime <= 1060 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_06 : " + Str(m_Score - 1610), fnt_02, StrBrush_02, StrPos_01_06)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_06 : " + Str(m_Score - 1610), fnt_02, StrBrush_02, StrPos_01_06)
+                    End Using
                 End If
                 If m_GameTime >= 361 + VECDIST_SC And m_GameTime <= 1050 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_07 : " + Str(m_Score - 1932), fnt_02, StrBrush_02, StrPos_01_07)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_07 : " + Str(m_Score - 1932), fnt_02, StrBrush_02, StrPos_01_07)
+                    End Using
                 End If
                 If m_GameTime >= 381 + VECDIST_SC And m_GameTime <= 1040 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_08 : " + Str(m_Score - 2254), fnt_02, StrBrush_02, StrPos_01_08)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_08 : " + Str(m_Score - 2254), fnt_02, StrBrush_02, StrPos_01_08)
+                    End Using
                 End If
                 If m_GameTime >= 401 + VECDIST_SC And m_GameTime <= 1030 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_09 : " + Str(m_Score - 2576), fnt_02, StrBrush_02, StrPos_01_09)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_09 : " + Str(m_Score - 2576), fnt_02, StrBrush_02, StrPos_01_09)
+                    End Using
                 End If
                 If m_GameTime >= 421 + VECDIST_SC And m_GameTime <= 1020 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_10 : " + Str(m_Score - 2898), fnt_02, StrBrush_02, StrPos_01_10)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_10 : " + Str(m_Score - 2898), fnt_02, StrBrush_02, StrPos_01_10)
+                    End Using
                 End If
                 If m_GameTime >= 441 + VECDIST_SC And m_GameTime <= 1010 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_11 : " + Str(m_Score - 3220), fnt_02, StrBrush_02, StrPos_01_11)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_11 : " + Str(m_Score - 3220), fnt_02, StrBrush_02, StrPos_01_11)
+                    End Using
                 End If
                 If m_GameTime >= 461 + VECDIST_SC And m_GameTime <= 1000 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_12 : " + Str(m_Score - 3542), fnt_02, StrBrush_02, StrPos_01_12)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_12 : " + Str(m_Score - 3542), fnt_02, StrBrush_02, StrPos_01_12)
+                    End Using
                 End If
                 ' The second column repeats the first column's values and timing row for row.
                 If m_GameTime >= 241 + VECDIST_SC And m_GameTime <= 1110 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_13 : " + Str(m_Score), fnt_02, StrBrush_02, StrPos_02_01)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_13 : " + Str(m_Score), fnt_02, StrBrush_02, StrPos_02_01)
+                    End Using
                 End If
                 If m_GameTime >= 261 + VECDIST_SC And m_GameTime <= 1100 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_14 : " + Str(m_Score - 322), fnt_02, StrBrush_02, StrPos_02_02)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_14 : " + Str(m_Score - 322), fnt_02, StrBrush_02, StrPos_02_02)
+                    End Using
                 End If
                 If m_GameTime >= 281 + VECDIST_SC And m_GameTime <= 1090 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_15 : " + Str(m_Score - 644), fnt_02, StrBrush_02, StrPos_02_03)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_15 : " + Str(m_Score - 644), fnt_02, StrBrush_02, StrPos_02_03)
+                    End Using
                 End If
                 If m_GameTime >= 301 + VECDIST_SC And m_GameTime <= 1080 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_16 : " + Str(m_Score - 966), fnt_02, StrBrush_02, StrPos_02_04)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_16 : " + Str(m_Score - 966), fnt_02, StrBrush_02, StrPos_02_04)
+                    End Using
                 End If
                 If m_GameTime >= 321 + VECDIST_SC And m_GameTime <= 1070 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_17 : " + Str(m_Score - 1288), fnt_02, StrBrush_02, StrPos_02_05)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_17 : " + Str(m_Score - 1288), fnt_02, StrBrush_02, StrPos_02_05)
+                    End Using
                 End If
                 If m_GameTime >= 341 + VECDIST_SC And m_GameTime <= 1060 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_18 : " + Str(m_Score - 1610), fnt_02, StrBrush_02, StrPos_02_06)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_18 : " + Str(m_Score - 1610), fnt_02, StrBrush_02, StrPos_02_06)
+                    End Using
                 End If
                 If m_GameTime >= 361 + VECDIST_SC And m_GameTime <= 1050 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_19 : " + Str(m_Score - 1932), fnt_02, StrBrush_02, StrPos_02_07)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_19 : " + Str(m_Score - 1932), fnt_02, StrBrush_02, StrPos_02_07)
+                    End Using
                 End If
                 If m_GameTime >= 381 + VECDIST_SC And m_GameTime <= 1040 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_20 : " + Str(m_Score - 2254), fnt_02, StrBrush_02, StrPos_02_08)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_20 : " + Str(m_Score - 2254), fnt_02, StrBrush_02, StrPos_02_08)
+                    End Using
                 End If
                 If m_GameTime >= 401 + VECDIST_SC And m_GameTime <= 1030 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_21 : " + Str(m_Score - 2576), fnt_02, StrBrush_02, StrPos_02_09)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_21 : " + Str(m_Score - 2576), fnt_02, StrBrush_02, StrPos_02_09)
+                    End Using
                 End If
                 If m_GameTime >= 421 + VECDIST_SC And m_GameTime <= 1020 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_22 : " + Str(m_Score - 2898), fnt_02, StrBrush_02, StrPos_02_10)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_22 : " + Str(m_Score - 2898), fnt_02, StrBrush_02, StrPos_02_10)
+                    End Using
                 End If
                 If m_GameTime >= 441 + VECDIST_SC And m_GameTime <= 1010 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_23 : " + Str(m_Score - 3220), fnt_02, StrBrush_02, StrPos_02_11)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_23 : " + Str(m_Score - 3220), fnt_02, StrBrush_02, StrPos_02_11)
+                    End Using
                 End If
                 If m_GameTime >= 461 + VECDIST_SC And m_GameTime <= 1000 - Sa1 + VECDIST_SC Then
-                    Graphics.FromImage(CanvasWork).DrawString("SC_NO_24 : " + Str(m_Score - 3542), fnt_02, StrBrush_02, StrPos_02_12)
+                    Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawString("SC_NO_24 : " + Str(m_Score - 3542), fnt_02, StrBrush_02, StrPos_02_12)
+                    End Using
                 End If
                 'ＥＹＲＯステージ
                 Draw_Text_2dCg1_1_1(CanvasWork, Me.PicText_EiroStage_1_1.Image, 300)
@@ -228,16 +278,22 @@ Partial Public Class Form1
             If m_GameTime >= 461 And m_GameTime <= 500 Then
                 ' Grows 6x2 px per frame about (320+WG, 360). At frame 500 it is 234x78, one step
                 ' below the held size.
-                Graphics.FromImage(CanvasWork).DrawImage(Me.PicText_StageNo_1_1.Image, New Rectangle(New Point(320 + WG - 3 * (m_GameTime - 461), 360 - (m_GameTime - 461)), New Size(6 * (m_GameTime - 461), 2 * (m_GameTime - 461))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+                Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(Me.PicText_StageNo_1_1.Image, New Rectangle(New Point(320 + WG - 3 * (m_GameTime - 461), 360 - (m_GameTime - 461)), New Size(6 * (m_GameTime - 461), 2 * (m_GameTime - 461))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+                End Using
             End If
             If m_GameTime >= 501 And m_GameTime <= 570 Then
                 ' The held frame is centred on the B270 by B480 area, not on the fixed (320+WG,
                 ' 360) point used while growing and shrinking.
-                Graphics.FromImage(CanvasWork).DrawImage(Me.PicText_StageNo_1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+                Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(Me.PicText_StageNo_1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+                End Using
             End If
             If m_GameTime >= 571 And m_GameTime <= 610 Then
                 ' Shrinks by the same steps it grew by, reaching 6x2 at frame 610.
-                Graphics.FromImage(CanvasWork).DrawImage(Me.PicText_StageNo_1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + 3 * (m_GameTime - 571)), CInt((B480 - 80) / 2 + (m_GameTime - 571))), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+                Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(Me.PicText_StageNo_1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + 3 * (m_GameTime - 571)), CInt((B480 - 80) / 2 + (m_GameTime - 571))), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+                End Using
             End If
         End If
 
@@ -271,6 +327,7 @@ Partial Public Class Form1
                 ' Width and height grow 6.6 and 2.2 px per frame from zero, keeping the 3:1 shape
                 ' centred on (320+WG, 360). At offset 35 that is 231x77.
                 .DrawImage(ImageCg, CInt(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CInt(360 - 1.1 * (m_GameTime - (1 + Suu200))), CInt(6.6 * (m_GameTime - (1 + Suu200))), CInt(2.2 * (m_GameTime - (1 + Suu200))))
+                .Dispose()
             End With
 
         End If
@@ -278,7 +335,9 @@ Partial Public Class Form1
 
             ' This box has the same centre as the zoom phases, so the banner does not jump between
             ' phases.
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 200 + WG, 320, 240, 80)
+            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                gCanvas.DrawImage(ImageCg, 200 + WG, 320, 240, 80)
+            End Using
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
             Dim ZoomMTX As New System.Drawing.Drawing2D.Matrix
@@ -289,6 +348,7 @@ Partial Public Class Form1
                 ' Mirror of the zoom-in. At the last frame (offset 36) the size is CInt(2.4) x
                 ' CInt(0.8), which is 2x1.
                 .DrawImage(ImageCg, CInt(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CInt(320 + 1.1 * (m_GameTime - (164 + Suu200))), CInt(240 - 6.6 * (m_GameTime - (164 + Suu200))), CInt(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+                .Dispose()
             End With
         End If
     End Sub
@@ -304,12 +364,15 @@ Partial Public Class Form1
             With Graphics.FromImage(CanvasWork)
                 .Transform = ZoomMTX
                 .DrawImage(ImageCg, CInt(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CInt(360 - 1.1 * (m_GameTime - (1 + Suu200)) + SuuY), CInt(6.6 * (m_GameTime - (1 + Suu200))), CInt(2.2 * (m_GameTime - (1 + Suu200))))
+                .Dispose()
             End With
 
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
 
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, CInt(200 + WG), CInt(320 + SuuY), CInt(240), CInt(80))
+            Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
+                gCanvas.DrawImage(ImageCg, CInt(200 + WG), CInt(320 + SuuY), CInt(240), CInt(80))
+            End Using
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
             Dim ZoomMTX As New System.Drawing.Drawing2D.Matrix
@@ -318,6 +381,7 @@ Partial Public Class Form1
             With Graphics.FromImage(CanvasWork)
                 .Transform = ZoomMTX
                 .DrawImage(ImageCg, CInt(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CInt(320 + 1.1 * (m_GameTime - (164 + Suu200)) + SuuY), CInt(240 - 6.6 * (m_GameTime - (164 + Suu200))), CInt(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+                .Dispose()
             End With
         End If
     End Sub

@@ -119,25 +119,33 @@ Partial Public Class Form1
             Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
             Dim VCl1 As SolidBrush = New SolidBrush(Color.Yellow)
             Dim Point1 As PointF = (New Point(52 + S_WG, 41))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
+            End Using
         End If
         If m_Jiki_No = 2 Then
             Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
             Dim VCl1 As SolidBrush = New SolidBrush(Color.OrangeRed)
             Dim Point1 As PointF = (New Point(52 + S_WG, 41))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
+            End Using
         End If
         If m_Jiki_No = 3 Then
             Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
             Dim VCl1 As SolidBrush = New SolidBrush(Color.Cyan)
             Dim Point1 As PointF = (New Point(52 + S_WG, 41))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
+            End Using
         End If
         If m_Jiki_No = 4 Then
             Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
             Dim VCl1 As SolidBrush = New SolidBrush(Color.LightBlue)
             Dim Point1 As PointF = (New Point(52 + S_WG, 41))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
+            End Using
         End If
     End Sub
     Private Sub DisplayJikiSuu1_1_1(ByVal CanvasWork As Bitmap)
@@ -153,37 +161,49 @@ Partial Public Class Form1
             If m_Jiki_Suu = 6 Then
                 ' Icons come from one strip of 16 x 16 cells; ship N uses source x = 16 * (N - 1),
                 ' e.g. ship 3 reads from x 32. Copies are placed 20 px apart starting at x 100.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(160 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(180 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(200 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(160 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(180 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(200 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                End Using
             End If
             If m_Jiki_Suu = 5 Then
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(160 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(180 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(160 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(180 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                End Using
             End If
             If m_Jiki_Suu = 4 Then
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(160 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(160 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                End Using
             End If
             If m_Jiki_Suu = 3 Then
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(140 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                End Using
             End If
             If m_Jiki_Suu = 2 Then
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(120 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                End Using
             End If
             If m_Jiki_Suu = 1 Then
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(PicJikiSuu1234.Image, New Rectangle(New Point(100 + S_WG, 41), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                End Using
             End If
 
 
@@ -193,26 +213,34 @@ Partial Public Class Form1
                 Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
                 Dim VCl1 As SolidBrush = New SolidBrush(Color.Yellow)
                 Dim Point1 As PointF = (New Point(52 + S_WG, 41))
-                If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", F1, VCl1, Point1)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then gCanvas.DrawString("JIKI SUU : ", F1, VCl1, Point1)
+                End Using
 
             End If
             If m_Jiki_No = 2 Then
                 Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
                 Dim VCl1 As SolidBrush = New SolidBrush(Color.OrangeRed)
                 Dim Point1 As PointF = (New Point(52 + S_WG, 41))
-                If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", F1, VCl1, Point1)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then gCanvas.DrawString("JIKI SUU : ", F1, VCl1, Point1)
+                End Using
             End If
             If m_Jiki_No = 3 Then
                 Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
                 Dim VCl1 As SolidBrush = New SolidBrush(Color.Cyan)
                 Dim Point1 As PointF = (New Point(52 + S_WG, 41))
-                If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", F1, VCl1, Point1)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then gCanvas.DrawString("JIKI SUU : ", F1, VCl1, Point1)
+                End Using
             End If
             If m_Jiki_No = 4 Then
                 Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
                 Dim VCl1 As SolidBrush = New SolidBrush(Color.LightBlue)
                 Dim Point1 As PointF = (New Point(52 + S_WG, 41))
-                If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then System.Drawing.Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", F1, VCl1, Point1)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then gCanvas.DrawString("JIKI SUU : ", F1, VCl1, Point1)
+                End Using
             End If
 
         End If
@@ -242,31 +270,47 @@ Partial Public Class Form1
             Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
             Dim VCl1 As SolidBrush = New SolidBrush(Color.Yellow)
             Dim Point1 As PointF = (New Point(52 + S_WG, 13))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("1P SCORE : " & Str(m_Score_p1), F1, VCl1, Point1)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("1P SCORE : " & Str(m_Score_p1), F1, VCl1, Point1)
+            End Using
             Dim VCl2 As SolidBrush = New SolidBrush(Color.Yellow)
             Dim Point2 As PointF = (New Point(52 + S_WG, 22))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("1P HISCORE : " & Str(m_HiScore_p1), F1, VCl2, Point2)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("1P HISCORE : " & Str(m_HiScore_p1), F1, VCl2, Point2)
+            End Using
             Dim F2 As Font = New Font("Geneva", 6, FontStyle.Bold)
             Dim VCl3 As SolidBrush = New SolidBrush(Color.OrangeRed)
             Dim Point3 As PointF = (New Point(52 + S_WG + 100, 13))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("2P SCORE : " & Str(m_Score_p2), F2, VCl3, Point3)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("2P SCORE : " & Str(m_Score_p2), F2, VCl3, Point3)
+            End Using
             Dim VCl4 As SolidBrush = New SolidBrush(Color.OrangeRed)
             Dim Point4 As PointF = (New Point(52 + S_WG + 100, 22))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("2P HISCORE : " & Str(m_HiScore_p2), F2, VCl4, Point4)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("2P HISCORE : " & Str(m_HiScore_p2), F2, VCl4, Point4)
+            End Using
             Dim F3 As Font = New Font("Geneva", 6, FontStyle.Bold)
             Dim VCl5 As SolidBrush = New SolidBrush(Color.Cyan)
             Dim Point5 As PointF = (New Point(52 + S_WG + 200, 13))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("3P SCORE : " & Str(m_Score_p3), F3, VCl5, Point5)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("3P SCORE : " & Str(m_Score_p3), F3, VCl5, Point5)
+            End Using
             Dim VCl6 As SolidBrush = New SolidBrush(Color.Cyan)
             Dim Point6 As PointF = (New Point(52 + S_WG + 200, 22))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("3P HISCORE : " & Str(m_HiScore_p3), F3, VCl6, Point6)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("3P HISCORE : " & Str(m_HiScore_p3), F3, VCl6, Point6)
+            End Using
             Dim F4 As Font = New Font("Geneva", 6, FontStyle.Bold)
             Dim VCl7 As SolidBrush = New SolidBrush(Color.LightBlue)
             Dim Point7 As PointF = (New Point(52 + S_WG + 300, 13))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("4P SCORE : " & Str(m_Score_p4), F4, VCl7, Point7)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("4P SCORE : " & Str(m_Score_p4), F4, VCl7, Point7)
+            End Using
             Dim VCl8 As SolidBrush = New SolidBrush(Color.LightBlue)
             Dim Point8 As PointF = (New Point(52 + S_WG + 300, 22))
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawString("4P HISCORE : " & Str(m_HiScore_p4), F4, VCl8, Point8)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawString("4P HISCORE : " & Str(m_HiScore_p4), F4, VCl8, Point8)
+            End Using
 
         End If
     End Sub
@@ -281,32 +325,46 @@ Partial Public Class Form1
                 ' Zoom-in from ticks 1..20: each tick adds 32 x 36 px to the size and moves the
                 ' corner back 16 x 18, keeping the image centred on (WG + 320, 360); tick 1 has
                 ' zero size and tick 20 is 608 x 684.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect00.Image, WG + 320 - (16 * (m_GameTime - 1)), 360 - (18 * (m_GameTime - 1)), (32 * (m_GameTime - 1)), (36 * (m_GameTime - 1)))
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(PicJikiSelect00.Image, WG + 320 - (16 * (m_GameTime - 1)), 360 - (18 * (m_GameTime - 1)), (32 * (m_GameTime - 1)), (36 * (m_GameTime - 1)))
+                End Using
             End If
             If m_GameTime >= 21 And m_GameTime <= 180 Then
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect00.Image, WG, 0, B270, B480)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(PicJikiSelect00.Image, WG, 0, B270, B480)
+                End Using
             End If
             If m_GameTime >= 181 And m_GameTime <= 200 Then
                 ' Zoom-out from ticks 181..200: the width loses 64 px while the left edge moves
                 ' 32, and the height loses 36 while the top moves 18, so the image shrinks around
                 ' its own centre; tick 181 is still full size.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect00.Image, WG + (32 * (m_GameTime - 181)), (18 * (m_GameTime - 181)), B270 - (64 * (m_GameTime - 181)), B480 - (36 * (m_GameTime - 181)))
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    gCanvas.DrawImage(PicJikiSelect00.Image, WG + (32 * (m_GameTime - 181)), (18 * (m_GameTime - 181)), B270 - (64 * (m_GameTime - 181)), B480 - (36 * (m_GameTime - 181)))
+                End Using
             End If
 
             ' The cursor is drawn only during the full-size phase; its positions are fixed offsets
             ' from WG and do not scale with B270 or B480.
             If m_GameTime >= 21 And m_GameTime <= 180 Then
                 If m_Jiki_No = 1 Then
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect01.Image, WG + 166, 434, 60, 25)
+                    Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawImage(PicJikiSelect01.Image, WG + 166, 434, 60, 25)
+                    End Using
                 End If
                 If m_Jiki_No = 2 Then
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect01.Image, WG + 339, 465, 60, 25)
+                    Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawImage(PicJikiSelect01.Image, WG + 339, 465, 60, 25)
+                    End Using
                 End If
                 If m_Jiki_No = 3 Then
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect01.Image, WG + 243, 600, 60, 25)
+                    Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawImage(PicJikiSelect01.Image, WG + 243, 600, 60, 25)
+                    End Using
                 End If
                 If m_Jiki_No = 4 Then
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect01.Image, WG + 422, 659, 60, 25)
+                    Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                        gCanvas.DrawImage(PicJikiSelect01.Image, WG + 422, 659, 60, 25)
+                    End Using
                 End If
             End If
             ' Called on every tick from -200 to 200, including the ticks where no selection image

@@ -29,10 +29,14 @@ Partial Public Class Form1
         ' Frame 0_0 shows for 100 ticks and then 0_1 for the next 100. The windows touch, so one
         ' frame is drawn throughout -799..-600.
         If m_GameTime >= -799 And m_GameTime <= -700 Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicPlay_Text_0_0.Image, WG, 0, B270, B480)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawImage(Me.PicPlay_Text_0_0.Image, WG, 0, B270, B480)
+            End Using
         End If
         If m_GameTime >= -699 And m_GameTime <= -600 Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicPlay_Text_0_1.Image, WG, 0, B270, B480)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawImage(Me.PicPlay_Text_0_1.Image, WG, 0, B270, B480)
+            End Using
         End If
 
     End Sub
@@ -40,10 +44,14 @@ Partial Public Class Form1
 
         ' These windows cover -999..-800, directly after the title ends at -1000.
         If m_GameTime >= -999 And m_GameTime <= -900 Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicStart_Text_0_0.Image, WG, 0, B270, B480)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawImage(Me.PicStart_Text_0_0.Image, WG, 0, B270, B480)
+            End Using
         End If
         If m_GameTime >= -899 And m_GameTime <= -800 Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicStart_Text_0_1.Image, WG, 0, B270, B480)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawImage(Me.PicStart_Text_0_1.Image, WG, 0, B270, B480)
+            End Using
         End If
 
     End Sub
@@ -52,7 +60,9 @@ Partial Public Class Form1
         ' The black fill spans the whole title period, so both the spin-in and the static title
         ' are drawn over a cleared frame.
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
-            System.Drawing.Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B1280, B480)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.FillRectangle(Brushes.Black, 0, 0, B1280, B480)
+            End Using
         End If
         ' The spin-in lasts 37 ticks. With t = m_GameTime + 1200 the rotation is 10*t degrees, so
         ' at t = 36 it reaches 360 and the last spin frame is upright, matching the static title
@@ -73,7 +83,9 @@ Partial Public Class Form1
             tranmat2.Dispose()
         End If
         If m_GameTime >= -1163 And m_GameTime <= -1000 Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img00, WG, 0, B270, B480)
+            Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                gCanvas.DrawImage(Img00, WG, 0, B270, B480)
+            End Using
         End If
 
     End Sub
@@ -157,8 +169,10 @@ Partial Public Class Form1
                     Display_Ptn_Back_Wide_0_0(CanvasWork, Me.PicBack_Wide_4_0_0.Image)
                 End If
             Else
-                System.Drawing.Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, 320, B480)
-                System.Drawing.Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 960, 0, 320, B480)
+                Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                    gCanvas.FillRectangle(Brushes.Black, 0, 0, 320, B480)
+                    gCanvas.FillRectangle(Brushes.Black, 960, 0, 320, B480)
+                End Using
             End If
         End If
 
