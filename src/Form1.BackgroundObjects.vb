@@ -19,95 +19,95 @@ Partial Public Class Form1
             ' is never placed.
             If m_GameTime = 500 Then '=============
 
-                ' In VB, `/` is floating-point division, so an odd B270 gives a half-pixel centre.
-                ' The 30 subtracted is taken off B270 before halving.
-                Call PutBack1_0_0_Obj00p(0, WG + ((B270 - 30) / 2), -200, 3, 3)
+                ' In VB, `/` is floating-point division, so an odd B640 gives a half-pixel centre.
+                ' The 30 subtracted is taken off B640 before halving.
+                Call PutBack1_0_0_Obj00p(0, WG + ((B640 - 30) / 2), -200, 3, 3)
 
                 ' Stage 2 pairs its enemies around each cloud. Slots 0 to 9 go 235 to the left and
                 ' slots 10 to 19 go 235 to the right, all starting at y = -200.
-                Call PutTeki1_1p(0, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(10, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(0, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(10, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 600 Then '=============
 
-                Call PutBack1_0_0_Obj00p(1, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(1, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(1, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(11, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(1, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(11, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 700 Then '=============
 
-                Call PutBack1_0_0_Obj00p(2, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(2, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(2, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(12, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(2, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(12, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 800 Then '=============
 
-                Call PutBack1_0_0_Obj00p(3, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(3, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(3, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(13, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(3, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(13, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 900 Then '=============
 
-                Call PutBack1_0_0_Obj00p(4, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(4, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(4, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(14, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(4, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(14, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 1500 Then '=============
 
-                Call PutBack1_0_0_Obj00p(5, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(5, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(5, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(15, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(5, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(15, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 1600 Then '=============
 
-                Call PutBack1_0_0_Obj00p(6, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(6, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(6, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(16, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(6, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(16, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 1700 Then '=============
 
-                Call PutBack1_0_0_Obj00p(7, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(7, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(7, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(17, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(7, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(17, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 1800 Then '=============
 
-                Call PutBack1_0_0_Obj00p(8, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(8, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(8, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(18, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(8, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(18, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 1900 Then '=============
 
-                Call PutBack1_0_0_Obj00p(9, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(9, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(9, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(19, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(9, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(19, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
@@ -121,155 +121,155 @@ Partial Public Class Form1
 
             If m_GameTime = 2500 Then '=============
 
-                Call PutBack1_0_0_Obj00p(10, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(10, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(0, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(10, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(0, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(10, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 2600 Then '=============
 
-                Call PutBack1_0_0_Obj00p(11, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(11, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(1, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(11, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(1, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(11, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 2700 Then '=============
 
-                Call PutBack1_0_0_Obj00p(12, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(12, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(2, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(12, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(2, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(12, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 2800 Then '=============
 
-                Call PutBack1_0_0_Obj00p(13, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(13, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(3, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(13, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(3, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(13, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 2900 Then '=============
 
-                Call PutBack1_0_0_Obj00p(14, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(14, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(4, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(14, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(4, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(14, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
             End If
 
             If m_GameTime = 3500 Then '=============
 
-                Call PutBack1_0_0_Obj00p(15, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(15, WG + ((B640 - 30) / 2), -200, 3, 3)
 
 
-                Call PutTeki1_1p(5, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(15, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(5, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(15, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
                 ' From 3500 an inner pair is added 92 from centre, using slots 20 to 24 on the
                 ' left and 25 onward on the right. These slots are not reset at 2499.
-                Call PutTeki1_1p(20, WG + ((B270 - 30) / 2) - 92, -200, 3, 3)
-                Call PutTeki1_1p(25, WG + ((B270 - 30) / 2) + 92, -200, 3, 3)
+                Call PutTeki1_1p(20, WG + ((B640 - 30) / 2) - 92, -200, 3, 3)
+                Call PutTeki1_1p(25, WG + ((B640 - 30) / 2) + 92, -200, 3, 3)
 
             End If
 
             If m_GameTime = 3600 Then '=============
 
-                Call PutBack1_0_0_Obj00p(16, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(16, WG + ((B640 - 30) / 2), -200, 3, 3)
 
 
-                Call PutTeki1_1p(6, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(16, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(6, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(16, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
-                Call PutTeki1_1p(21, WG + ((B270 - 30) / 2) - 92, -200, 3, 3)
-                Call PutTeki1_1p(26, WG + ((B270 - 30) / 2) + 92, -200, 3, 3)
+                Call PutTeki1_1p(21, WG + ((B640 - 30) / 2) - 92, -200, 3, 3)
+                Call PutTeki1_1p(26, WG + ((B640 - 30) / 2) + 92, -200, 3, 3)
 
             End If
 
             If m_GameTime = 3700 Then '=============
 
-                Call PutBack1_0_0_Obj00p(17, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(17, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(7, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(17, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(7, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(17, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
-                Call PutTeki1_1p(22, WG + ((B270 - 30) / 2) - 92, -200, 3, 3)
-                Call PutTeki1_1p(27, WG + ((B270 - 30) / 2) + 92, -200, 3, 3)
+                Call PutTeki1_1p(22, WG + ((B640 - 30) / 2) - 92, -200, 3, 3)
+                Call PutTeki1_1p(27, WG + ((B640 - 30) / 2) + 92, -200, 3, 3)
 
             End If
 
             If m_GameTime = 3800 Then '=============
 
-                Call PutBack1_0_0_Obj00p(18, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(18, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(8, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(18, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(8, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(18, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
-                Call PutTeki1_1p(23, WG + ((B270 - 30) / 2) - 92, -200, 3, 3)
-                Call PutTeki1_1p(28, WG + ((B270 - 30) / 2) + 92, -200, 3, 3)
+                Call PutTeki1_1p(23, WG + ((B640 - 30) / 2) - 92, -200, 3, 3)
+                Call PutTeki1_1p(28, WG + ((B640 - 30) / 2) + 92, -200, 3, 3)
 
             End If
 
             If m_GameTime = 3900 Then '=============
 
-                Call PutBack1_0_0_Obj00p(19, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(19, WG + ((B640 - 30) / 2), -200, 3, 3)
 
-                Call PutTeki1_1p(9, WG + ((B270 - 30) / 2) - 235, -200, 3, 3)
-                Call PutTeki1_1p(19, WG + ((B270 - 30) / 2) + 235, -200, 3, 3)
+                Call PutTeki1_1p(9, WG + ((B640 - 30) / 2) - 235, -200, 3, 3)
+                Call PutTeki1_1p(19, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
-                Call PutTeki1_1p(24, WG + ((B270 - 30) / 2) - 92, -200, 3, 3)
+                Call PutTeki1_1p(24, WG + ((B640 - 30) / 2) - 92, -200, 3, 3)
                 ' Slot 29 here comes from the cloud MAX constant, not a literal. Changing that
                 ' constant also moves this enemy to another slot.
-                Call PutTeki1_1p(ch_Back1_0_0_Obj00_MAX, WG + ((B270 - 30) / 2) + 92, -200, 3, 3)
+                Call PutTeki1_1p(ch_Back1_0_0_Obj00_MAX, WG + ((B640 - 30) / 2) + 92, -200, 3, 3)
 
             End If
 
             ' From 4500 on, stage 2 places clouds only. Cloud slots 20 to 29 are each used once,
             ' at 100-tick steps in blocks of five.
             If m_GameTime = 4500 Then '=============
-                Call PutBack1_0_0_Obj00p(20, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(20, WG + ((B640 - 30) / 2), -200, 3, 3)
             End If
 
             If m_GameTime = 4600 Then '=============
-                Call PutBack1_0_0_Obj00p(21, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(21, WG + ((B640 - 30) / 2), -200, 3, 3)
             End If
 
             If m_GameTime = 4700 Then '=============
-                Call PutBack1_0_0_Obj00p(22, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(22, WG + ((B640 - 30) / 2), -200, 3, 3)
             End If
 
             If m_GameTime = 4800 Then '=============
-                Call PutBack1_0_0_Obj00p(23, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(23, WG + ((B640 - 30) / 2), -200, 3, 3)
             End If
 
             If m_GameTime = 4900 Then '=============
-                Call PutBack1_0_0_Obj00p(24, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(24, WG + ((B640 - 30) / 2), -200, 3, 3)
             End If
 
             If m_GameTime = 5500 Then '=============
-                Call PutBack1_0_0_Obj00p(25, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(25, WG + ((B640 - 30) / 2), -200, 3, 3)
             End If
 
             If m_GameTime = 5600 Then '=============
-                Call PutBack1_0_0_Obj00p(26, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(26, WG + ((B640 - 30) / 2), -200, 3, 3)
             End If
 
             If m_GameTime = 5700 Then '=============
-                Call PutBack1_0_0_Obj00p(27, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(27, WG + ((B640 - 30) / 2), -200, 3, 3)
             End If
 
             If m_GameTime = 5800 Then '=============
-                Call PutBack1_0_0_Obj00p(28, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(28, WG + ((B640 - 30) / 2), -200, 3, 3)
             End If
 
             If m_GameTime = 5900 Then '=============
-                Call PutBack1_0_0_Obj00p(ch_Back1_0_0_Obj00_MAX, WG + ((B270 - 30) / 2), -200, 3, 3)
+                Call PutBack1_0_0_Obj00p(ch_Back1_0_0_Obj00_MAX, WG + ((B640 - 30) / 2), -200, 3, 3)
             End If
 
         End If
@@ -365,172 +365,172 @@ Partial Public Class Form1
             If m_GameTime = 500 Then '=============
                 ' Stage 3 clouds start at y = -720 with speed 4 and place one new slot every 200
                 ' ticks from 500 to 6300. That covers all 30 slots exactly once.
-                Call PutBack1_0_0_Obj00p(0, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(0, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 700 Then '=============
 
-                Call PutBack1_0_0_Obj00p(1, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(1, WG + ((B640 - 30) / 2), -720, 4, 4)
 
                 ' Stage 3 enemies use slots 10 to 17 on the left (256 from centre) and 20 to 27 on
                 ' the right, each used once. For that reason no reset is needed here.
-                Call PutTeki1_1p(10, WG + ((B270 - 30) / 2) - 256, -200, 6, 6)
-                Call PutTeki1_1p(20, WG + ((B270 - 30) / 2) + 256, -200, 6, 6)
+                Call PutTeki1_1p(10, WG + ((B640 - 30) / 2) - 256, -200, 6, 6)
+                Call PutTeki1_1p(20, WG + ((B640 - 30) / 2) + 256, -200, 6, 6)
 
             End If
 
 
             If m_GameTime = 900 Then '=============
 
-                Call PutBack1_0_0_Obj00p(2, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(2, WG + ((B640 - 30) / 2), -720, 4, 4)
 
-                Call PutTeki1_1p(11, WG + ((B270 - 30) / 2) - 256, -200, 6, 6)
-                Call PutTeki1_1p(21, WG + ((B270 - 30) / 2) + 256, -200, 6, 6)
+                Call PutTeki1_1p(11, WG + ((B640 - 30) / 2) - 256, -200, 6, 6)
+                Call PutTeki1_1p(21, WG + ((B640 - 30) / 2) + 256, -200, 6, 6)
 
             End If
 
 
             If m_GameTime = 1100 Then '=============
 
-                Call PutBack1_0_0_Obj00p(3, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(3, WG + ((B640 - 30) / 2), -720, 4, 4)
 
-                Call PutTeki1_1p(12, WG + ((B270 - 30) / 2) - 256, -200, 6, 6)
-                Call PutTeki1_1p(22, WG + ((B270 - 30) / 2) + 256, -200, 6, 6)
+                Call PutTeki1_1p(12, WG + ((B640 - 30) / 2) - 256, -200, 6, 6)
+                Call PutTeki1_1p(22, WG + ((B640 - 30) / 2) + 256, -200, 6, 6)
 
             End If
 
 
             If m_GameTime = 1300 Then '=============
 
-                Call PutBack1_0_0_Obj00p(4, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(4, WG + ((B640 - 30) / 2), -720, 4, 4)
 
-                Call PutTeki1_1p(13, WG + ((B270 - 30) / 2) - 256, -200, 6, 6)
-                Call PutTeki1_1p(23, WG + ((B270 - 30) / 2) + 256, -200, 6, 6)
+                Call PutTeki1_1p(13, WG + ((B640 - 30) / 2) - 256, -200, 6, 6)
+                Call PutTeki1_1p(23, WG + ((B640 - 30) / 2) + 256, -200, 6, 6)
 
             End If
 
 
             If m_GameTime = 1500 Then '=============
-                Call PutBack1_0_0_Obj00p(5, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(5, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 1700 Then '=============
-                Call PutBack1_0_0_Obj00p(6, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(6, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 1900 Then '=============
-                Call PutBack1_0_0_Obj00p(7, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(7, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 2100 Then '=============
 
-                Call PutBack1_0_0_Obj00p(8, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(8, WG + ((B640 - 30) / 2), -720, 4, 4)
 
-                Call PutTeki1_1p(14, WG + ((B270 - 30) / 2) - 256, -200, 6, 6)
-                Call PutTeki1_1p(24, WG + ((B270 - 30) / 2) + 256, -200, 6, 6)
+                Call PutTeki1_1p(14, WG + ((B640 - 30) / 2) - 256, -200, 6, 6)
+                Call PutTeki1_1p(24, WG + ((B640 - 30) / 2) + 256, -200, 6, 6)
 
             End If
 
             If m_GameTime = 2300 Then '=============
 
-                Call PutBack1_0_0_Obj00p(9, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(9, WG + ((B640 - 30) / 2), -720, 4, 4)
 
-                Call PutTeki1_1p(15, WG + ((B270 - 30) / 2) - 256, -200, 6, 6)
-                Call PutTeki1_1p(25, WG + ((B270 - 30) / 2) + 256, -200, 6, 6)
+                Call PutTeki1_1p(15, WG + ((B640 - 30) / 2) - 256, -200, 6, 6)
+                Call PutTeki1_1p(25, WG + ((B640 - 30) / 2) + 256, -200, 6, 6)
 
             End If
 
             If m_GameTime = 2500 Then '=============
 
-                Call PutBack1_0_0_Obj00p(10, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(10, WG + ((B640 - 30) / 2), -720, 4, 4)
 
-                Call PutTeki1_1p(16, WG + ((B270 - 30) / 2) - 256, -200, 6, 6)
-                Call PutTeki1_1p(26, WG + ((B270 - 30) / 2) + 256, -200, 6, 6)
+                Call PutTeki1_1p(16, WG + ((B640 - 30) / 2) - 256, -200, 6, 6)
+                Call PutTeki1_1p(26, WG + ((B640 - 30) / 2) + 256, -200, 6, 6)
 
             End If
 
             If m_GameTime = 2700 Then '=============
 
-                Call PutBack1_0_0_Obj00p(11, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(11, WG + ((B640 - 30) / 2), -720, 4, 4)
 
-                Call PutTeki1_1p(17, WG + ((B270 - 30) / 2) - 256, -200, 6, 6)
-                Call PutTeki1_1p(27, WG + ((B270 - 30) / 2) + 256, -200, 6, 6)
+                Call PutTeki1_1p(17, WG + ((B640 - 30) / 2) - 256, -200, 6, 6)
+                Call PutTeki1_1p(27, WG + ((B640 - 30) / 2) + 256, -200, 6, 6)
 
             End If
 
 
             If m_GameTime = 2900 Then '=============
-                Call PutBack1_0_0_Obj00p(12, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(12, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 3100 Then '=============
-                Call PutBack1_0_0_Obj00p(13, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(13, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 3300 Then '=============
-                Call PutBack1_0_0_Obj00p(14, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(14, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 3500 Then '=============
-                Call PutBack1_0_0_Obj00p(15, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(15, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 3700 Then '=============
-                Call PutBack1_0_0_Obj00p(16, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(16, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 3900 Then '=============
-                Call PutBack1_0_0_Obj00p(17, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(17, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 4100 Then '=============
-                Call PutBack1_0_0_Obj00p(18, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(18, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 4300 Then '=============
-                Call PutBack1_0_0_Obj00p(19, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(19, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
 
             If m_GameTime = 4500 Then '=============
-                Call PutBack1_0_0_Obj00p(20, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(20, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 4700 Then '=============
-                Call PutBack1_0_0_Obj00p(21, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(21, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 4900 Then '=============
-                Call PutBack1_0_0_Obj00p(22, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(22, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 5100 Then '=============
-                Call PutBack1_0_0_Obj00p(23, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(23, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 5300 Then '=============
-                Call PutBack1_0_0_Obj00p(24, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(24, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 5500 Then '=============
-                Call PutBack1_0_0_Obj00p(25, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(25, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 5700 Then '=============
-                Call PutBack1_0_0_Obj00p(26, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(26, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 5900 Then '=============
-                Call PutBack1_0_0_Obj00p(27, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(27, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
 
             If m_GameTime = 6100 Then '=============
-                Call PutBack1_0_0_Obj00p(28, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(28, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 6300 Then '=============
-                Call PutBack1_0_0_Obj00p(ch_Back1_0_0_Obj00_MAX, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(ch_Back1_0_0_Obj00_MAX, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
         End If
@@ -545,46 +545,46 @@ Partial Public Class Form1
             If m_GameTime = 500 Then '=============
                 ' Stage 4 repeats the stage 3 cloud timing and start values exactly, but places no
                 ' enemies.
-                Call PutBack1_0_0_Obj00p(0, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(0, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 700 Then '=============
-                Call PutBack1_0_0_Obj00p(1, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(1, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 900 Then '=============
-                Call PutBack1_0_0_Obj00p(2, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(2, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 1100 Then '=============
-                Call PutBack1_0_0_Obj00p(3, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(3, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 1300 Then '=============
-                Call PutBack1_0_0_Obj00p(4, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(4, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 1500 Then '=============
-                Call PutBack1_0_0_Obj00p(5, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(5, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 1700 Then '=============
-                Call PutBack1_0_0_Obj00p(6, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(6, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
 
             If m_GameTime = 1900 Then '=============
-                Call PutBack1_0_0_Obj00p(7, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(7, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
 
             If m_GameTime = 2100 Then '=============
-                Call PutBack1_0_0_Obj00p(8, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(8, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
 
             If m_GameTime = 2300 Then '=============
-                Call PutBack1_0_0_Obj00p(9, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(9, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
 
@@ -597,87 +597,87 @@ Partial Public Class Form1
             End If
 
             If m_GameTime = 2500 Then '=============
-                Call PutBack1_0_0_Obj00p(10, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(10, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 2700 Then '=============
-                Call PutBack1_0_0_Obj00p(11, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(11, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 2900 Then '=============
-                Call PutBack1_0_0_Obj00p(12, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(12, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
 
             If m_GameTime = 3100 Then '=============
-                Call PutBack1_0_0_Obj00p(13, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(13, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 3300 Then '=============
-                Call PutBack1_0_0_Obj00p(14, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(14, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 3500 Then '=============
-                Call PutBack1_0_0_Obj00p(15, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(15, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 3700 Then '=============
-                Call PutBack1_0_0_Obj00p(16, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(16, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
 
             If m_GameTime = 3900 Then '=============
-                Call PutBack1_0_0_Obj00p(17, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(17, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 4100 Then '=============
-                Call PutBack1_0_0_Obj00p(18, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(18, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 4300 Then '=============
-                Call PutBack1_0_0_Obj00p(19, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(19, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
 
             If m_GameTime = 4500 Then '=============
-                Call PutBack1_0_0_Obj00p(20, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(20, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 4700 Then '=============
-                Call PutBack1_0_0_Obj00p(21, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(21, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 4900 Then '=============
-                Call PutBack1_0_0_Obj00p(22, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(22, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 5100 Then '=============
-                Call PutBack1_0_0_Obj00p(23, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(23, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 5300 Then '=============
-                Call PutBack1_0_0_Obj00p(24, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(24, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 5500 Then '=============
-                Call PutBack1_0_0_Obj00p(25, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(25, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 5700 Then '=============
-                Call PutBack1_0_0_Obj00p(26, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(26, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 5900 Then '=============
-                Call PutBack1_0_0_Obj00p(27, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(27, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
 
             If m_GameTime = 6100 Then '=============
-                Call PutBack1_0_0_Obj00p(28, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(28, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
             If m_GameTime = 6300 Then '=============
-                Call PutBack1_0_0_Obj00p(ch_Back1_0_0_Obj00_MAX, WG + ((B270 - 30) / 2), -720, 4, 4)
+                Call PutBack1_0_0_Obj00p(ch_Back1_0_0_Obj00_MAX, WG + ((B640 - 30) / 2), -720, 4, 4)
             End If
 
 

@@ -116,118 +116,118 @@ Partial Public Class Form1
             ' 500 to 6300, slot = (time − 500) / 200, matching the 30 slots of
             ' ch_Back1_0_0_Obj00_MAX.
             If m_GameTime = 500 Then
-                ' The x is the midpoint of WG to WG + B270 − 30. Every object uses y −720 and the
+                ' The x is the midpoint of WG to WG + B640 − 30. Every object uses y −720 and the
                 ' same 4, 4.
-                PutBack1_0_0_Obj00p(0, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(0, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 700 Then
-                PutBack1_0_0_Obj00p(1, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(1, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 900 Then
-                PutBack1_0_0_Obj00p(2, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(2, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
 
             If m_GameTime = 1100 Then
-                PutBack1_0_0_Obj00p(3, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(3, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 1300 Then
-                PutBack1_0_0_Obj00p(4, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(4, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 1500 Then
-                PutBack1_0_0_Obj00p(5, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(5, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 1700 Then
-                PutBack1_0_0_Obj00p(6, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(6, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 1900 Then
-                PutBack1_0_0_Obj00p(7, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(7, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 2100 Then
-                PutBack1_0_0_Obj00p(8, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(8, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 2300 Then
-                PutBack1_0_0_Obj00p(9, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(9, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 2500 Then
-                PutBack1_0_0_Obj00p(10, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(10, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 2700 Then
-                PutBack1_0_0_Obj00p(11, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(11, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 2900 Then
-                PutBack1_0_0_Obj00p(12, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(12, WG + (B640 - 30) / 2, -720, 4, 4)
                 ' The waves at 2900, 3100 and 3300 each place five enemies in a cross: centre at
                 ' −735, a pair at ±140 on −588, and a pair at ±140 on −882. Indices step by 3
                 ' inside a wave and by 1 between waves, so 18 to 32 are each used once.
-                PutTeki1_1p(18, WG + (B270 - 30) / 2, -735, 4, 4)
-                PutTeki1_1p(21, WG + (B270 - 30) / 2 + 140, -588, 4, 4)
-                PutTeki1_1p(24, WG + (B270 - 30) / 2 - 140, -588, 4, 4)
+                PutTeki1_1p(18, WG + (B640 - 30) / 2, -735, 4, 4)
+                PutTeki1_1p(21, WG + (B640 - 30) / 2 + 140, -588, 4, 4)
+                PutTeki1_1p(24, WG + (B640 - 30) / 2 - 140, -588, 4, 4)
 
-                PutTeki1_1p(27, WG + (B270 - 30) / 2 - 140, -882, 4, 4)
-                PutTeki1_1p(30, WG + (B270 - 30) / 2 + 140, -882, 4, 4)
+                PutTeki1_1p(27, WG + (B640 - 30) / 2 - 140, -882, 4, 4)
+                PutTeki1_1p(30, WG + (B640 - 30) / 2 + 140, -882, 4, 4)
             End If
             If m_GameTime = 3100 Then
-                PutBack1_0_0_Obj00p(13, WG + (B270 - 30) / 2, -720, 4, 4)
-                PutTeki1_1p(19, WG + (B270 - 30) / 2, -735, 4, 4)
-                PutTeki1_1p(22, WG + (B270 - 30) / 2 + 140, -588, 4, 4)
-                PutTeki1_1p(25, WG + (B270 - 30) / 2 - 140, -588, 4, 4)
+                PutBack1_0_0_Obj00p(13, WG + (B640 - 30) / 2, -720, 4, 4)
+                PutTeki1_1p(19, WG + (B640 - 30) / 2, -735, 4, 4)
+                PutTeki1_1p(22, WG + (B640 - 30) / 2 + 140, -588, 4, 4)
+                PutTeki1_1p(25, WG + (B640 - 30) / 2 - 140, -588, 4, 4)
 
-                PutTeki1_1p(28, WG + (B270 - 30) / 2 - 140, -882, 4, 4)
-                PutTeki1_1p(31, WG + (B270 - 30) / 2 + 140, -882, 4, 4)
+                PutTeki1_1p(28, WG + (B640 - 30) / 2 - 140, -882, 4, 4)
+                PutTeki1_1p(31, WG + (B640 - 30) / 2 + 140, -882, 4, 4)
             End If
             If m_GameTime = 3300 Then
-                PutBack1_0_0_Obj00p(14, WG + (B270 - 30) / 2, -720, 4, 4)
-                PutTeki1_1p(20, WG + (B270 - 30) / 2, -735, 4, 4)
-                PutTeki1_1p(23, WG + (B270 - 30) / 2 + 140, -588, 4, 4)
-                PutTeki1_1p(26, WG + (B270 - 30) / 2 - 140, -588, 4, 4)
+                PutBack1_0_0_Obj00p(14, WG + (B640 - 30) / 2, -720, 4, 4)
+                PutTeki1_1p(20, WG + (B640 - 30) / 2, -735, 4, 4)
+                PutTeki1_1p(23, WG + (B640 - 30) / 2 + 140, -588, 4, 4)
+                PutTeki1_1p(26, WG + (B640 - 30) / 2 - 140, -588, 4, 4)
 
-                PutTeki1_1p(29, WG + (B270 - 30) / 2 - 140, -882, 4, 4)
-                PutTeki1_1p(32, WG + (B270 - 30) / 2 + 140, -882, 4, 4)
+                PutTeki1_1p(29, WG + (B640 - 30) / 2 - 140, -882, 4, 4)
+                PutTeki1_1p(32, WG + (B640 - 30) / 2 + 140, -882, 4, 4)
             End If
             If m_GameTime = 3500 Then
-                PutBack1_0_0_Obj00p(15, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(15, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 3700 Then
-                PutBack1_0_0_Obj00p(16, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(16, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 3900 Then
-                PutBack1_0_0_Obj00p(17, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(17, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 4100 Then
-                PutBack1_0_0_Obj00p(18, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(18, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 4300 Then
-                PutBack1_0_0_Obj00p(19, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(19, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 4500 Then
-                PutBack1_0_0_Obj00p(20, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(20, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 4700 Then
-                PutBack1_0_0_Obj00p(21, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(21, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 4900 Then
-                PutBack1_0_0_Obj00p(22, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(22, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 5100 Then
-                PutBack1_0_0_Obj00p(23, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(23, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 5300 Then
-                PutBack1_0_0_Obj00p(24, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(24, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 5500 Then
-                PutBack1_0_0_Obj00p(25, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(25, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 5700 Then
-                PutBack1_0_0_Obj00p(26, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(26, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 5900 Then
-                PutBack1_0_0_Obj00p(27, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(27, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 6100 Then
-                PutBack1_0_0_Obj00p(28, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(28, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
             If m_GameTime = 6300 Then
-                PutBack1_0_0_Obj00p(29, WG + (B270 - 30) / 2, -720, 4, 4)
+                PutBack1_0_0_Obj00p(29, WG + (B640 - 30) / 2, -720, 4, 4)
             End If
         End If
     End Sub
@@ -267,24 +267,24 @@ Partial Public Class Form1
         If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_Active = 2 Then
             '自動参戦------------------------------------------------------------------------
             If m_GameTime >= -201 And m_GameTime <= 180 Then
-                ' VB's / gives a Double and the assignment rounds half to even: B270 = 271 gives
-                ' 110.5, stored as 110; B270 = 273 gives 111.5, stored as 112.
-                ch_Jiki1_1_Px = (B270 - 50) / 2 + WG
-                ch_Jiki1_1_Py = B480 - 540
+                ' VB's / gives a Double and the assignment rounds half to even: were B640 271, it
+                ' would give 110.5, stored as 110; 273 would give 111.5, stored as 112.
+                ch_Jiki1_1_Px = (B640 - 50) / 2 + WG
+                ch_Jiki1_1_Py = B720 - 540
             End If
             If m_GameTime >= 181 And m_GameTime <= 200 Then
-                ch_Jiki1_1_Px = (B270 - 50) / 2 + WG
+                ch_Jiki1_1_Px = (B640 - 50) / 2 + WG
                 ' Subtracts 5 × (t − 181), so the climb speeds up each tick: 0, 5, 10 … 95, a
                 ' total rise of 950 over the 20 ticks.
                 ch_Jiki1_1_Py -= 5 * (m_GameTime - 181)
             End If
             If m_GameTime >= 201 And m_GameTime <= 220 Then
-                ch_Jiki1_1_Px = (B270 - 50) / 2 + WG
-                ' Moves the ship below the bottom limit used from 291 on, but inside the B480 +
+                ch_Jiki1_1_Px = (B640 - 50) / 2 + WG
+                ' Moves the ship below the bottom limit used from 291 on, but inside the B720 +
                 ' 320 allowed until 290. The −6 climb starts from here.
-                ch_Jiki1_1_Py = B480 + 280
+                ch_Jiki1_1_Py = B720 + 280
             End If
-            ' 70 ticks at −6 lift Py by 420, from B480 + 280 to B480 − 140, unless the 260 floor
+            ' 70 ticks at −6 lift Py by 420, from B720 + 280 to B720 − 140, unless the 260 floor
             ' stops it first. Background 0 and numbers above 8 leave Dy untouched here, so the
             ' ship moves by whatever Dy already holds.
             If m_GameTime >= 221 And m_GameTime <= 290 Then
@@ -365,13 +365,13 @@ Partial Public Class Form1
         If m_Screen_No = 0 Then
             If m_Jiki_No = 1 Then
                 If m_GameTime >= 221 Then
-                    ' Keeps Px within WG to WG + B270 − 50, the same range whose midpoint the
+                    ' Keeps Px within WG to WG + B640 − 50, the same range whose midpoint the
                     ' entry flight uses.
                     If ch_Jiki1_1_Px <= WG Then
                         ch_Jiki1_1_Px = WG
                     End If
-                    If ch_Jiki1_1_Px >= WG + B270 - 50 Then
-                        ch_Jiki1_1_Px = WG + B270 - 50
+                    If ch_Jiki1_1_Px >= WG + B640 - 50 Then
+                        ch_Jiki1_1_Px = WG + B640 - 50
                     End If
 
                     ' The top limit of 260 holds only up to time 3900. After that no upper bound
@@ -384,20 +384,20 @@ Partial Public Class Form1
                     End If
 
                     ' Inside the 221-or-later block this range is really 221 to 290, the entry
-                    ' climb. The looser bottom limit of B480 + 320 lets the ship start from B480 +
+                    ' climb. The looser bottom limit of B720 + 320 lets the ship start from B720 +
                     ' 280.
                     If (m_GameTime >= 0 And m_GameTime <= 290) Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then   '　320
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then   '　320
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
 
                     If m_GameTime >= 291 Then
-                        ' From 291 the bottom limit depends on m_Jiki_No: B480 − 60 here, − 134
+                        ' From 291 the bottom limit depends on m_Jiki_No: B720 − 60 here, − 134
                         ' for 2, − 172 for 3, − 70 for 4. Both screen modes use the same values.
-                        If ch_Jiki1_1_Py >= B480 - 60 Then
-                            ch_Jiki1_1_Py = B480 - 60
+                        If ch_Jiki1_1_Py >= B720 - 60 Then
+                            ch_Jiki1_1_Py = B720 - 60
                         End If
                     End If
                 End If
@@ -408,8 +408,8 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Px <= WG Then
                         ch_Jiki1_1_Px = WG
                     End If
-                    If ch_Jiki1_1_Px >= WG + B270 - 50 Then
-                        ch_Jiki1_1_Px = WG + B270 - 50
+                    If ch_Jiki1_1_Px >= WG + B640 - 50 Then
+                        ch_Jiki1_1_Px = WG + B640 - 50
                     End If
 
                     If (m_GameTime >= 221 And m_GameTime <= 3900) Then
@@ -419,14 +419,14 @@ Partial Public Class Form1
                     End If
 
                     If (m_GameTime >= 0 And m_GameTime <= 290) Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 134 Then
-                            ch_Jiki1_1_Py = B480 - 134
+                        If ch_Jiki1_1_Py >= B720 - 134 Then
+                            ch_Jiki1_1_Py = B720 - 134
                         End If
                     End If
                 End If
@@ -436,8 +436,8 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Px <= WG Then
                         ch_Jiki1_1_Px = WG
                     End If
-                    If ch_Jiki1_1_Px >= WG + B270 - 50 Then
-                        ch_Jiki1_1_Px = WG + B270 - 50
+                    If ch_Jiki1_1_Px >= WG + B640 - 50 Then
+                        ch_Jiki1_1_Px = WG + B640 - 50
                     End If
 
                     If (m_GameTime >= 221 And m_GameTime <= 3900) Then
@@ -447,14 +447,14 @@ Partial Public Class Form1
                     End If
 
                     If (m_GameTime >= 0 And m_GameTime <= 290) Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 172 Then
-                            ch_Jiki1_1_Py = B480 - 172
+                        If ch_Jiki1_1_Py >= B720 - 172 Then
+                            ch_Jiki1_1_Py = B720 - 172
                         End If
                     End If
                 End If
@@ -464,8 +464,8 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Px <= WG Then
                         ch_Jiki1_1_Px = WG
                     End If
-                    If ch_Jiki1_1_Px >= WG + B270 - 50 Then
-                        ch_Jiki1_1_Px = WG + B270 - 50
+                    If ch_Jiki1_1_Px >= WG + B640 - 50 Then
+                        ch_Jiki1_1_Px = WG + B640 - 50
                     End If
 
                     If (m_GameTime >= 221 And m_GameTime <= 3900) Then
@@ -475,14 +475,14 @@ Partial Public Class Form1
                     End If
 
                     If (m_GameTime >= 0 And m_GameTime <= 290) Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 70 Then
-                            ch_Jiki1_1_Py = B480 - 70
+                        If ch_Jiki1_1_Py >= B720 - 70 Then
+                            ch_Jiki1_1_Py = B720 - 70
                         End If
                     End If
                 End If
@@ -507,15 +507,15 @@ Partial Public Class Form1
                     End If
 
                     If (m_GameTime >= 0 And m_GameTime <= 290) Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then   '　320
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then   '　320
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
 
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 60 Then
-                            ch_Jiki1_1_Py = B480 - 60
+                        If ch_Jiki1_1_Py >= B720 - 60 Then
+                            ch_Jiki1_1_Py = B720 - 60
                         End If
                     End If
                 End If
@@ -537,14 +537,14 @@ Partial Public Class Form1
                     End If
 
                     If (m_GameTime >= 0 And m_GameTime <= 290) Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 134 Then
-                            ch_Jiki1_1_Py = B480 - 134
+                        If ch_Jiki1_1_Py >= B720 - 134 Then
+                            ch_Jiki1_1_Py = B720 - 134
                         End If
                     End If
                 End If
@@ -565,14 +565,14 @@ Partial Public Class Form1
                     End If
 
                     If (m_GameTime >= 0 And m_GameTime <= 290) Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 172 Then
-                            ch_Jiki1_1_Py = B480 - 172
+                        If ch_Jiki1_1_Py >= B720 - 172 Then
+                            ch_Jiki1_1_Py = B720 - 172
                         End If
                     End If
                 End If
@@ -593,14 +593,14 @@ Partial Public Class Form1
                     End If
 
                     If (m_GameTime >= 0 And m_GameTime <= 290) Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 70 Then
-                            ch_Jiki1_1_Py = B480 - 70
+                        If ch_Jiki1_1_Py >= B720 - 70 Then
+                            ch_Jiki1_1_Py = B720 - 70
                         End If
                     End If
                 End If

@@ -305,16 +305,16 @@ Partial Public Class Form1
             ' The start position is set only on frame 2099. If that frame is never reached, the
             ' roll starts from whatever Px and Py already hold.
             If m_GameTime = 2099 Then
-                ' "/" gives a Double, and storing it in an Integer rounds half to even: B270 = 271
-                ' gives 135.5, stored as 136. Py starts 100 below B480, so the first line enters
+                ' "/" gives a Double, and storing it in an Integer rounds half to even: were B640 271,
+                ' it would give 135.5, stored as 136. Py starts 100 below B720, so the first line enters
                 ' from below.
-                ch_StaffRoll1_1_Px = ((B270) / 2) - 250 + WG
-                ch_StaffRoll1_1_Py = B480 + 100
+                ch_StaffRoll1_1_Px = ((B640) / 2) - 250 + WG
+                ch_StaffRoll1_1_Py = B720 + 100
                 ch_StaffRoll1_1_Dx = 0
                 ch_StaffRoll1_1_Dy = 0
             End If
-            ' This covers 1001 frames at 4 px each. Py is drawn from B480 + 100 down to B480 -
-            ' 3900, which puts the last line (offset 1920) at B480 - 1980 on the final frame.
+            ' This covers 1001 frames at 4 px each. Py is drawn from B720 + 100 down to B720 -
+            ' 3900, which puts the last line (offset 1920) at B720 - 1980 on the final frame.
             If m_GameTime >= 2100 And m_GameTime <= 3100 Then
 
                 ' A ship number outside 1..4 draws nothing, yet Py still moves.
@@ -353,8 +353,8 @@ Partial Public Class Form1
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawImage(Img,
                              New Rectangle(New Point(
-                             ((B270 - 360) / 2) + WG + 200 + 600 - 3 * (m_GameTime - 201),
-                             ((B480 - 800) / 2) + 200),
+                             ((B640 - 360) / 2) + WG + 200 + 600 - 3 * (m_GameTime - 201),
+                             ((B720 - 800) / 2) + 200),
                              New Size(360, 800)),
                              New Rectangle(New Point(0, 0), New Size(360, 800)),
                              GraphicsUnit.Pixel)
@@ -364,8 +364,8 @@ Partial Public Class Form1
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawImage(Img,
                              New Rectangle(New Point(
-                             ((B270 - 360) / 2) + WG + 200,
-                             ((B480 - 800) / 2) + 200),
+                             ((B640 - 360) / 2) + WG + 200,
+                             ((B720 - 800) / 2) + 200),
                              New Size(360, 800)),
                              New Rectangle(New Point(0, 0), New Size(360, 800)),
                              GraphicsUnit.Pixel)
@@ -377,8 +377,8 @@ Partial Public Class Form1
             Dim Canvas = Graphics.FromImage(CanvasWork)
             Canvas.DrawImage(Img,
                              New Rectangle(New Point(
-                             ((B270 - 360) / 2) + WG + 200 - 3 * (m_GameTime - 1201),
-                             ((B480 - 800) / 2) + 200),
+                             ((B640 - 360) / 2) + WG + 200 - 3 * (m_GameTime - 1201),
+                             ((B720 - 800) / 2) + 200),
                              New Size(360, 800)),
                              New Rectangle(New Point(0, 0), New Size(360, 800)),
                              GraphicsUnit.Pixel)

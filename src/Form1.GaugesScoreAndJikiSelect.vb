@@ -63,19 +63,19 @@ Partial Public Class Form1
 
         Dim F8 As Font = New Font("Geneva", 10, FontStyle.Bold)
         Dim VCl5 As SolidBrush = New SolidBrush(Cl1)
-        ' These labels and bars are placed relative to B480, 70 and 40 px above it, rather than at
+        ' These labels and bars are placed relative to B720, 70 and 40 px above it, rather than at
         ' fixed rows.
-        Dim Point5 As PointF = (New Point(20 + S_WG, B480 - 70))
+        Dim Point5 As PointF = (New Point(20 + S_WG, B720 - 70))
         G.DrawString("SHOT : " & Str(ch_Jiki1_1_Shot1_1_Py_St), F8, VCl5, Point5)
         Dim P14 As Pen = New Pen(Cl1, 16)
         ' Shot values 0..30 grow the bar 6 px per step up to 180 px; values 31..60 shrink it from
         ' 180 back to 6 px, so the gauge rises and falls; other values draw no bar.
-        If ch_Jiki1_1_Shot1_1_Py_St >= 0 And ch_Jiki1_1_Shot1_1_Py_St <= 30 Then G.DrawLine(P14, 20 + S_WG, B480 - 40, 20 + S_WG + 6 * ch_Jiki1_1_Shot1_1_Py_St, B480 - 40)
-        If ch_Jiki1_1_Shot1_1_Py_St >= 31 And ch_Jiki1_1_Shot1_1_Py_St <= 60 Then G.DrawLine(P14, 20 + S_WG, B480 - 40, (20 + S_WG + 180 - 6 * (ch_Jiki1_1_Shot1_1_Py_St - 31)), B480 - 40)
+        If ch_Jiki1_1_Shot1_1_Py_St >= 0 And ch_Jiki1_1_Shot1_1_Py_St <= 30 Then G.DrawLine(P14, 20 + S_WG, B720 - 40, 20 + S_WG + 6 * ch_Jiki1_1_Shot1_1_Py_St, B720 - 40)
+        If ch_Jiki1_1_Shot1_1_Py_St >= 31 And ch_Jiki1_1_Shot1_1_Py_St <= 60 Then G.DrawLine(P14, 20 + S_WG, B720 - 40, (20 + S_WG + 180 - 6 * (ch_Jiki1_1_Shot1_1_Py_St - 31)), B720 - 40)
 
         Dim F10 As Font = New Font("Geneva", 12, FontStyle.Bold)
         Dim VCl10 As SolidBrush = New SolidBrush(Cl1)
-        Dim Point10 As PointF = (New Point(420 + S_WG, B480 - 70))
+        Dim Point10 As PointF = (New Point(420 + S_WG, B720 - 70))
         Dim P20 As Pen = New Pen(Cl1, 16)
         ' Reads indexes 0 through 64, so ch_Teki1_1_BonBon_Cnt must hold at least 65 elements;
         ' every bar lands on the same line in the same colour, so the visible length is the
@@ -84,8 +84,8 @@ Partial Public Class Form1
             G.DrawString("BAKUHATU", F10, VCl10, Point10)
             ' Counts 0..10 grow a bar 18 px per step up to 180 px; counts 11..20 shrink it from
             ' 180 to 18 px.
-            If ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) >= 0 And ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) <= 10 Then G.DrawLine(P20, 420 + S_WG, B480 - 40, 420 + S_WG + 18 * ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I), B480 - 40)
-            If ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) >= 11 And ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) <= 20 Then G.DrawLine(P20, 420 + S_WG, B480 - 40, (420 + S_WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) - 11)), B480 - 40)
+            If ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) >= 0 And ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) <= 10 Then G.DrawLine(P20, 420 + S_WG, B720 - 40, 420 + S_WG + 18 * ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I), B720 - 40)
+            If ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) >= 11 And ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) <= 20 Then G.DrawLine(P20, 420 + S_WG, B720 - 40, (420 + S_WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_I) - 11)), B720 - 40)
         Next ch_Teki1_1_I
         P1.Dispose() : P2.Dispose() : P9.Dispose() : PN.Dispose() : P13.Dispose() : P6.Dispose() : P14.Dispose() : P20.Dispose()
         F5.Dispose() : F6.Dispose() : F7.Dispose() : F8.Dispose() : F10.Dispose()
@@ -331,7 +331,7 @@ Partial Public Class Form1
             End If
             If m_GameTime >= 21 And m_GameTime <= 180 Then
                 Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                    gCanvas.DrawImage(PicJikiSelect00.Image, WG, 0, B270, B480)
+                    gCanvas.DrawImage(PicJikiSelect00.Image, WG, 0, B640, B720)
                 End Using
             End If
             If m_GameTime >= 181 And m_GameTime <= 200 Then
@@ -339,12 +339,12 @@ Partial Public Class Form1
                 ' 32, and the height loses 36 while the top moves 18, so the image shrinks around
                 ' its own centre; tick 181 is still full size.
                 Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                    gCanvas.DrawImage(PicJikiSelect00.Image, WG + (32 * (m_GameTime - 181)), (18 * (m_GameTime - 181)), B270 - (64 * (m_GameTime - 181)), B480 - (36 * (m_GameTime - 181)))
+                    gCanvas.DrawImage(PicJikiSelect00.Image, WG + (32 * (m_GameTime - 181)), (18 * (m_GameTime - 181)), B640 - (64 * (m_GameTime - 181)), B720 - (36 * (m_GameTime - 181)))
                 End Using
             End If
 
             ' The cursor is drawn only during the full-size phase; its positions are fixed offsets
-            ' from WG and do not scale with B270 or B480.
+            ' from WG and do not scale with B640 or B720.
             If m_GameTime >= 21 And m_GameTime <= 180 Then
                 If m_Jiki_No = 1 Then
                     Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)

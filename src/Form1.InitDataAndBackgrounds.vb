@@ -152,8 +152,8 @@ Partial Public Class Form1
                     ch_Back0_0_0_Dy = 2 + m_Back_Speed_Level + 0.02 * (m_GameTime - 2501)
                     ch_Back0_0_0_Px = ch_Back0_0_0_Dx
                     ch_Back0_0_0_Py += ch_Back0_0_0_Dy
-                    ' When Py reaches B480 it wraps back to 0.
-                    If ch_Back0_0_0_Py >= B480 Then
+                    ' When Py reaches B720 it wraps back to 0.
+                    If ch_Back0_0_0_Py >= B720 Then
                         ch_Back0_0_0_Py = 0
                     End If
                 Else
@@ -161,7 +161,7 @@ Partial Public Class Form1
                     ch_Back0_0_0_Dy = 2 + m_Back_Speed_Level
                     ch_Back0_0_0_Px = ch_Back0_0_0_Dx
                     ch_Back0_0_0_Py += ch_Back0_0_0_Dy
-                    If ch_Back0_0_0_Py >= B480 Then
+                    If ch_Back0_0_0_Py >= B720 Then
                         ch_Back0_0_0_Py = 0
                     End If
                 End If
@@ -213,10 +213,10 @@ Partial Public Class Form1
                         GraphicsUnit.Pixel)
             End Using
         Else
-            ' With the background off, only the play column from WG, B270 wide and B480 high, is
+            ' With the background off, only the play column from WG, B640 wide and B720 high, is
             ' blanked.
             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                gCanvas.FillRectangle(Brushes.Black, WG, 0, B270, B480)
+                gCanvas.FillRectangle(Brushes.Black, WG, 0, B640, B720)
             End Using
         End If
     End Sub
@@ -257,7 +257,7 @@ Partial Public Class Form1
         ' The arrays must hold at least MAX + 1 (30) elements. Every slot starts inactive at the
         ' parked position, the same one used when a slot is freed in the move loop.
         For bi1_1 = 0 To ch_Back1_0_0_Obj00_MAX
-            ch_Back1_0_0_Obj00_Px(bi1_1) = (B270 - 30) / 2 + WG
+            ch_Back1_0_0_Obj00_Px(bi1_1) = (B640 - 30) / 2 + WG
             ch_Back1_0_0_Obj00_Py(bi1_1) = 8550
             ch_Back1_0_0_Obj00_Dx(bi1_1) = 0
             ch_Back1_0_0_Obj00_Dy(bi1_1) = 0
@@ -304,8 +304,8 @@ Partial Public Class Form1
                     ch_Back1_0_0_Obj00_Mr1_1(bi1_1) = 90
                     ch_Back1_0_0_Obj00_Px(bi1_1) += (ch_Back1_0_0_Obj00_Dx(bi1_1) * Math.Cos(ch_Back1_0_0_Obj00_Mr1_1(bi1_1) * Math.PI / 180))
                     ch_Back1_0_0_Obj00_Py(bi1_1) += (ch_Back1_0_0_Obj00_Dy(bi1_1) * Math.Sin(ch_Back1_0_0_Obj00_Mr1_1(bi1_1) * Math.PI / 180))
-                    If ch_Back1_0_0_Obj00_Py(bi1_1) >= B480 + 200 Then '画面下へ抜けたら消す
-                        ch_Back1_0_0_Obj00_Px(bi1_1) = (B270 - 30) / 2 + WG
+                    If ch_Back1_0_0_Obj00_Py(bi1_1) >= B720 + 200 Then '画面下へ抜けたら消す
+                        ch_Back1_0_0_Obj00_Px(bi1_1) = (B640 - 30) / 2 + WG
                         ch_Back1_0_0_Obj00_Py(bi1_1) = 8550
                         ch_Back1_0_0_Obj00_Active(bi1_1) = 0
                     End If

@@ -276,7 +276,7 @@ Partial Public Class Form1
                 ' The parked spot (-5550, 5550) left by a collection lies outside these bounds, so
                 ' a collected pickup is also cleared here in the same frame. This check must stay
                 ' after the collection block.
-                If ch_Item1_1_x(iwk1, iwk2) <= (-130) Or ch_Item1_1_x(iwk1, iwk2) >= (B270 + WG * 2 + 130) Or ch_Item1_1_y(iwk1, iwk2) <= (-100) Or ch_Item1_1_y(iwk1, iwk2) >= (B480 + 100) Then
+                If ch_Item1_1_x(iwk1, iwk2) <= (-130) Or ch_Item1_1_x(iwk1, iwk2) >= (B640 + WG * 2 + 130) Or ch_Item1_1_y(iwk1, iwk2) <= (-100) Or ch_Item1_1_y(iwk1, iwk2) >= (B720 + 100) Then
                     ch_Item1_1_x(iwk1, iwk2) = -5550
                     ch_Item1_1_y(iwk1, iwk2) = 5550
                     ch_Item1_1_dx(iwk1, iwk2) = 0
@@ -363,8 +363,8 @@ Partial Public Class Form1
         For iwk1 = 0 To 64
 
             ' / is floating division, and assigning to Integer rounds to the nearest value, with
-            ' halves going to even. For B270 = 271, (271 - 30) / 2 = 120.5 becomes 120.
-            ch_Teki1_1_Px(iwk1) = (B270 - 30) / 2 + WG
+            ' halves going to even. Were B640 271, (271 - 30) / 2 = 120.5 would become 120.
+            ch_Teki1_1_Px(iwk1) = (B640 - 30) / 2 + WG
             ch_Teki1_1_Py(iwk1) = -8550
 
             ch_Teki1_1_Dx(iwk1) = 0
@@ -424,7 +424,7 @@ Partial Public Class Form1
 
         iwk1 = ti1_1
 
-        ch_Teki1_1_Px(iwk1) = (B270 - 30) / 2 + WG
+        ch_Teki1_1_Px(iwk1) = (B640 - 30) / 2 + WG
         ch_Teki1_1_Py(iwk1) = -8550
 
         ch_Teki1_1_Dx(iwk1) = 0

@@ -339,7 +339,7 @@ Partial Public Class Form1
 				If ch_Jiki1_1_Bakuhatuen1_1_0_dy(j) = 0 Then ch_Jiki1_1_Bakuhatuen1_1_0_dy(j) = -20
 
 				' Slots leaving the margins park and wait for the next launch window.
-				If ch_Jiki1_1_Bakuhatuen1_1_0_x(j) <= -130 Or ch_Jiki1_1_Bakuhatuen1_1_0_x(j) >= B270 + WG * 2 + 130 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(j) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(j) >= B480 + 100 Then
+				If ch_Jiki1_1_Bakuhatuen1_1_0_x(j) <= -130 Or ch_Jiki1_1_Bakuhatuen1_1_0_x(j) >= B640 + WG * 2 + 130 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(j) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(j) >= B720 + 100 Then
 					ch_Jiki1_1_Bakuhatuen1_1_0_x(j) = -2550
 					ch_Jiki1_1_Bakuhatuen1_1_0_y(j) = -3550
 					ch_Jiki1_1_Bakuhatuen1_1_0_active(j) = 0

@@ -620,9 +620,9 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_1_Px(i) += ch_Jiki1_1_Shot1_1_Dx(i) * Math.Cos(ch_Jiki1_1_Shot1_1_Dr(i))
                 ch_Jiki1_1_Shot1_1_Py(i) += ch_Jiki1_1_Shot1_1_Dy(i) * Math.Sin(ch_Jiki1_1_Shot1_1_Dr(i))
                 '画面外か？
-                If ch_Jiki1_1_Shot1_1_Px(i) <= (-300 + WG) Or ch_Jiki1_1_Shot1_1_Px(i) >= (B270 + 300 + WG) Or ch_Jiki1_1_Shot1_1_Py(i) <= -100 Or ch_Jiki1_1_Shot1_1_Py(i) >= (B480 + 300) Then
-                    ' Margins reach 300 pixels beyond the left, right and bottom edges (WG, B270 +
-                    ' WG, B480) but only 100 above y = 0, so shots leaving upward are retired
+                If ch_Jiki1_1_Shot1_1_Px(i) <= (-300 + WG) Or ch_Jiki1_1_Shot1_1_Px(i) >= (B640 + 300 + WG) Or ch_Jiki1_1_Shot1_1_Py(i) <= -100 Or ch_Jiki1_1_Shot1_1_Py(i) >= (B720 + 300) Then
+                    ' Margins reach 300 pixels beyond the left, right and bottom edges (WG, B640 +
+                    ' WG, B720) but only 100 above y = 0, so shots leaving upward are retired
                     ' soonest. A retired shot is parked at (-5550, -5550) before the hit test
                     ' below, which still runs for it this frame. Every hit test also needs the
                     ' enemy's Py to be at least 190 while the shot's Py + 30 (-5520) must reach

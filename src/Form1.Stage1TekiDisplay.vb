@@ -712,10 +712,10 @@ Partial Public Class Form1
                                                                       ch_Teki1_1_Py(i) - 15 - 23 + 26 + 16, 40, 50)
 
                             'ダメージPic 通常Pic
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 
                                 ' The flame is drawn through the pallet's rotated Graphics so it
-                                ' tilts with the pallet. While Py is between 80 and B480 - 100,
+                                ' tilts with the pallet. While Py is between 80 and B720 - 100,
                                 ' Rnd.Next(12) raises it by a new amount each frame, which gives
                                 ' the flicker. Outside that band it sits still at the +41
                                 ' position.
@@ -747,7 +747,7 @@ Partial Public Class Form1
                                                                        ch_Teki1_1_Py(i) - 15 - 23 + 26 + 16, 40, 50)
 
                             'ダメージPic 通常Pic
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 
                                 g1J10.DrawImage(PicSt1_Sfs3_5.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.5 * ch_Teki1_1_Rt1_2(i) + 3.2 * ch_Teki1_1_Rt1_3(i) + 25 + 10), _
                                                                                 ch_Teki1_1_Py(i) - 15 - 23 + 26 + 16 + 41 - Rnd.Next(12), 20, 42)  'PowerMaxからの差分
@@ -787,10 +787,10 @@ Partial Public Class Form1
                             g1J3A.DrawImage(PicSt1_Sfs0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
 
                             '本体ファイヤー下
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 
                                 ' This follows the same flicker rule as the gun flames, with a
-                                ' random upward shift only while Py is between 80 and B480 - 100.
+                                ' random upward shift only while Py is between 80 and B720 - 100.
                                 ' The flame is drawn last so it lies over the body.
                                 g1J3A.DrawImage(PicSt1_Jfs0_1.Image, ch_Teki1_1_Px(i) + 2, ch_Teki1_1_Py(i) - 15 + 40 - Rnd.Next(12), 26, 66)  'PowerMaxからの差分
 
@@ -845,7 +845,7 @@ Partial Public Class Form1
                             'ジャンプ戦闘機 本体ファイヤー　ch_Teki1_1_BkfCnt1_1対応。ch_Teki1_1_Rt1_7逆順対応の([0]3→[1]2→[2]1→[3]0)、×(BkfCnt1_1のDrawImage毎で加算) 4
                             ' - Drawtu3でBkfCnt1_1を1→2→3→4としており、この場合三段で四枚目が空位置のDrawtuとなっている。これを反対に加算する。
 
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 
                                 g1J14.DrawImage(PicSt1_Jfs0_1.Image, ch_Teki1_1_Px(i) + 2, ch_Teki1_1_Py(i) - 15 + 40 - Rnd.Next(12), 26, 66)  'PowerMaxからの差分
 

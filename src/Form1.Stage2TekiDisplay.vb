@@ -67,8 +67,8 @@ Partial Public Class Form1
 
 
                             '空気砲
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
-                                ' Inside the band from Py 80 to B480 - 100, the muzzle is raised
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
+                                ' Inside the band from Py 80 to B720 - 100, the muzzle is raised
                                 ' by Rnd.Next(12), 0 to 11 pixels, each frame so it flickers.
                                 ' Outside the band it is drawn steady. Its top at Py + 36 overlaps
                                 ' the body, which spans Py - 15 to Py + 45. It is drawn through
@@ -106,7 +106,7 @@ Partial Public Class Form1
 
 
                             '空気砲
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51 - Rnd.Next(12), 26, 66)
                             Else
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
@@ -146,7 +146,7 @@ Partial Public Class Form1
 
 
                             '空気砲
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51 - Rnd.Next(12), 26, 66)
                             Else
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
@@ -181,7 +181,7 @@ Partial Public Class Form1
 
 
                             '空気砲
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51 - Rnd.Next(12), 26, 66)
                             Else
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
@@ -218,7 +218,7 @@ Partial Public Class Form1
                             g2.DrawImage(Me.PicSt2_Hou0_0.Image, ch_Teki1_1_Px(nn) - 15, ch_Teki1_1_Py(nn) - 15, 60, 60)
 
                             '空気砲
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2, ch_Teki1_1_Py(nn) - 15 + 51 - Rnd.Next(12), 26, 66)
                             Else
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
@@ -260,7 +260,7 @@ Partial Public Class Form1
                             g2 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2.Transform = mtx_R2
 
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 ' Same flicker rule as the muzzles. The lift is applied through
                                 ' the rotated g2, so the 0 to 11 pixel jitter runs along the
                                 ' nozzle's current direction, not straight up the screen.
@@ -286,7 +286,7 @@ Partial Public Class Form1
                             g3 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g3.Transform = mtx_R3
 
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g3.DrawImage(Me.PicSt2_Hou0_5.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.6) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 + 69 + 47 - Rnd.Next(12), 14, 46)
                             Else
                                 g3.DrawImage(Me.PicSt2_Hou0_5.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.6) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 + 69 + 47, 14, 46)
@@ -312,7 +312,7 @@ Partial Public Class Form1
                             g4 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g4.Transform = mtx_R4
 
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g4.DrawImage(Me.PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.1) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 - 69 + 26 - Rnd.Next(12), 14, 46)
                             Else
                                 g4.DrawImage(Me.PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.1) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 - 69 + 26, 14, 46)
@@ -335,7 +335,7 @@ Partial Public Class Form1
                             g5 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g5.Transform = mtx_R5
 
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g5.DrawImage(Me.PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.1) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 - 69 + 26 - Rnd.Next(12), 14, 46)
                             Else
                                 g5.DrawImage(Me.PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.1) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 - 69 + 26, 14, 46)
@@ -364,7 +364,7 @@ Partial Public Class Form1
                             g6.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(nn) - 15, ch_Teki1_1_Py(nn) - 15, 60, 60)
 
                             '空気砲
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g6.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2, ch_Teki1_1_Py(nn) - 15 + 51 - Rnd.Next(12), 26, 66)
                             Else
                                 g6.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
@@ -405,7 +405,7 @@ Partial Public Class Form1
                             g2 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2.Transform = mtx_R2
 
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 ' Both hatch doors come from one image. This draw takes the left
                                 ' 15 x 70 half (source x 0), and the right door takes the other
                                 ' half (source x 15), each at natural size.
@@ -428,7 +428,7 @@ Partial Public Class Form1
                             g3 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g3.Transform = mtx_R3
 
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g3.DrawImage(Me.PicSt2_Hou1_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) + 15, ch_Teki1_1_Py(nn) - 15 + 45 - Rnd.Next(12)), New Size(15, 70)), New Rectangle(New Point(15, 0), New Size(15, 70)), GraphicsUnit.Pixel)
                             Else
                                 g3.DrawImage(Me.PicSt2_Hou1_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) + 15, ch_Teki1_1_Py(nn) - 15 + 45), New Size(15, 70)), New Rectangle(New Point(15, 0), New Size(15, 70)), GraphicsUnit.Pixel)
@@ -539,7 +539,7 @@ Partial Public Class Form1
                             g2.DrawImage(PicSt2_Sfs0_12.Image, CInt(ch_Teki1_1_Px(nn) - 25 - (40) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (3.5) * ch_Teki1_1_Rt1_4(nn) - 47), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35 + 9, 80, 50)
 
                             '空気砲x2(補正)
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g2.DrawImage(PicSt2_Sfs0_13.Image, CInt(ch_Teki1_1_Px(nn) - 25 - (40) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) - (3.5) * ch_Teki1_1_Rt1_4(nn) - 47 + 10), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35 + 9 + 36 - Rnd.Next(12), 60, 80)
 
                             Else
@@ -566,7 +566,7 @@ Partial Public Class Form1
                             g3.DrawImage(PicSt2_Sfs0_12.Image, CInt(ch_Teki1_1_Px(nn) - 25 + (40) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (3.5) * ch_Teki1_1_Rt1_4(nn) + 47), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35 + 9, 80, 50)
 
                             '空気砲x2(補正)
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g3.DrawImage(PicSt2_Sfs0_13.Image, CInt(ch_Teki1_1_Px(nn) - 25 + (40) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (3.5) * ch_Teki1_1_Rt1_4(nn) + 47 + 10), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35 + 9 + 36 - Rnd.Next(12), 60, 80)
                             Else
                                 g3.DrawImage(PicSt2_Sfs0_13.Image, CInt(ch_Teki1_1_Px(nn) - 25 + (40) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (3.5) * ch_Teki1_1_Rt1_4(nn) + 47 + 10), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35 + 9 + 36, 60, 80)
@@ -595,7 +595,7 @@ Partial Public Class Form1
                                          ch_Teki1_1_Py(nn) - 10 - 28 - 28, 50, 50)
 
                             'バルカン１(補正)
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
 
                                 g4.DrawImage(PicSt2_Sfs0_11.Image, _
                                              CInt(ch_Teki1_1_Px(nn) - 25 - (40) - (0.4) * ch_Teki1_1_Rt1_2(nn) - (1.2) * ch_Teki1_1_Rt1_3(nn) + 15 + 8), _
@@ -628,7 +628,7 @@ Partial Public Class Form1
                                          ch_Teki1_1_Py(nn) - 10 - 28 - 28, 50, 50)
 
                             'バルカン２(補正)
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g5.DrawImage(PicSt2_Sfs0_11.Image, _
                                              CInt(ch_Teki1_1_Px(nn) - 25 + (40) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + 15 + 8), _
                                              ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 42 - Rnd.Next(12), 34, 50)
@@ -682,7 +682,7 @@ Partial Public Class Form1
                             g3 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g3.Transform = mtx_R3
 
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g3.DrawImage(Me.PicSt2_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) - 4, ch_Teki1_1_Py(nn) - 10 + 45 - Rnd.Next(12)), New Size(19, 78)), New Rectangle(New Point(0, 0), New Size(19, 78)), GraphicsUnit.Pixel)
                             Else
                                 g3.DrawImage(Me.PicSt2_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) - 4, ch_Teki1_1_Py(nn) - 10 + 45), New Size(19, 78)), New Rectangle(New Point(0, 0), New Size(19, 78)), GraphicsUnit.Pixel)
@@ -699,7 +699,7 @@ Partial Public Class Form1
                             g4 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g4.Transform = mtx_R4
 
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g4.DrawImage(Me.PicSt2_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) - 4 + 19, ch_Teki1_1_Py(nn) - 10 + 45 - Rnd.Next(12)), New Size(19, 78)), New Rectangle(New Point(19, 0), New Size(19, 78)), GraphicsUnit.Pixel)
                             Else
                                 g4.DrawImage(Me.PicSt2_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) - 4 + 19, ch_Teki1_1_Py(nn) - 10 + 45), New Size(19, 78)), New Rectangle(New Point(19, 0), New Size(19, 78)), GraphicsUnit.Pixel)
@@ -793,7 +793,7 @@ Partial Public Class Form1
 
                                 g4.DrawImage(Me.PicSt2_Hou3_2.Image, ch_Teki1_1_Px(nn) - 35, ch_Teki1_1_Py(nn) - 10 - 41, 100, 60)
 
-                                If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                                If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                     g4.DrawImage(Me.PicSt2_Hou3_3.Image, ch_Teki1_1_Px(nn) - 16, ch_Teki1_1_Py(nn) - 10 - 41 + 49 - Rnd.Next(12), 62, 68)
                                 Else
                                     g4.DrawImage(Me.PicSt2_Hou3_3.Image, ch_Teki1_1_Px(nn) - 16, ch_Teki1_1_Py(nn) - 10 - 41 + 49, 62, 68)
@@ -818,7 +818,7 @@ Partial Public Class Form1
 
                                 g4.DrawImage(Me.PicSt2_Hou3_2.Image, ch_Teki1_1_Px(nn) - 35, ch_Teki1_1_Py(nn) - 10 - 41, 100, 60)
 
-                                If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                                If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                     g4.DrawImage(Me.PicSt2_Hou3_3.Image, ch_Teki1_1_Px(nn) - 16, ch_Teki1_1_Py(nn) - 10 - 41 + 49 - Rnd.Next(12), 62, 68)
                                 Else
                                     g4.DrawImage(Me.PicSt2_Hou3_3.Image, ch_Teki1_1_Px(nn) - 16, ch_Teki1_1_Py(nn) - 10 - 41 + 49, 62, 68)
@@ -961,7 +961,7 @@ Partial Public Class Form1
                             g4.DrawImage(Me.PicSt2_Sfs1_9.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn) + (5)), ch_Teki1_1_Py(nn) - 10 - 37 + 26, 40, 50)
 
                             '縦サーフェス２片側(補正)
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g4.DrawImage(Me.PicSt2_Sfs1_10.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn) + 5 + 3), ch_Teki1_1_Py(nn) - 10 - 37 + 26 + 37 - Rnd.Next(12), 34, 58)
                             Else
                                 g4.DrawImage(Me.PicSt2_Sfs1_10.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn) + 5 + 3), ch_Teki1_1_Py(nn) - 10 - 37 + 26 + 37, 34, 58)
@@ -984,7 +984,7 @@ Partial Public Class Form1
                             g5.DrawImage(Me.PicSt2_Sfs1_9.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.4) * ch_Teki1_1_Rt1_2(nn) + (5)), ch_Teki1_1_Py(nn) - 10 - 37 + 26, 40, 50)
 
                             '縦サーフェス２片側(補正)
-                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(nn) >= 80 And ch_Teki1_1_Py(nn) <= B720 - 100 Then
                                 g5.DrawImage(Me.PicSt2_Sfs1_10.Image, CInt(ch_Teki1_1_Px(nn) - 10 + 25 + (1.4) * ch_Teki1_1_Rt1_2(nn) + 5 + 3), ch_Teki1_1_Py(nn) - 10 - 37 + 26 + 37 - Rnd.Next(12), 34, 58)
                             Else
                                 g5.DrawImage(Me.PicSt2_Sfs1_10.Image, CInt(ch_Teki1_1_Px(nn) - 10 + 25 + (1.4) * ch_Teki1_1_Rt1_2(nn) + 5 + 3), ch_Teki1_1_Py(nn) - 10 - 37 + 26 + 37, 34, 58)

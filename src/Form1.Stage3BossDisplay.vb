@@ -229,9 +229,9 @@ Partial Public Class Form1
 		G2_20_11.Transform = matrix2_20_11
 		G2_20_11.DrawImage(PicSt3_Sfs2_10.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) - 7.8 * ch_Teki1_1_Rt1_4(ti1_1) + 59), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 + 25, 60, 60)
 		
-		' Flicker happens only while Py is between 80 and B480 - 100 inclusive. Elsewhere the
+		' Flicker happens only while Py is between 80 and B720 - 100 inclusive. Elsewhere the
 		' flame sits at its rest offset, 49 below the nozzle top.
-		If ch_Teki1_1_Py(ti1_1) >= (80) And ch_Teki1_1_Py(ti1_1) <= (B480 - 100) Then
+		If ch_Teki1_1_Py(ti1_1) >= (80) And ch_Teki1_1_Py(ti1_1) <= (B720 - 100) Then
 			' This flame is drawn through G2_20_11, so it takes the nozzle's rotation about the
 			' same pivot and stays attached to it. Rnd.Next(12) lifts it by 0 to 11 pixels on each
 			' call, which makes the flicker.
@@ -249,7 +249,7 @@ Partial Public Class Form1
 		G2_20_112.Transform = matrix2_20_112
 		G2_20_112.DrawImage(PicSt3_Sfs2_10.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 7.8 * ch_Teki1_1_Rt1_4(ti1_1) + 59), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 + 25, 60, 60)
 		
-		If ch_Teki1_1_Py(ti1_1) >= (80) And ch_Teki1_1_Py(ti1_1) <= (B480 - 100) Then
+		If ch_Teki1_1_Py(ti1_1) >= (80) And ch_Teki1_1_Py(ti1_1) <= (B720 - 100) Then
 			G2_20_112.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 7.8 * ch_Teki1_1_Rt1_4(ti1_1) + 59 + 10), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 + 25 + 49 - Rnd.Next(12), 40, 66)
 		Else
 			G2_20_112.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 7.8 * ch_Teki1_1_Rt1_4(ti1_1) + 59 + 10), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 + 25 + 49, 40, 66)

@@ -71,8 +71,8 @@ Partial Public Class Form1
                             Graphics_Teki1_1_St3_0.DrawImage(PicSt3_Hou0_0.Image, ch_Teki1_1_Px(i) - 30, ch_Teki1_1_Py(i) - 20, 90, 70)
 
                             '後部武装　　ｎ
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
-                                ' The jitter applies only while Py is within 80 to B480 - 100
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
+                                ' The jitter applies only while Py is within 80 to B720 - 100
                                 ' inclusive. Rnd.Next(12) is subtracted from y each frame, so the
                                 ' exhaust jumps by a fresh amount every draw. Outside the band it
                                 ' stays at its rest position. Every jittered part in this method
@@ -117,7 +117,7 @@ Partial Public Class Form1
                             Graphics_Teki1_1_St3_1_1.Transform = objMatrix_Teki1_1_St3_1_1
 
                             '翼パーツ　両翼　回転移
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_St3_1_1.DrawImage(PicSt3_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i) + 25), ch_Teki1_1_Py(i) - 45 + 65 + 50 - CInt(Rnd.Next(10)), 20, 36)
                             Else
                                 Graphics_Teki1_1_St3_1_1.DrawImage(PicSt3_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i) + 25), ch_Teki1_1_Py(i) - 45 + 65 + 50, 20, 36)
@@ -140,7 +140,7 @@ Partial Public Class Form1
                             Graphics_Teki1_1_St3_1_2.Transform = objMatrix_Teki1_1_St3_1_2
 
                             '翼パーツ　両翼　回転移
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_St3_1_2.DrawImage(PicSt3_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i) + 25), ch_Teki1_1_Py(i) - 45 + 65 + 50 - CInt(Rnd.Next(10)), 20, 36)
                             Else
                                 Graphics_Teki1_1_St3_1_2.DrawImage(PicSt3_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i) + 25), ch_Teki1_1_Py(i) - 45 + 65 + 50, 20, 36)
@@ -164,7 +164,7 @@ Partial Public Class Form1
                             Graphics_Teki1_1_St3_1_3.Transform = objMatrix_Teki1_1_St3_1_3
 
                             '副背翼パーツ　両翼　回転移
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_St3_1_3.DrawImage(PicSt3_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 1.4 * ch_Teki1_1_Rt1_2(i) + 25), (ch_Teki1_1_Py(i) - 45 - 96 + 55 - CInt(Rnd.Next(10))), 20, 36)
                             Else
                                 Graphics_Teki1_1_St3_1_3.DrawImage(PicSt3_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 1.4 * ch_Teki1_1_Rt1_2(i) + 25), (ch_Teki1_1_Py(i) - 45 - 96 + 55), 20, 36)
@@ -184,7 +184,7 @@ Partial Public Class Form1
                             Graphics_Teki1_1_St3_1_4.Transform = objMatrix_Teki1_1_St3_1_4
 
                             '副背翼パーツ　両翼　回転移
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_St3_1_4.DrawImage(PicSt3_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 1.4 * ch_Teki1_1_Rt1_2(i) + 25), (ch_Teki1_1_Py(i) - 45 - 96 + 55 - CInt(Rnd.Next(10))), 20, 36)
                             Else
                                 Graphics_Teki1_1_St3_1_4.DrawImage(PicSt3_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 1.4 * ch_Teki1_1_Rt1_2(i) + 25), (ch_Teki1_1_Py(i) - 45 - 96 + 55), 20, 36)
@@ -216,7 +216,7 @@ Partial Public Class Form1
                             Graphics_Teki1_1_St3_2_2.DrawImage(PicSt3_Hou0_0.Image, ch_Teki1_1_Px(i) - 30, ch_Teki1_1_Py(i) - 20, 90, 70)
 
                             '後部武装　両翼    n
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_St3_2_2.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7, ch_Teki1_1_Py(i) - 20 + 60 - CInt(Rnd.Next(12)), 44, 76)
                             Else
                                 Graphics_Teki1_1_St3_2_2.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7, ch_Teki1_1_Py(i) - 20 + 60, 44, 76)
@@ -254,7 +254,7 @@ Partial Public Class Form1
                             Graphics_Teki1_1_St3_2_3.DrawImage(PicSt3_Hou0_0.Image, ch_Teki1_1_Px(i) - 30 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 20, 90, 70)
 
                             '後部武装　両翼    n
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_St3_2_3.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 20 + 60 - CInt(Rnd.Next(12)), 44, 76)
                             Else
                                 Graphics_Teki1_1_St3_2_3.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 20 + 60, 44, 76)
@@ -294,7 +294,7 @@ Partial Public Class Form1
                             Graphics_Teki1_1_St3_2_4.DrawImage(PicSt3_Hou0_0.Image, ch_Teki1_1_Px(i) - 30 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 20, 90, 70)
 
                             '後部武装　両翼    n
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_St3_2_4.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 20 + 60 - CInt(Rnd.Next(12)), 44, 76)
                             Else
                                 Graphics_Teki1_1_St3_2_4.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 20 + 60, 44, 76)
@@ -425,7 +425,7 @@ Partial Public Class Form1
 
 
                             'n　脚武装？　ｄk                              Sfs0_7　bkf00になった                        
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_S0_0.DrawImage(PicSt3_Sfs0_7.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.5 * ch_Teki1_1_Rt1_3(i) - 3.9 * ch_Teki1_1_Rt1_4(i) + 15 + 7), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 + 32 + 47 - CInt(Rnd.Next(12)), 36, 62)
                             Else
                                 Graphics_Teki1_1_S0_0.DrawImage(PicSt3_Sfs0_7.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.5 * ch_Teki1_1_Rt1_3(i) - 3.9 * ch_Teki1_1_Rt1_4(i) + 15 + 7), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 + 32 + 47, 36, 62)
@@ -446,7 +446,7 @@ Partial Public Class Form1
                             Graphics_Teki1_1_S0_1.DrawImage(PicSt3_Sfs0_6.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.5 * ch_Teki1_1_Rt1_3(i) + 3.9 * ch_Teki1_1_Rt1_4(i) + 15), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 + 32, 50, 60)
 
                             'n　脚武装？　ｄk                                                          Sfs0_7　bkf00になった
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_S0_1.DrawImage(PicSt3_Sfs0_7.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.5 * ch_Teki1_1_Rt1_3(i) + 3.9 * ch_Teki1_1_Rt1_4(i) + 15 + 7), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 + 32 + 47 - CInt(Rnd.Next(12)), 36, 62)
                             Else
                                 Graphics_Teki1_1_S0_1.DrawImage(PicSt3_Sfs0_7.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.5 * ch_Teki1_1_Rt1_3(i) + 3.9 * ch_Teki1_1_Rt1_4(i) + 15 + 7), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 + 32 + 47, 36, 62)
@@ -572,7 +572,7 @@ Partial Public Class Form1
                             'ステルス副装甲(yhead 1 左)  両端  　ｄk
                             Graphics_Teki1_1_S1_1.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 1.2 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 2 * ch_Teki1_1_Rt1_4(i) + 50), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 + 38, 60, 50)
                             'ステルス副装甲(yhead 2 左)　両端  　ｄk
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_S1_1.DrawImage(PicSt3_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 1.2 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 2 * ch_Teki1_1_Rt1_4(i) + 50 + 11), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 + 38 + 46 - CInt(Rnd.Next(12)), 38, 66)
                             Else
                                 Graphics_Teki1_1_S1_1.DrawImage(PicSt3_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 1.2 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 2 * ch_Teki1_1_Rt1_4(i) + 50 + 11), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 + 38 + 46, 38, 66)
@@ -592,7 +592,7 @@ Partial Public Class Form1
                             'ステルス副装甲(yhead 1 左)　両端   　ｄk
                             Graphics_Teki1_1_S1_2.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 1.2 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 2 * ch_Teki1_1_Rt1_4(i) + 50), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 + 38, 60, 50)
                             'ステルス副装甲(yhead 2 左)　両端  　ｄk
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_S1_2.DrawImage(PicSt3_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 1.2 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 2 * ch_Teki1_1_Rt1_4(i) + 50 + 11), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 + 38 + 46 - CInt(Rnd.Next(12)), 38, 66)
                             Else
                                 Graphics_Teki1_1_S1_2.DrawImage(PicSt3_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 1.2 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 2 * ch_Teki1_1_Rt1_4(i) + 50 + 11), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 + 38 + 46, 38, 66)
@@ -752,7 +752,7 @@ Partial Public Class Form1
                             '後方副脚先端部リンク先端部からの緑細線ビーム②　丸い両端
                             Graphics_Teki1_1_S2_1.DrawImage(PicSt3_Sfs2_10.Image, CInt(ch_Teki1_1_Px(i) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i) - 7.8 * ch_Teki1_1_Rt1_4(i) + 59), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 + 25, 60, 60)
 
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_S2_1.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i) - 7.8 * ch_Teki1_1_Rt1_4(i) + 59 + 10), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 + 25 + 49 - CInt(Rnd.Next(12)), 40, 66)
                             Else
                                 Graphics_Teki1_1_S2_1.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i) - 7.8 * ch_Teki1_1_Rt1_4(i) + 59 + 10), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 + 25 + 49, 40, 66)
@@ -770,7 +770,7 @@ Partial Public Class Form1
                             '後方副脚先端部リンク先端部からの緑細線ビーム②　丸い両端
                             Graphics_Teki1_1_S2_2.DrawImage(PicSt3_Sfs2_10.Image, CInt(ch_Teki1_1_Px(i) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i) + 7.8 * ch_Teki1_1_Rt1_4(i) + 59), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 + 25, 60, 60)
 
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B480 - 100) Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= (B720 - 100) Then
                                 Graphics_Teki1_1_S2_2.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i) + 7.8 * ch_Teki1_1_Rt1_4(i) + 59 + 10), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 + 25 + 49 - CInt(Rnd.Next(12)), 40, 66)
                             Else
                                 Graphics_Teki1_1_S2_2.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i) + 7.8 * ch_Teki1_1_Rt1_4(i) + 59 + 10), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 + 25 + 49, 40, 66)

@@ -22,10 +22,10 @@ Partial Public Class Form1
                             'タコツボ
                             g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20, ch_Teki1_1_Py(Icnt) - 20, 70, 70)
                             'タコ足
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 ' Rnd.Next(12) gives 0 to 11, so the leg jumps up by up to 11
                                 ' pixels on each frame. This flicker happens only while Py is
-                                ' inside the band from 80 to B480 - 100, both ends included.
+                                ' inside the band from 80 to B720 - 100, both ends included.
                                 g.DrawImage(PicSt4_HouTuno0_1.Image, ch_Teki1_1_Px(Icnt) - 4, ch_Teki1_1_Py(Icnt) - 20 + 59 - Rnd.Next(12), 38, 102)
                             Else
                                 ' Outside the band the leg is drawn at its rest offset with no
@@ -48,7 +48,7 @@ Partial Public Class Form1
                             'タコツボ
                             g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20, ch_Teki1_1_Py(Icnt) - 20, 70, 70)
                             'タコ足
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 '-----------------------------
                                 'ローテーション変換行列でタコ足を描画(左右)
                                 Dim g1 As System.Drawing.Graphics
@@ -122,7 +122,7 @@ Partial Public Class Form1
                             'タコツボ
                             g.DrawImage(PicSt4_HouTuno0_0.Image, ch_Teki1_1_Px(Icnt) - 20, ch_Teki1_1_Py(Icnt) - 20, 70, 70)
                             'タコ足
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g.DrawImage(PicSt4_HouTuno0_1.Image, ch_Teki1_1_Px(Icnt) - 4, ch_Teki1_1_Py(Icnt) - 20 + 59 - Rnd.Next(12), 38, 102)
                             Else
                                 g.DrawImage(PicSt4_HouTuno0_1.Image, ch_Teki1_1_Px(Icnt) - 4, ch_Teki1_1_Py(Icnt) - 20 + 59, 38, 102)
@@ -201,7 +201,7 @@ Partial Public Class Form1
                             g1.Transform = mtx1
                             g1.DrawImage(PicSt4_Sfs0_6.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115, 70, 70)
 
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 '4.左下銃の左の腕
                                 g1.DrawImage(PicSt4_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44 - Rnd.Next(12), 38, 58)
                             Else
@@ -222,7 +222,7 @@ Partial Public Class Form1
                             g2.DrawImage(PicSt4_Sfs0_6.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115, 70, 70)
 
                             'タコ右下の腕4
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g2.DrawImage(PicSt4_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44 - Rnd.Next(12), 38, 58)
                             Else
                                 g2.DrawImage(PicSt4_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44, 38, 58)
@@ -355,7 +355,7 @@ Partial Public Class Form1
 
                             ' The leg jitters only while Py is inside the band. Both branches draw
                             ' through g7, so the leg turns with the disc either way.
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g7.DrawImage(PicSt4_Sfs1_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38 - Rnd.Next(12), 36, 66)
                             Else
                                 g7.DrawImage(PicSt4_Sfs1_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 - 75 - 1.4 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38, 36, 66)
@@ -369,7 +369,7 @@ Partial Public Class Form1
                             g8.Transform = mtx8
                             g8.DrawImage(PicSt4_Sfs1_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27, 70, 50)
 
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g8.DrawImage(PicSt4_Sfs1_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38 - Rnd.Next(12), 36, 66)
                             Else
                                 g8.DrawImage(PicSt4_Sfs1_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 60 + 75 + 1.4 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.8 * ch_Teki1_1_Rt1_4(Icnt) + 40 + 17), ch_Teki1_1_Py(Icnt) - 20 - 28 - 53 + 47 + 27 + 38, 36, 66)
@@ -451,7 +451,7 @@ Partial Public Class Form1
                             g1.DrawImage(PicSt4_Sfs2_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89, 70, 70)
 
 
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g1.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52 - Rnd.Next(12), 50, 72)
                             Else
                                 g1.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52, 50, 72)
@@ -466,7 +466,7 @@ Partial Public Class Form1
                             g2.Transform = mtx2
                             g2.DrawImage(PicSt4_Sfs2_8.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89, 70, 70)
 
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g2.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52 - Rnd.Next(12), 50, 72)
                             Else
                                 g2.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52, 50, 72)
@@ -551,7 +551,7 @@ Partial Public Class Form1
 
                             ' The leg is drawn through g2, so it turns with the disc. It jitters
                             ' only inside the Py band.
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g2.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56 - Rnd.Next(12), 48, 52)
                             Else
                                 g2.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56, 48, 52)
@@ -566,7 +566,7 @@ Partial Public Class Form1
                             g1.Transform = mtx1
                             g1.DrawImage(PicSt4_Sfs3_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22, 70, 70)
 
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g1.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56 - Rnd.Next(12), 48, 52)
                             Else
                                 g1.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56, 48, 52)
@@ -598,7 +598,7 @@ Partial Public Class Form1
 
                             g.DrawImage(PicSt4_HouTuno1_0.Image, ch_Teki1_1_Px(Icnt) - 15, ch_Teki1_1_Py(Icnt) - 15, 60, 60)
 
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g.DrawImage(PicSt4_HouTuno1_1.Image, ch_Teki1_1_Px(Icnt) - 6, ch_Teki1_1_Py(Icnt) - 15 + 50 - Rnd.Next(12), 42, 106)
                             Else
                                 g.DrawImage(PicSt4_HouTuno1_1.Image, ch_Teki1_1_Px(Icnt) - 6, ch_Teki1_1_Py(Icnt) - 15 + 50, 42, 106)
@@ -621,7 +621,7 @@ Partial Public Class Form1
 
                             g.DrawImage(PicSt4_HouTuno1_0.Image, ch_Teki1_1_Px(Icnt) - 15, ch_Teki1_1_Py(Icnt) - 15, 60, 60)
 
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g.DrawImage(PicSt4_HouTuno1_1.Image, ch_Teki1_1_Px(Icnt) - 6, ch_Teki1_1_Py(Icnt) - 15 + 50 - Rnd.Next(12), 42, 106)
                             Else
                                 g.DrawImage(PicSt4_HouTuno1_1.Image, ch_Teki1_1_Px(Icnt) - 6, ch_Teki1_1_Py(Icnt) - 15 + 50, 42, 106)
@@ -643,7 +643,7 @@ Partial Public Class Form1
 
                             g.DrawImage(PicSt4_HouTuno1_0.Image, ch_Teki1_1_Px(Icnt) - 15, ch_Teki1_1_Py(Icnt) - 15, 60, 60)
 
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g.DrawImage(PicSt4_HouTuno1_1.Image, ch_Teki1_1_Px(Icnt) - 6, ch_Teki1_1_Py(Icnt) - 15 + 50 - Rnd.Next(12), 42, 106)
                             Else
                                 g.DrawImage(PicSt4_HouTuno1_1.Image, ch_Teki1_1_Px(Icnt) - 6, ch_Teki1_1_Py(Icnt) - 15 + 50, 42, 106)
@@ -663,7 +663,7 @@ Partial Public Class Form1
 
                             g.DrawImage(PicSt4_HouTuno1_0.Image, ch_Teki1_1_Px(Icnt) - 15, ch_Teki1_1_Py(Icnt) - 15, 60, 60)
 
-                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(Icnt) >= 80 And ch_Teki1_1_Py(Icnt) <= B720 - 100 Then
                                 g.DrawImage(PicSt4_HouTuno1_1.Image, ch_Teki1_1_Px(Icnt) - 6, ch_Teki1_1_Py(Icnt) - 15 + 50 - Rnd.Next(12), 42, 106)
                             Else
                                 g.DrawImage(PicSt4_HouTuno1_1.Image, ch_Teki1_1_Px(Icnt) - 6, ch_Teki1_1_Py(Icnt) - 15 + 50, 42, 106)

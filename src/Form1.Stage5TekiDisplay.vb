@@ -34,10 +34,10 @@ Partial Public Class Form1
                             g.DrawImage(PicSt5_HouTuno0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 12, ch_Teki1_1_Py(i) - 20 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(i), 54, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20, 70, 70)
                             g.Dispose()
-                            ' Flames flicker only while Py is between 80 and B480 - 100 inclusive.
+                            ' Flames flicker only while Py is between 80 and B720 - 100 inclusive.
                             ' Outside that band the same parts are drawn at their resting offset
                             ' with no random lift.
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 Dim g1 As Graphics
                                 ' Each barrel turns about the top middle of its own 20-pixel
                                 ' strip: (Px+6, Py+38) here, (Px+26, Py+38) for the right one. The
@@ -143,7 +143,7 @@ Partial Public Class Form1
                             g1.DrawImage(PicSt5_Sfs0_8.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 25), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36, 70, 70)
                             ' Same on-screen band test as the turrets. Out of the band the flame
                             ' sits at its resting offset of +53.
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g1.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53 - Rnd.Next(12), 46, 62)
                             Else
                                 g1.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53, 46, 62)
@@ -157,7 +157,7 @@ Partial Public Class Form1
                             g1b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1b.Transform = mxb
                             g1b.DrawImage(PicSt5_Sfs0_8.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g1b.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53 - Rnd.Next(12), 46, 62)
                             Else
                                 g1b.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53, 46, 62)
@@ -207,7 +207,7 @@ Partial Public Class Form1
                             g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1.Transform = mx1
                             g1.DrawImage(PicSt5_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g1.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49 - Rnd.Next(12), 32, 66)
                             Else
                                 g1.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49, 32, 66)
@@ -219,7 +219,7 @@ Partial Public Class Form1
                             g1b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1b.Transform = mxb
                             g1b.DrawImage(PicSt5_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g1b.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49 - Rnd.Next(12), 32, 66)
                             Else
                                 g1b.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49, 32, 66)
@@ -233,7 +233,7 @@ Partial Public Class Form1
                             g2 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2.Transform = mx2
                             g2.DrawImage(PicSt5_Sfs1_11.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20 - 193 + 106, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g2.DrawImage(PicSt5_Sfs1_13.Image, ch_Teki1_1_Px(i) - 20 + 11, ch_Teki1_1_Py(i) - 20 - 193 + 106 + 39 - Rnd.Next(12), 48, 84)
                             Else
                                 g2.DrawImage(PicSt5_Sfs1_13.Image, ch_Teki1_1_Px(i) - 20 + 11, ch_Teki1_1_Py(i) - 20 - 193 + 106 + 39, 48, 84)
@@ -248,7 +248,7 @@ Partial Public Class Form1
                             g2b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2b.Transform = mx2b
                             g2b.DrawImage(PicSt5_Sfs1_11.Image, ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i) + 35, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g2b.DrawImage(PicSt5_Sfs1_14.Image, ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i) + 35 + 10, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109 + 43 - Rnd.Next(12), 50, 72)
                             Else
                                 g2b.DrawImage(PicSt5_Sfs1_14.Image, ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i) + 35 + 10, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109 + 43, 50, 72)
@@ -260,7 +260,7 @@ Partial Public Class Form1
                             g3 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g3.Transform = mx3
                             g3.DrawImage(PicSt5_Sfs1_11.Image, ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 35, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g3.DrawImage(PicSt5_Sfs1_14.Image, ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 35 + 10, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109 + 43 - Rnd.Next(12), 50, 72)
                             Else
                                 g3.DrawImage(PicSt5_Sfs1_14.Image, ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 35 + 10, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109 + 43, 50, 72)
@@ -274,7 +274,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt5_HouTuno0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 12, ch_Teki1_1_Py(i) - 20 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(i), 54, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20, 70, 70)
                             g.Dispose()
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 Dim g1 As Graphics
                                 Dim mx1 As New System.Drawing.Drawing2D.Matrix
                                 mx1.RotateAt(130 - 13 * ch_Teki1_1_Rt1_2(i), New Point(ch_Teki1_1_Px(i) - 4 + 10, ch_Teki1_1_Py(i) - 20 + 58))
@@ -321,7 +321,7 @@ Partial Public Class Form1
                             ' rotated frame.
                             g.DrawImage(PicSt5_HouTuno0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 12, ch_Teki1_1_Py(i) - 20 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(i), 54, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 ' Inside the band, each barrel half still gets its own Rnd.Next
                                 ' lift, within the shared rotation.
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
@@ -341,7 +341,7 @@ Partial Public Class Form1
                             g.Transform = mx
                             g.DrawImage(PicSt5_HouTuno0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 12, ch_Teki1_1_Py(i) - 20 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(i), 54, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                             Else
@@ -360,7 +360,7 @@ Partial Public Class Form1
                             g.Transform = mx
                             g.DrawImage(PicSt5_HouTuno0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 12, ch_Teki1_1_Py(i) - 20 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(i), 54, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                             Else
@@ -378,7 +378,7 @@ Partial Public Class Form1
                             g.Transform = mx
                             g.DrawImage(PicSt5_HouTuno0_0_Bkf00.Image, ch_Teki1_1_Px(i) - 12, ch_Teki1_1_Py(i) - 20 + 18 - 12 * ch_Teki1_1_BkfCnt1_1(i), 54, 12 * ch_Teki1_1_BkfCnt1_1(i))
                             g.DrawImage(PicSt5_HouTuno0_0.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 20, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                             Else
@@ -415,7 +415,7 @@ Partial Public Class Form1
                             g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1.Transform = mx1
                             g1.DrawImage(PicSt5_Sfs2_10.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15), ch_Teki1_1_Py(i) - 55 - 18 + 80, 40, 50)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g1.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35 - Rnd.Next(12), 26, 56)
                             Else
                                 g1.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35, 26, 56)
@@ -427,7 +427,7 @@ Partial Public Class Form1
                             g1b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1b.Transform = mxb
                             g1b.DrawImage(PicSt5_Sfs2_10.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15), ch_Teki1_1_Py(i) - 55 - 18 + 80, 40, 50)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g1b.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35 - Rnd.Next(12), 26, 56)
                             Else
                                 g1b.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35, 26, 56)
@@ -487,7 +487,7 @@ Partial Public Class Form1
                             g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1.Transform = mx1
                             g1.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g1.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43 - Rnd.Next(12), 44, 62)
                             Else
                                 g1.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43, 44, 62)
@@ -499,7 +499,7 @@ Partial Public Class Form1
                             g1b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g1b.Transform = mxb
                             g1b.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g1b.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43 - Rnd.Next(12), 44, 62)
                             Else
                                 g1b.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43, 44, 62)
@@ -513,7 +513,7 @@ Partial Public Class Form1
                             g2 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2.Transform = mx2
                             g2.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g2.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48 - Rnd.Next(12), 44, 66)
                             Else
                                 g2.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48, 44, 66)
@@ -525,7 +525,7 @@ Partial Public Class Form1
                             g2b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2b.Transform = mx2b
                             g2b.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX, 70, 70)
-                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                            If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                                 g2b.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48 - Rnd.Next(12), 44, 66)
                             Else
                                 g2b.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48, 44, 66)

@@ -283,16 +283,16 @@ Partial Public Class Form1
                 End Using
             End If
             If m_GameTime >= 501 And m_GameTime <= 570 Then
-                ' The held frame is centred on the B270 by B480 area, not on the fixed (320+WG,
+                ' The held frame is centred on the B640 by B720 area, not on the fixed (320+WG,
                 ' 360) point used while growing and shrinking.
                 Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                    gCanvas.DrawImage(Me.PicText_StageNo_1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(Me.PicText_StageNo_1_1.Image, New Rectangle(New Point(CInt((B640 - 240) / 2 + WG), CInt((B720 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
                 End Using
             End If
             If m_GameTime >= 571 And m_GameTime <= 610 Then
                 ' Shrinks by the same steps it grew by, reaching 6x2 at frame 610.
                 Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                    gCanvas.DrawImage(Me.PicText_StageNo_1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + 3 * (m_GameTime - 571)), CInt((B480 - 80) / 2 + (m_GameTime - 571))), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(Me.PicText_StageNo_1_1.Image, New Rectangle(New Point(CInt((B640 - 240) / 2 + WG + 3 * (m_GameTime - 571)), CInt((B720 - 80) / 2 + (m_GameTime - 571))), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
                 End Using
             End If
         End If

@@ -20,8 +20,8 @@ Partial Public Class Form1
 
                 ' Parking position. Inactive bullets sit here until they are fired again, and Move
                 ' applies the same values when a bullet leaves the area.
-                ch_Teki1_1_Arm_L_V3_Val1_0_0_x(ii, kk) = B270 + 2550
-                ch_Teki1_1_Arm_L_V3_Val1_0_0_y(ii, kk) = (B480 - 10) / 2
+                ch_Teki1_1_Arm_L_V3_Val1_0_0_x(ii, kk) = B640 + 2550
+                ch_Teki1_1_Arm_L_V3_Val1_0_0_y(ii, kk) = (B720 - 10) / 2
                 ch_Teki1_1_Arm_L_V3_Val1_0_0_dx(ii, kk) = 0
                 ch_Teki1_1_Arm_L_V3_Val1_0_0_dy(ii, kk) = 0
                 ch_Teki1_1_Arm_L_V3_Val1_0_0_dr(ii, kk) = 0.0
@@ -164,12 +164,12 @@ Partial Public Class Form1
                     ' The area extends 130 pixels past the left and right edges and 60 past the
                     ' top and bottom. A slot freed here becomes available to Put again.
                     If ch_Teki1_1_Arm_L_V3_Val1_0_0_x(ii, kk) <= -130 Or _
-                       ch_Teki1_1_Arm_L_V3_Val1_0_0_x(ii, kk) >= B270 + WG * 2 + 130 Or _
+                       ch_Teki1_1_Arm_L_V3_Val1_0_0_x(ii, kk) >= B640 + WG * 2 + 130 Or _
                        ch_Teki1_1_Arm_L_V3_Val1_0_0_y(ii, kk) <= -60 Or _
-                       ch_Teki1_1_Arm_L_V3_Val1_0_0_y(ii, kk) >= B480 + 60 Then
+                       ch_Teki1_1_Arm_L_V3_Val1_0_0_y(ii, kk) >= B720 + 60 Then
 
-                        ch_Teki1_1_Arm_L_V3_Val1_0_0_x(ii, kk) = B270 + 2550
-                        ch_Teki1_1_Arm_L_V3_Val1_0_0_y(ii, kk) = (B480 - 10) / 2
+                        ch_Teki1_1_Arm_L_V3_Val1_0_0_x(ii, kk) = B640 + 2550
+                        ch_Teki1_1_Arm_L_V3_Val1_0_0_y(ii, kk) = (B720 - 10) / 2
                         ch_Teki1_1_Arm_L_V3_Val1_0_0_dx(ii, kk) = 0
                         ch_Teki1_1_Arm_L_V3_Val1_0_0_dy(ii, kk) = 0
                         ch_Teki1_1_Arm_L_V3_Val1_0_0_active(ii, kk) = 0
@@ -282,8 +282,8 @@ Partial Public Class Form1
         For ii = 0 To 64
             For kk = 0 To 59
 
-                ch_Teki1_1_Arm_R_V3_Val0_0_0_x(ii, kk) = B270 + 2550
-                ch_Teki1_1_Arm_R_V3_Val0_0_0_y(ii, kk) = (B480 - 10) / 2
+                ch_Teki1_1_Arm_R_V3_Val0_0_0_x(ii, kk) = B640 + 2550
+                ch_Teki1_1_Arm_R_V3_Val0_0_0_y(ii, kk) = (B720 - 10) / 2
                 ch_Teki1_1_Arm_R_V3_Val0_0_0_dx(ii, kk) = 0
                 ch_Teki1_1_Arm_R_V3_Val0_0_0_dy(ii, kk) = 0
                 ch_Teki1_1_Arm_R_V3_Val0_0_0_dr(ii, kk) = 0.0
@@ -496,12 +496,12 @@ Partial Public Class Form1
                                                            * Math.Sin(ch_Teki1_1_Arm_R_V3_Val0_0_0_dr(ii, kk))
 
                     If ch_Teki1_1_Arm_R_V3_Val0_0_0_x(ii, kk) <= -130 Or _
-                       ch_Teki1_1_Arm_R_V3_Val0_0_0_x(ii, kk) >= B270 + WG * 2 + 130 Or _
+                       ch_Teki1_1_Arm_R_V3_Val0_0_0_x(ii, kk) >= B640 + WG * 2 + 130 Or _
                        ch_Teki1_1_Arm_R_V3_Val0_0_0_y(ii, kk) <= -60 Or _
-                       ch_Teki1_1_Arm_R_V3_Val0_0_0_y(ii, kk) >= B480 + 60 Then
+                       ch_Teki1_1_Arm_R_V3_Val0_0_0_y(ii, kk) >= B720 + 60 Then
 
-                        ch_Teki1_1_Arm_R_V3_Val0_0_0_x(ii, kk) = B270 + 2550
-                        ch_Teki1_1_Arm_R_V3_Val0_0_0_y(ii, kk) = (B480 - 10) / 2
+                        ch_Teki1_1_Arm_R_V3_Val0_0_0_x(ii, kk) = B640 + 2550
+                        ch_Teki1_1_Arm_R_V3_Val0_0_0_y(ii, kk) = (B720 - 10) / 2
                         ch_Teki1_1_Arm_R_V3_Val0_0_0_dx(ii, kk) = 0
                         ch_Teki1_1_Arm_R_V3_Val0_0_0_dy(ii, kk) = 0
                         ch_Teki1_1_Arm_R_V3_Val0_0_0_active(ii, kk) = 0

@@ -194,11 +194,11 @@ Partial Public Class Form1
 
                     ' Margins of 130 on the sides and 60 at top and bottom let projectiles fully
                     ' leave view before they are retired.
-                    If ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) >= B720 + 60 Then
                         ' A retired projectile is parked far to the right with zero speed and
                         ' active = 0, so its slot can be reused.
-                        ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_Arm_L_V5_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_Arm_L_V5_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_Arm_L_V5_Val0_0_0_active(i, j) = 0

@@ -130,9 +130,9 @@ Partial Public Class Form1
             For j = 0 To 99
                 ' Cleared slots are parked at this fixed position with active = 0 until
                 ' PutTeki1_1_Arm_R_V5_Val0_0_0 places them.
-                ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) = B270 + 2550
-                ' Dividing with / gives a Double, so an odd B480 - 10 leaves a half pixel in y.
-                ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) = B640 + 2550
+                ' Dividing with / gives a Double, so an odd B720 - 10 leaves a half pixel in y.
+                ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_Arm_R_V5_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Arm_R_V5_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(i, j) = 0

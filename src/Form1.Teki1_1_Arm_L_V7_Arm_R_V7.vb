@@ -52,11 +52,11 @@ Partial Public Class Form1
 				If ch_Teki1_1_Arm_L_V7_Val0_0_0_active(i, j) = 1 Then                                                                                                      'Jiki
 					ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) += ch_Teki1_1_Arm_L_V7_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_Arm_L_V7_Val0_0_0_dr(i, j))                                'Jiki
 					ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) += ch_Teki1_1_Arm_L_V7_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_Arm_L_V7_Val0_0_0_dr(i, j))                                'Jiki
-					' A bullet is culled only once it passes 130 px beyond the x range 0 to B270 +
-					' WG + WG, or 60 px beyond the y range 0 to B480.
-					If ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) >= B270 + WG + WG + 130 Or ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) >= B480 + 60 Then     'Jiki'Zanzou
-						ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) = B270 + 2550
-						ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+					' A bullet is culled only once it passes 130 px beyond the x range 0 to B640 +
+					' WG + WG, or 60 px beyond the y range 0 to B720.
+					If ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) >= B640 + WG + WG + 130 Or ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) >= B720 + 60 Then     'Jiki'Zanzou
+						ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) = B640 + 2550
+						ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
 						ch_Teki1_1_Arm_L_V7_Val0_0_0_dx(i, j) = 0
 						ch_Teki1_1_Arm_L_V7_Val0_0_0_dy(i, j) = 0
 						ch_Teki1_1_Arm_L_V7_Val0_0_0_active(i, j) = 0
@@ -165,10 +165,10 @@ Partial Public Class Form1
 		'----------------------------------------------------------------------------------------------------------------
 		For i = 0 To 64
 			For j = 0 To 139
-				ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) = B270 + 2550
-				' (B480 - 10) / 2 is floating division into a Double; for example, B480 = 480
-				' gives 235.
-				ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+				ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) = B640 + 2550
+				' (B720 - 10) / 2 is floating division into a Double; for example, B720 = 720
+				' gives 355.
+				ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
 				ch_Teki1_1_Arm_R_V7_Val0_0_0_dx(i, j) = 0
 				ch_Teki1_1_Arm_R_V7_Val0_0_0_dy(i, j) = 0
 				ch_Teki1_1_Arm_R_V7_Val0_0_0_dr(i, j) = 0
@@ -355,12 +355,12 @@ Partial Public Class Form1
 					' +8.86).
 					ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) += ch_Teki1_1_Arm_R_V7_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_Arm_R_V7_Val0_0_0_dr(i, j))                                'Jiki
 					ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) += ch_Teki1_1_Arm_R_V7_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_Arm_R_V7_Val0_0_0_dr(i, j))                                'Jiki
-					If ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) >= B270 + WG + WG + 130 Or ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) >= B480 + 60 Then     'Jiki'Zanzou
+					If ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) >= B640 + WG + WG + 130 Or ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) >= B720 + 60 Then     'Jiki'Zanzou
 						' A culled bullet is parked at the same spot Init uses, with its speed
 						' zeroed, so the slot matches an initialised one apart from dr and the
 						' other counters.
-						ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) = B270 + 2550
-						ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+						ch_Teki1_1_Arm_R_V7_Val0_0_0_x(i, j) = B640 + 2550
+						ch_Teki1_1_Arm_R_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
 						ch_Teki1_1_Arm_R_V7_Val0_0_0_dx(i, j) = 0
 						ch_Teki1_1_Arm_R_V7_Val0_0_0_dy(i, j) = 0
 						ch_Teki1_1_Arm_R_V7_Val0_0_0_active(i, j) = 0

@@ -3,8 +3,8 @@ Imports System.Drawing.Drawing2D
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'B480 : Stage1-4の戦闘背景の高さ
-    'B270 : Stage1-4の戦闘背景の幅
+    'B720 : Stage1-4の戦闘背景の高さ
+    'B640 : Stage1-4の戦闘背景の幅
     'WG : 描画の幅
     'CanvasWork : 描画ワーク
 
@@ -105,9 +105,9 @@ Partial Public Class Form1
         Dim Kazu0, Kazu1 As Integer
         For Kazu0 = 0 To 64
             For Kazu1 = 0 To 59
-                ch_Teki1_1_Arm_R_V3_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ' With B480 = 480, this gives a rest y of 235.
-                ch_Teki1_1_Arm_R_V3_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_Arm_R_V3_Val1_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ' With B720 = 720, this gives a rest y of 355.
+                ch_Teki1_1_Arm_R_V3_Val1_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                 ch_Teki1_1_Arm_R_V3_Val1_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_Arm_R_V3_Val1_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_Arm_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = 0
@@ -211,13 +211,13 @@ Partial Public Class Form1
                     ' A shot is retired only once it is well outside the field: 130 px beyond
                     ' either side, or 60 px above or below.
                     If (ch_Teki1_1_Arm_R_V3_Val1_0_0_x(Kazu0, Kazu1) <= -130) Or
-                       (ch_Teki1_1_Arm_R_V3_Val1_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130) Or
+                       (ch_Teki1_1_Arm_R_V3_Val1_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130) Or
                        (ch_Teki1_1_Arm_R_V3_Val1_0_0_y(Kazu0, Kazu1) <= -60) Or
-                       (ch_Teki1_1_Arm_R_V3_Val1_0_0_y(Kazu0, Kazu1) >= B480 + 60) Then
+                       (ch_Teki1_1_Arm_R_V3_Val1_0_0_y(Kazu0, Kazu1) >= B720 + 60) Then
                         ' Retired shots are parked far to the right at the spawn rest point and
                         ' marked idle.
-                        ch_Teki1_1_Arm_R_V3_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550         'Ｘ座標を取得または設定します。(初期１)
-                        ch_Teki1_1_Arm_R_V3_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2     'Ｙ座標を取得または設定します。(初期１)
+                        ch_Teki1_1_Arm_R_V3_Val1_0_0_x(Kazu0, Kazu1) = B640 + 2550         'Ｘ座標を取得または設定します。(初期１)
+                        ch_Teki1_1_Arm_R_V3_Val1_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2     'Ｙ座標を取得または設定します。(初期１)
                         ch_Teki1_1_Arm_R_V3_Val1_0_0_dx(Kazu0, Kazu1) = 0                  'Ｘ座標の移動量を取得します。(初期１)
                         ch_Teki1_1_Arm_R_V3_Val1_0_0_dy(Kazu0, Kazu1) = 0                  'Ｙ座標の移動量を取得します。(初期１)
                         ch_Teki1_1_Arm_R_V3_Val1_0_0_active(Kazu0, Kazu1) = 0
@@ -284,8 +284,8 @@ Partial Public Class Form1
 
         For Kazu0 = 0 To 64
             For Kazu1 = 0 To 99
-                ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                 ch_Teki1_1_Arm_L_V5_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_Arm_L_V5_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = 0

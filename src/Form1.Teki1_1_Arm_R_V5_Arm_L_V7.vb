@@ -86,9 +86,9 @@ Partial Public Class Form1
                     ' The window test uses the position just moved to, so a bullet is retired on
                     ' the same call in which it crosses the edge. It is parked at the same values
                     ' InitTeki1_1_Arm_L_V7_Val0_0_0 uses.
-                    If (ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) <= -130) Or (ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130) Or (ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) <= -60) Or (ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) >= B480 + 60) Then
-                        ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If (ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) <= -130) Or (ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130) Or (ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) <= -60) Or (ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) >= B720 + 60) Then
+                        ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_Arm_R_V5_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_Arm_R_V5_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_Arm_R_V5_Val0_0_0_active(i, j) = 0
@@ -244,8 +244,8 @@ Partial Public Class Form1
         For i = 0 To 64
             For j = 0 To 139
                 ' These are the same parking values Move uses when it retires a bullet.
-                ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_Arm_L_V7_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_Arm_L_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_Arm_L_V7_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Arm_L_V7_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Arm_L_V7_Val0_0_0_dr(i, j) = 0

@@ -106,8 +106,8 @@ Partial Public Class Form1
             For a1 = 0 To 19
                 ' Inactive shots are parked at this far off-screen point. The move step parks a
                 ' removed shot at the same place.
-                ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(a0, a1) = B270 + 2550
-                ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(a0, a1) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(a0, a1) = B640 + 2550
+                ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(a0, a1) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_L_V1_Val0_0_0_dx(a0, a1) = 0
                 ch_Teki1_1_Setuno_L_V1_Val0_0_0_dy(a0, a1) = 0
                 ch_Teki1_1_Setuno_L_V1_Val0_0_0_dr(a0, a1) = 0
@@ -242,10 +242,10 @@ Partial Public Class Form1
                     ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(a0, a1) += ch_Teki1_1_Setuno_L_V1_Val0_0_0_dy(a0, a1) * Math.Sin(ch_Teki1_1_Setuno_L_V1_Val0_0_0_dr(a0, a1))
                     ' The margins of 130 px horizontally and 60 px vertically let a sprite move
                     ' fully out of view before it is removed.
-                    If ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(a0, a1) <= -130 Or ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(a0, a1) >= B270 + WG * 2 + 130 Or
-                       ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(a0, a1) <= -60 Or ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(a0, a1) >= B480 + 60 Then
-                        ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(a0, a1) = B270 + 2550
-                        ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(a0, a1) = (B480 - 10) / 2
+                    If ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(a0, a1) <= -130 Or ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(a0, a1) >= B640 + WG * 2 + 130 Or
+                       ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(a0, a1) <= -60 Or ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(a0, a1) >= B720 + 60 Then
+                        ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(a0, a1) = B640 + 2550
+                        ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(a0, a1) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_L_V1_Val0_0_0_dx(a0, a1) = 0
                         ch_Teki1_1_Setuno_L_V1_Val0_0_0_dy(a0, a1) = 0
                         ch_Teki1_1_Setuno_L_V1_Val0_0_0_active(a0, a1) = 0
@@ -347,8 +347,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_Setuno_L_V1_Val1_0_0()
         For a0 = 0 To 64
             For a1 = 0 To 19
-                ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) = B270 + 2550
-                ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(a0, a1) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) = B640 + 2550
+                ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(a0, a1) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_L_V1_Val1_0_0_dx(a0, a1) = 0
                 ch_Teki1_1_Setuno_L_V1_Val1_0_0_dy(a0, a1) = 0
                 ch_Teki1_1_Setuno_L_V1_Val1_0_0_dr(a0, a1) = 0
@@ -432,10 +432,10 @@ Partial Public Class Form1
                 If ch_Teki1_1_Setuno_L_V1_Val1_0_0_active(a0, a1) = 1 Then
                     ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) += ch_Teki1_1_Setuno_L_V1_Val1_0_0_dx(a0, a1) * Math.Cos(ch_Teki1_1_Setuno_L_V1_Val1_0_0_dr(a0, a1))
                     ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(a0, a1) += ch_Teki1_1_Setuno_L_V1_Val1_0_0_dy(a0, a1) * Math.Sin(ch_Teki1_1_Setuno_L_V1_Val1_0_0_dr(a0, a1))
-                    If ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) <= -130 Or ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) >= B270 + WG * 2 + 130 Or
-                       ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(a0, a1) <= -60 Or ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(a0, a1) >= B480 + 60 Then
-                        ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) = B270 + 2550
-                        ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(a0, a1) = (B480 - 10) / 2
+                    If ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) <= -130 Or ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) >= B640 + WG * 2 + 130 Or
+                       ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(a0, a1) <= -60 Or ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(a0, a1) >= B720 + 60 Then
+                        ch_Teki1_1_Setuno_L_V1_Val1_0_0_x(a0, a1) = B640 + 2550
+                        ch_Teki1_1_Setuno_L_V1_Val1_0_0_y(a0, a1) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_L_V1_Val1_0_0_dx(a0, a1) = 0
                         ch_Teki1_1_Setuno_L_V1_Val1_0_0_dy(a0, a1) = 0
                         ch_Teki1_1_Setuno_L_V1_Val1_0_0_active(a0, a1) = 0

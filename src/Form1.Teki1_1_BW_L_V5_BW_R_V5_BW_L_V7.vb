@@ -40,14 +40,14 @@ Partial Public Class Form1
                     ' Bullets are dropped only after passing 130 pixels beyond either side or 60
                     ' beyond the top or bottom, so a sprite leaves view before it disappears.
                     If ch_Teki1_1_BW_L_V5_Val0_0_0_x(i, j) <= -130.0# _
-                        Or ch_Teki1_1_BW_L_V5_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 _
+                        Or ch_Teki1_1_BW_L_V5_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 _
                         Or ch_Teki1_1_BW_L_V5_Val0_0_0_y(i, j) <= -60.0# _
-                        Or ch_Teki1_1_BW_L_V5_Val0_0_0_y(i, j) >= B480 + 60 Then
+                        Or ch_Teki1_1_BW_L_V5_Val0_0_0_y(i, j) >= B720 + 60 Then
 
                         ' A dropped bullet is parked far off to the right with zero speed. Its
                         ' heading and tick counter stay as they are until Put resets them.
-                        ch_Teki1_1_BW_L_V5_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_L_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_L_V5_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_L_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_L_V5_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_L_V5_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_L_V5_Val0_0_0_active(i, j) = 0
@@ -135,8 +135,8 @@ Partial Public Class Form1
 		
 		For i = 0 To 64
 			For j = 0 To 99
-				ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) = B270 + 2550
-				ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+				ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) = B640 + 2550
+				ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
 				ch_Teki1_1_BW_R_V5_Val0_0_0_dx(i, j) = 0
 				ch_Teki1_1_BW_R_V5_Val0_0_0_dy(i, j) = 0
 				ch_Teki1_1_BW_R_V5_Val0_0_0_dr(i, j) = 0
@@ -301,12 +301,12 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) += ch_Teki1_1_BW_R_V5_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_BW_R_V5_Val0_0_0_dr(i, j))
 
                     If ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) <= -130.0# _
-                        Or ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 _
+                        Or ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 _
                         Or ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) <= -60.0# _
-                        Or ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) >= B480 + 60 Then
+                        Or ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) >= B720 + 60 Then
 
-                        ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_R_V5_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_R_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_R_V5_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_R_V5_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_R_V5_Val0_0_0_active(i, j) = 0
@@ -377,8 +377,8 @@ Partial Public Class Form1
 		For i = 0 To 64
 			' This set has 140 slots per enemy, seven bands of 20, for a seven-way fan.
 			For j = 0 To 139
-				ch_Teki1_1_BW_L_V7_Val0_0_0_x(i, j) = B270 + 2550
-				ch_Teki1_1_BW_L_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+				ch_Teki1_1_BW_L_V7_Val0_0_0_x(i, j) = B640 + 2550
+				ch_Teki1_1_BW_L_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
 				ch_Teki1_1_BW_L_V7_Val0_0_0_dx(i, j) = 0
 				ch_Teki1_1_BW_L_V7_Val0_0_0_dy(i, j) = 0
 				ch_Teki1_1_BW_L_V7_Val0_0_0_dr(i, j) = 0

@@ -85,12 +85,12 @@ Partial Public Class Form1
 
                     ' The margins of 130 and 60 let a sprite leave the screen fully before its
                     ' slot is parked far to the right and freed for Put.
-                    If ch_Teki1_1_BW_L_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_BW_L_V7_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or
-                        ch_Teki1_1_BW_L_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_L_V7_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_L_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_BW_L_V7_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or
+                        ch_Teki1_1_BW_L_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_L_V7_Val0_0_0_y(i, j) >= B720 + 60 Then
 
                         '初期化
-                        ch_Teki1_1_BW_L_V7_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_L_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_L_V7_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_L_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_L_V7_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_L_V7_Val0_0_0_dy(i, j) = 0
                         '非表示
@@ -205,8 +205,8 @@ Partial Public Class Form1
 
             For j As Integer = 0 To 139
 
-                ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_BW_R_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_BW_R_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_BW_R_V7_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_R_V7_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_R_V7_Val0_0_0_dr(i, j) = 0.0#
@@ -414,12 +414,12 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) += (ch_Teki1_1_BW_R_V7_Val0_0_0_dx(i, j) * Cos(ch_Teki1_1_BW_R_V7_Val0_0_0_dr(i, j)))
                     ch_Teki1_1_BW_R_V7_Val0_0_0_y(i, j) += (ch_Teki1_1_BW_R_V7_Val0_0_0_dy(i, j) * Sin(ch_Teki1_1_BW_R_V7_Val0_0_0_dr(i, j)))
 
-                    If ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or
-                        ch_Teki1_1_BW_R_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_R_V7_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or
+                        ch_Teki1_1_BW_R_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_R_V7_Val0_0_0_y(i, j) >= B720 + 60 Then
 
                         '初期化
-                        ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_R_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_R_V7_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_R_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_R_V7_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_R_V7_Val0_0_0_dy(i, j) = 0
                         '非表示
@@ -525,8 +525,8 @@ Partial Public Class Form1
 
             For j As Integer = 0 To 179
 
-                ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_BW_L_V9_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_L_V9_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_L_V9_Val0_0_0_dr(i, j) = 0.0#

@@ -113,11 +113,11 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) += ch_Teki1_1_BW_L_V9_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_BW_L_V9_Val0_0_0_dr(i, j))
                     ' The kill box reaches 130 pixels past the sides and 60 past the top and
                     ' bottom.
-                    If ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) >= B270 + (WG * 2) + 130 Or ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) >= B640 + (WG * 2) + 130 Or ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) >= B720 + 60 Then
                         ' A leaving bullet is parked far right with zero speed, the same state
                         ' Init gives every slot, and marked free for Put.
-                        ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_L_V9_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_L_V9_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_L_V9_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_L_V9_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_L_V9_Val0_0_0_active(i, j) = 0
@@ -196,8 +196,8 @@ Partial Public Class Form1
         Dim i As Integer
         For j = 0 To 64
             For i = 0 To 179
-                ch_Teki1_1_BW_R_V9_Val0_0_0_x(j, i) = B270 + 2550
-                ch_Teki1_1_BW_R_V9_Val0_0_0_y(j, i) = (B480 - 10) / 2
+                ch_Teki1_1_BW_R_V9_Val0_0_0_x(j, i) = B640 + 2550
+                ch_Teki1_1_BW_R_V9_Val0_0_0_y(j, i) = (B720 - 10) / 2
                 ch_Teki1_1_BW_R_V9_Val0_0_0_dx(j, i) = 0
                 ch_Teki1_1_BW_R_V9_Val0_0_0_dy(j, i) = 0
                 ch_Teki1_1_BW_R_V9_Val0_0_0_dr(j, i) = 0
@@ -334,9 +334,9 @@ Partial Public Class Form1
                     ' Put sets dx = dy = 10, so each tick moves 10 pixels along dr.
                     ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) += ch_Teki1_1_BW_R_V9_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_BW_R_V9_Val0_0_0_dr(i, j))
                     ch_Teki1_1_BW_R_V9_Val0_0_0_y(i, j) += ch_Teki1_1_BW_R_V9_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_BW_R_V9_Val0_0_0_dr(i, j))
-                    If ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) >= B270 + (WG * 2) + 130 Or ch_Teki1_1_BW_R_V9_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_R_V9_Val0_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_R_V9_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) >= B640 + (WG * 2) + 130 Or ch_Teki1_1_BW_R_V9_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_R_V9_Val0_0_0_y(i, j) >= B720 + 60 Then
+                        ch_Teki1_1_BW_R_V9_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_R_V9_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_R_V9_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_R_V9_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_R_V9_Val0_0_0_active(i, j) = 0

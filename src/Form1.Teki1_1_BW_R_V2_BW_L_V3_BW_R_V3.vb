@@ -80,9 +80,9 @@ Partial Public Class Form1
                     ' vertically, so rotated sprites leave fully before removal. A culled bullet
                     ' is parked at the same far-right spot and zero speed that Init uses, then
                     ' deactivated.
-                    If ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n) <= -130 Or ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n) >= B270 + WG * 2 + 130 Or ch_Teki1_1_BW_R_V2_Val0_0_0_y(m, n) <= -60 Or ch_Teki1_1_BW_R_V2_Val0_0_0_y(m, n) >= B480 + 60 Then
-                        ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n) = B270 + 2550
-                        ch_Teki1_1_BW_R_V2_Val0_0_0_y(m, n) = (B480 - 10) / 2
+                    If ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n) <= -130 Or ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n) >= B640 + WG * 2 + 130 Or ch_Teki1_1_BW_R_V2_Val0_0_0_y(m, n) <= -60 Or ch_Teki1_1_BW_R_V2_Val0_0_0_y(m, n) >= B720 + 60 Then
+                        ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n) = B640 + 2550
+                        ch_Teki1_1_BW_R_V2_Val0_0_0_y(m, n) = (B720 - 10) / 2
                         ch_Teki1_1_BW_R_V2_Val0_0_0_dx(m, n) = 0
                         ch_Teki1_1_BW_R_V2_Val0_0_0_dy(m, n) = 0
                         ch_Teki1_1_BW_R_V2_Val0_0_0_active(m, n) = 0
@@ -142,8 +142,8 @@ Partial Public Class Form1
         For m As Integer = 0 To 64
             For n As Integer = 0 To 59
 
-                ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) = B270 + 2550
-                ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) = (B480 - 10) / 2
+                ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) = B640 + 2550
+                ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) = (B720 - 10) / 2
                 ch_Teki1_1_BW_L_V3_Val0_0_0_dx(m, n) = 0
                 ch_Teki1_1_BW_L_V3_Val0_0_0_dy(m, n) = 0
                 ch_Teki1_1_BW_L_V3_Val0_0_0_dr(m, n) = 0
@@ -339,9 +339,9 @@ Partial Public Class Form1
 
                     ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) += ch_Teki1_1_BW_L_V3_Val0_0_0_dx(m, n) * Math.Cos(ch_Teki1_1_BW_L_V3_Val0_0_0_dr(m, n))
                     ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) += ch_Teki1_1_BW_L_V3_Val0_0_0_dy(m, n) * Math.Sin(ch_Teki1_1_BW_L_V3_Val0_0_0_dr(m, n))
-                    If ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) <= -130 Or ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) >= B270 + WG * 2 + 130 Or ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) <= -60 Or ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) >= B480 + 60 Then
-                        ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) = B270 + 2550
-                        ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) = (B480 - 10) / 2
+                    If ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) <= -130 Or ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) >= B640 + WG * 2 + 130 Or ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) <= -60 Or ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) >= B720 + 60 Then
+                        ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) = B640 + 2550
+                        ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) = (B720 - 10) / 2
                         ch_Teki1_1_BW_L_V3_Val0_0_0_dx(m, n) = 0
                         ch_Teki1_1_BW_L_V3_Val0_0_0_dy(m, n) = 0
                         ch_Teki1_1_BW_L_V3_Val0_0_0_active(m, n) = 0
@@ -448,8 +448,8 @@ Partial Public Class Form1
         For m As Integer = 0 To 64
             For n As Integer = 0 To 59
 
-                ch_Teki1_1_BW_R_V3_Val0_0_0_x(m, n) = B270 + 2550
-                ch_Teki1_1_BW_R_V3_Val0_0_0_y(m, n) = (B480 - 10) / 2
+                ch_Teki1_1_BW_R_V3_Val0_0_0_x(m, n) = B640 + 2550
+                ch_Teki1_1_BW_R_V3_Val0_0_0_y(m, n) = (B720 - 10) / 2
                 ch_Teki1_1_BW_R_V3_Val0_0_0_dx(m, n) = 0
                 ch_Teki1_1_BW_R_V3_Val0_0_0_dy(m, n) = 0
                 ch_Teki1_1_BW_R_V3_Val0_0_0_dr(m, n) = 0

@@ -215,11 +215,11 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) += ch_Teki1_1_BW_R_V3_Val0_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_R_V3_Val0_0_0_dr(ie0, ie1))
                     ' A missile is retired only once it is 130 px past either side edge, or 60 px
                     ' past the top or bottom.
-                    If ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) >= (B270 + WG * 2 + 130) Or ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) >= (B640 + WG * 2 + 130) Or ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
                         ' Retired missiles are parked at the same position Init uses, with zero
                         ' speed, so the slot can be launched again.
-                        ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) = ((B480 - 10) / 2)
+                        ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) = ((B720 - 10) / 2)
                         ch_Teki1_1_BW_R_V3_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_R_V3_Val0_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_R_V3_Val0_0_0_active(ie0, ie1) = 0
@@ -327,8 +327,8 @@ Partial Public Class Form1
 
         For ie0 = 0 To 64
             For ie1 = 0 To 99
-                ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) = ((B480 - 10) / 2)
+                ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) = ((B720 - 10) / 2)
                 ch_Teki1_1_BW_L_V5_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_BW_L_V5_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_BW_L_V5_Val0_0_0_dr(ie0, ie1) = 0

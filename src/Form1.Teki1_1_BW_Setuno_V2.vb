@@ -197,14 +197,14 @@ Partial Public Class Form1
                     ' A shot is retired only well past the play area: 330 pixels beyond either
                     ' side, or 60 above or below.
                     If ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(ie0, ie1) <= -330 Or _
-                            ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 330 Or _
+                            ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 330 Or _
                             ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(ie0, ie1) <= -60 Or _
-                            ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+                            ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
 
                         ' Retired slots are parked far to the right with zero speed, the same
                         ' values Init uses. Clearing active lets Put reuse the slot.
-                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_Setuno_V2_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val0_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val0_0_0_active(ie0, ie1) = 0
@@ -311,8 +311,8 @@ Partial Public Class Form1
             For j = 0 To 39
                 ' Parks every slot far to the right, at zero speed and inactive, matching the
                 ' retire values in Move.
-                ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dr(i, j) = 0
@@ -465,12 +465,12 @@ Partial Public Class Form1
                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dr(ie0, ie1))
 
                     If ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) <= -330 Or _
-                            ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) >= B270 + WG * 2 + 330 Or _
+                            ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) >= B640 + WG * 2 + 330 Or _
                             ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) <= -60 Or _
-                            ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) >= B480 + 60 Then
+                            ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) >= B720 + 60 Then
 
-                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val1_0_0_active(ie0, ie1) = 0
@@ -542,8 +542,8 @@ Partial Public Class Form1
         ' Gives the Val2 arrays the same parked, inactive start state as Val1.
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dr(i, j) = 0

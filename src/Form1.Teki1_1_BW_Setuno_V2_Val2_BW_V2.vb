@@ -125,9 +125,9 @@ Partial Public Class Form1
 					ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(j, j1) += ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dy(j, j1) * System.Math.Sin(ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dr(j, j1))
 					' Once a bullet passes these margins it is parked at the same off-screen spot
 					' the init routine uses and freed for relaunch.
-					If ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(j, j1) <= -330 Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(j, j1) >= B270 + WG * 2 + 330 Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(j, j1) <= -60 Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(j, j1) >= B480 + 60 Then
-						ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(j, j1) = B270 + 2550
-						ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(j, j1) = (B480 - 10) / 2
+					If ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(j, j1) <= -330 Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(j, j1) >= B640 + WG * 2 + 330 Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(j, j1) <= -60 Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(j, j1) >= B720 + 60 Then
+						ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(j, j1) = B640 + 2550
+						ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(j, j1) = (B720 - 10) / 2
 						ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dx(j, j1) = 0
 						ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dy(j, j1) = 0
 						ch_Teki1_1_BW_Setuno_V2_Val2_0_0_active(j, j1) = 0
@@ -186,8 +186,8 @@ Partial Public Class Form1
 		Dim j As Integer, j1 As Integer
 		For j = 0 To 64
 			For j1 = 0 To 39
-				ch_Teki1_1_BW_V2_Val0_0_0_x(j, j1) = B270 + 2550
-				ch_Teki1_1_BW_V2_Val0_0_0_y(j, j1) = (B480 - 10) / 2
+				ch_Teki1_1_BW_V2_Val0_0_0_x(j, j1) = B640 + 2550
+				ch_Teki1_1_BW_V2_Val0_0_0_y(j, j1) = (B720 - 10) / 2
 				ch_Teki1_1_BW_V2_Val0_0_0_dx(j, j1) = 0
 				ch_Teki1_1_BW_V2_Val0_0_0_dy(j, j1) = 0
 				ch_Teki1_1_BW_V2_Val0_0_0_dr(j, j1) = 0

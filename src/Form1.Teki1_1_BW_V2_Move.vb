@@ -366,14 +366,14 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) += ch_Teki1_1_BW_V2_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j))
 
                     '機体1が画面外の時、消滅させる。
-                    If ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) <= -330 Or ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) >= B270 + WG * 2 + 330 Or ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) <= -330 Or ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) >= B640 + WG * 2 + 330 Or ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) >= B720 + 60 Then
                         ' Craft are removed once they are 330 past either side but only 60
                         ' past the top or bottom, so curves can swing far out sideways and
-                        ' still come back. A removed craft is parked at x = B270 + 2550 and y
-                        ' = (B480 - 10) / 2, which is 235 when B480 is 480. Its speeds are set
+                        ' still come back. A removed craft is parked at x = B640 + 2550 and y
+                        ' = (B720 - 10) / 2, which is 355 when B720 is 720. Its speeds are set
                         ' to zero and active to 0, so later updates skip it.
-                        ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_V2_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_V2_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 0

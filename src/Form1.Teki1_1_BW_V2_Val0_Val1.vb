@@ -290,12 +290,12 @@ Partial Public Class Form1
 
         For i = 0 To 64
             For j = 0 To 39
-                ' Every slot starts at the same point. x is B270 + 2550, so with B270 = 270 it is
-                ' 2820.
-                ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) = CDbl(B270 + 2550)
+                ' Every slot starts at the same point. x is B640 + 2550, so with B640 = 640 it is
+                ' 3190.
+                ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) = CDbl(B640 + 2550)
                 ' The conversion to Double happens before the halving, so odd values keep their
-                ' half. B480 = 480 gives 235.0, and B480 = 481 gives 235.5.
-                ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) = CDbl(B480 - 10) / 2.0#
+                ' half. B720 = 720 gives 355.0, and were it 721 it would give 355.5.
+                ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) = CDbl(B720 - 10) / 2.0#
                 ch_Teki1_1_BW_V2_Val1_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_V2_Val1_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_V2_Val1_0_0_dr(i, j) = 0.0#

@@ -429,11 +429,11 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) += ch_Teki1_1_BW_V2_Val1_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_V2_Val1_0_0_dr(ie0, ie1))
                     ' The removal bounds lie 330 pixels beyond each side and 60 pixels beyond the
                     ' top and bottom.
-                    If ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) <= -330 Or ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) >= B270 + WG * 2 + 330 Or ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) <= -330 Or ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) >= B640 + WG * 2 + 330 Or ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) >= B720 + 60 Then
                         ' The bullet is parked far to the right with zero speed and marked
                         ' inactive, which lets PutTeki1_1_BW_V2_Val1_0_0 reuse the slot.
-                        ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_V2_Val1_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_V2_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_V2_Val1_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val1_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val1_0_0_active(ie0, ie1) = 0

@@ -250,9 +250,9 @@ Partial Public Class Form1
         ' must have 65 entries.
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) = B270 + 2550
-                ' The y start is (B480 - 10) / 2. For example, B480 = 490 gives 240.
-                ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) = CDbl(B480 - 10) / 2  '240 '画面の中心点
+                ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) = B640 + 2550
+                ' The y start is (B720 - 10) / 2. For example, B720 = 720 gives 355.
+                ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) = CDbl(B720 - 10) / 2  '240 '画面の中心点
                 ch_Teki1_1_BW_V2_Val2_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_V2_Val2_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_V2_Val2_0_0_dr(i, j) = 0.0 'ラジアン

@@ -95,16 +95,16 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) += (ch_Teki1_1_BW_V2_Val2_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_V2_Val2_0_0_dr(ie0, ie1)))
 
                     ' A bullet is retired once it is more than 330 px past either side edge (the
-                    ' right edge is B270 + WG * 2) or 60 px above the top or below B480.
+                    ' right edge is B640 + WG * 2) or 60 px above the top or below B720.
                     If (ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) <= -330.0 Or _
-                        ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) >= B270 + WG * 2 + 330 Or _
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) >= B640 + WG * 2 + 330 Or _
                         ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) <= -60.0 Or _
-                        ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) >= B480 + 60) Then
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) >= B720 + 60) Then
 
                         ' A retired bullet is parked off to the right and stopped. dr is left as
                         ' it was, so the next spawn must set the heading again.
-                        ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) = (B480 - 10) / 2.0
+                        ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) = (B720 - 10) / 2.0
                         ch_Teki1_1_BW_V2_Val2_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val2_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val2_0_0_active(ie0, ie1) = 0
@@ -230,8 +230,8 @@ Partial Public Class Form1
 
         For ie0 = 0 To 64
             For ie1 = 0 To 39
-                ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) = (B480 - 10) / 2.0
+                ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) = (B720 - 10) / 2.0
                 ch_Teki1_1_BW_V2_Val3_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_BW_V2_Val3_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_BW_V2_Val3_0_0_dr(ie0, ie1) = 0.0

@@ -53,12 +53,12 @@ Partial Public Class Form1
                     ' equal values give a straight-line speed along the heading.
                     ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) += ch_Teki1_1_BW_V2_Val3_0_0_dx(ie0, ie1) * Math.Cos(ch_Teki1_1_BW_V2_Val3_0_0_dr(ie0, ie1))
                     ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) += ch_Teki1_1_BW_V2_Val3_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_V2_Val3_0_0_dr(ie0, ie1))
-                    ' Leaving the band x in (-330, B270 + WG * 2 + 330) or y in (-60, B480 + 60)
+                    ' Leaving the band x in (-330, B640 + WG * 2 + 330) or y in (-60, B720 + 60)
                     ' parks the slot at the same spot the Init routines use. It also marks the
                     ' slot inactive so Put can reuse it.
-                    If ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) <= -330.0# Or ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) >= B270 + WG * 2 + 330 Or ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) <= -60.0# Or ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) >= B480 + 60 Then
-                        ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                    If ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) <= -330.0# Or ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) >= B640 + WG * 2 + 330 Or ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) <= -60.0# Or ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) >= B720 + 60 Then
+                        ch_Teki1_1_BW_V2_Val3_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_V2_Val3_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_V2_Val3_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val3_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val3_0_0_active(ie0, ie1) = 0
@@ -155,15 +155,15 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Parks all 65 x 40 slots to the right at x = B270 + 2550 and vertically at (B480 - 10) / 2,
+    ''' Parks all 65 x 40 slots to the right at x = B640 + 2550 and vertically at (B720 - 10) / 2,
     ''' with zero speed. It also clears each row's fire counter.
     ''' </summary>
     Private Sub InitTeki1_1_BW_V2_Val4_0_0()
         Dim ie0, ie1 As Integer
         For ie0 = 0 To 64
             For ie1 = 0 To 39
-                ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_BW_V2_Val4_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_BW_V2_Val4_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_BW_V2_Val4_0_0_dr(ie0, ie1) = 0.0#
@@ -352,9 +352,9 @@ Partial Public Class Form1
 
                     ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) += ch_Teki1_1_BW_V2_Val4_0_0_dx(ie0, ie1) * Math.Cos(ch_Teki1_1_BW_V2_Val4_0_0_dr(ie0, ie1))
                     ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) += ch_Teki1_1_BW_V2_Val4_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_V2_Val4_0_0_dr(ie0, ie1))
-                    If ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) <= -330.0# Or ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) >= B270 + WG * 2 + 330 Or ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) <= -60.0# Or ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) >= B480 + 60 Then
-                        ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                    If ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) <= -330.0# Or ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) >= B640 + WG * 2 + 330 Or ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) <= -60.0# Or ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) >= B720 + 60 Then
+                        ch_Teki1_1_BW_V2_Val4_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_V2_Val4_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_V2_Val4_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val4_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val4_0_0_active(ie0, ie1) = 0
@@ -422,8 +422,8 @@ Partial Public Class Form1
         Dim ie0, ie1 As Integer
         For ie0 = 0 To 64
             For ie1 = 0 To 39
-                ch_Teki1_1_BW_V2_Val5_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_BW_V2_Val5_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val5_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_BW_V2_Val5_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_BW_V2_Val5_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_BW_V2_Val5_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_BW_V2_Val5_0_0_dr(ie0, ie1) = 0.0#

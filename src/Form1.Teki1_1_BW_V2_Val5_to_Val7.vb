@@ -167,13 +167,13 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_V2_Val5_0_0_y(ie0, ie1) += ch_Teki1_1_BW_V2_Val5_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_V2_Val5_0_0_dr(ie0, ie1))
 
 
-                    ' A shot may go 330 past either side of B270 + 2*WG and 60 past the top or
-                    ' bottom of B480 before it is culled. The reset uses the same spot and zero
+                    ' A shot may go 330 past either side of B640 + 2*WG and 60 past the top or
+                    ' bottom of B720 before it is culled. The reset uses the same spot and zero
                     ' speed as Init, so a freed slot looks like a never-used one.
-                    If ch_Teki1_1_BW_V2_Val5_0_0_x(ie0, ie1) <= -330 Or ch_Teki1_1_BW_V2_Val5_0_0_x(ie0, ie1) >= B270 + (WG * 2) + 330 Or
-                       ch_Teki1_1_BW_V2_Val5_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_V2_Val5_0_0_y(ie0, ie1) >= B480 + 60 Then
-                        ch_Teki1_1_BW_V2_Val5_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val5_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                    If ch_Teki1_1_BW_V2_Val5_0_0_x(ie0, ie1) <= -330 Or ch_Teki1_1_BW_V2_Val5_0_0_x(ie0, ie1) >= B640 + (WG * 2) + 330 Or
+                       ch_Teki1_1_BW_V2_Val5_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_V2_Val5_0_0_y(ie0, ie1) >= B720 + 60 Then
+                        ch_Teki1_1_BW_V2_Val5_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_V2_Val5_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_V2_Val5_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val5_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val5_0_0_active(ie0, ie1) = 0
@@ -253,12 +253,12 @@ Partial Public Class Form1
     '■Sub 敵の初期化(1-1-BW-V2-Val6-0-0)
     Private Sub InitTeki1_1_BW_V2_Val6_0_0()
 
-        ' Parks all 65x40 slots motionless and inactive at (B270 + 2550, (B480 - 10) / 2). This is
+        ' Parks all 65x40 slots motionless and inactive at (B640 + 2550, (B720 - 10) / 2). This is
         ' the same spot MoveTeki resets a culled shot to. Each row's spawn counter is also zeroed.
         For ie0 As Integer = 0 To 64
             For ie1 As Integer = 0 To 39
-                ch_Teki1_1_BW_V2_Val6_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_BW_V2_Val6_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val6_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_BW_V2_Val6_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_BW_V2_Val6_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_BW_V2_Val6_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_BW_V2_Val6_0_0_dr(ie0, ie1) = 0
@@ -415,10 +415,10 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_V2_Val6_0_0_y(ie0, ie1) += ch_Teki1_1_BW_V2_Val6_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_V2_Val6_0_0_dr(ie0, ie1))
 
 
-                    If ch_Teki1_1_BW_V2_Val6_0_0_x(ie0, ie1) <= -330 Or ch_Teki1_1_BW_V2_Val6_0_0_x(ie0, ie1) >= B270 + (WG * 2) + 330 Or
-                       ch_Teki1_1_BW_V2_Val6_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_V2_Val6_0_0_y(ie0, ie1) >= B480 + 60 Then
-                        ch_Teki1_1_BW_V2_Val6_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val6_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                    If ch_Teki1_1_BW_V2_Val6_0_0_x(ie0, ie1) <= -330 Or ch_Teki1_1_BW_V2_Val6_0_0_x(ie0, ie1) >= B640 + (WG * 2) + 330 Or
+                       ch_Teki1_1_BW_V2_Val6_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_V2_Val6_0_0_y(ie0, ie1) >= B720 + 60 Then
+                        ch_Teki1_1_BW_V2_Val6_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_V2_Val6_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_V2_Val6_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val6_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val6_0_0_active(ie0, ie1) = 0
@@ -490,8 +490,8 @@ Partial Public Class Form1
         ' Same parking as Val6 Init, on the Val7 arrays.
         For ie0 As Integer = 0 To 64
             For ie1 As Integer = 0 To 39
-                ch_Teki1_1_BW_V2_Val7_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_BW_V2_Val7_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val7_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_BW_V2_Val7_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_BW_V2_Val7_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_BW_V2_Val7_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_BW_V2_Val7_0_0_dr(ie0, ie1) = 0

@@ -27,13 +27,13 @@ Partial Public Class Form1
                     ' The cull box extends 330 px past each side horizontally and 60 px
                     ' vertically. A bullet stays active until it passes this margin.
                     If (ch_Teki1_1_BW_V2_Val7_0_0_x(i, j) <= -330 _
-                        Or ch_Teki1_1_BW_V2_Val7_0_0_x(i, j) >= (B270 + WG * 2 + 330) _
+                        Or ch_Teki1_1_BW_V2_Val7_0_0_x(i, j) >= (B640 + WG * 2 + 330) _
                         Or ch_Teki1_1_BW_V2_Val7_0_0_y(i, j) <= -60 _
-                        Or ch_Teki1_1_BW_V2_Val7_0_0_y(i, j) >= (B480 + 60)) Then
+                        Or ch_Teki1_1_BW_V2_Val7_0_0_y(i, j) >= (B720 + 60)) Then
                         ' A recycled slot goes back to the same parked spot and zero speed that
                         ' Init uses. Clearing active lets Put reuse the slot.
-                        ch_Teki1_1_BW_V2_Val7_0_0_x(i, j) = (B270 + 2550)
-                        ch_Teki1_1_BW_V2_Val7_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_V2_Val7_0_0_x(i, j) = (B640 + 2550)
+                        ch_Teki1_1_BW_V2_Val7_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_V2_Val7_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_V2_Val7_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_V2_Val7_0_0_active(i, j) = 0
@@ -97,8 +97,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_BW_V2_Val8_0_0()
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_BW_V2_Val8_0_0_x(i, j) = (B270 + 2550)
-                ch_Teki1_1_BW_V2_Val8_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val8_0_0_x(i, j) = (B640 + 2550)
+                ch_Teki1_1_BW_V2_Val8_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_BW_V2_Val8_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_V2_Val8_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_V2_Val8_0_0_dr(i, j) = 0
@@ -244,11 +244,11 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_V2_Val8_0_0_x(i, j) += ch_Teki1_1_BW_V2_Val8_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_BW_V2_Val8_0_0_dr(i, j))
                     ch_Teki1_1_BW_V2_Val8_0_0_y(i, j) += ch_Teki1_1_BW_V2_Val8_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_BW_V2_Val8_0_0_dr(i, j))
                     If (ch_Teki1_1_BW_V2_Val8_0_0_x(i, j) <= -330 _
-                        Or ch_Teki1_1_BW_V2_Val8_0_0_x(i, j) >= (B270 + WG * 2 + 330) _
+                        Or ch_Teki1_1_BW_V2_Val8_0_0_x(i, j) >= (B640 + WG * 2 + 330) _
                         Or ch_Teki1_1_BW_V2_Val8_0_0_y(i, j) <= -60 _
-                        Or ch_Teki1_1_BW_V2_Val8_0_0_y(i, j) >= (B480 + 60)) Then
-                        ch_Teki1_1_BW_V2_Val8_0_0_x(i, j) = (B270 + 2550)
-                        ch_Teki1_1_BW_V2_Val8_0_0_y(i, j) = (B480 - 10) / 2
+                        Or ch_Teki1_1_BW_V2_Val8_0_0_y(i, j) >= (B720 + 60)) Then
+                        ch_Teki1_1_BW_V2_Val8_0_0_x(i, j) = (B640 + 2550)
+                        ch_Teki1_1_BW_V2_Val8_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_V2_Val8_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_V2_Val8_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_V2_Val8_0_0_active(i, j) = 0
@@ -298,8 +298,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_BW_L_V2_Val0_0_0()
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_BW_L_V2_Val0_0_0_x(i, j) = (B270 + 2550)
-                ch_Teki1_1_BW_L_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_L_V2_Val0_0_0_x(i, j) = (B640 + 2550)
+                ch_Teki1_1_BW_L_V2_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_BW_L_V2_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_L_V2_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_L_V2_Val0_0_0_dr(i, j) = 0
@@ -408,11 +408,11 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_L_V2_Val0_0_0_y(i, j) += ch_Teki1_1_BW_L_V2_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_BW_L_V2_Val0_0_0_dr(i, j))
                     ' The horizontal margin for this stream is 130 px instead of 330.
                     If (ch_Teki1_1_BW_L_V2_Val0_0_0_x(i, j) <= -130 _
-                        Or ch_Teki1_1_BW_L_V2_Val0_0_0_x(i, j) >= (B270 + WG * 2 + 130) _
+                        Or ch_Teki1_1_BW_L_V2_Val0_0_0_x(i, j) >= (B640 + WG * 2 + 130) _
                         Or ch_Teki1_1_BW_L_V2_Val0_0_0_y(i, j) <= -60 _
-                        Or ch_Teki1_1_BW_L_V2_Val0_0_0_y(i, j) >= (B480 + 60)) Then
-                        ch_Teki1_1_BW_L_V2_Val0_0_0_x(i, j) = (B270 + 2550)
-                        ch_Teki1_1_BW_L_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        Or ch_Teki1_1_BW_L_V2_Val0_0_0_y(i, j) >= (B720 + 60)) Then
+                        ch_Teki1_1_BW_L_V2_Val0_0_0_x(i, j) = (B640 + 2550)
+                        ch_Teki1_1_BW_L_V2_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_L_V2_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_L_V2_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_L_V2_Val0_0_0_active(i, j) = 0
@@ -459,8 +459,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_BW_R_V2_Val0_0_0()
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_BW_R_V2_Val0_0_0_x(i, j) = (B270 + 2550)
-                ch_Teki1_1_BW_R_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_R_V2_Val0_0_0_x(i, j) = (B640 + 2550)
+                ch_Teki1_1_BW_R_V2_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_BW_R_V2_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_R_V2_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_R_V2_Val0_0_0_dr(i, j) = 0

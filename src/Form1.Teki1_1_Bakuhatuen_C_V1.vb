@@ -117,7 +117,7 @@ Partial Public Class Form1
 					' The margins are wider than half of the largest 80 px sprite, so a fragment
 					' is parked only once it is out of view. While BonBon_Cnt is still 1 to 22,
 					' the parked slot is relaunched on the next pass.
-					If ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) <= -130 Or ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) <= -100 Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) >= B480 + 100 Then
+					If ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) <= -130 Or ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) <= -100 Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) >= B720 + 100 Then
 						ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) = -2550
 						ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) = -3550
 						ch_Teki1_1_Bakuhatuen1_1_0_active(i, j) = 0
@@ -201,8 +201,8 @@ Partial Public Class Form1
 			For j = 0 To 19
 				'初期化
 				'敵1.1 CV1 値0.0.0
-				ch_Teki1_1_C_V1_Val0_0_0_x(i, j) = B270 + 2550
-				ch_Teki1_1_C_V1_Val0_0_0_y(i, j) = (B480 - 10) / 2
+				ch_Teki1_1_C_V1_Val0_0_0_x(i, j) = B640 + 2550
+				ch_Teki1_1_C_V1_Val0_0_0_y(i, j) = (B720 - 10) / 2
 				ch_Teki1_1_C_V1_Val0_0_0_dx(i, j) = 0
 				ch_Teki1_1_C_V1_Val0_0_0_dy(i, j) = 0
 				ch_Teki1_1_C_V1_Val0_0_0_dr(i, j) = 0

@@ -331,13 +331,13 @@ Partial Public Class Form1
                     ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) += ch_Teki1_1_C_L_V3_Val0_0_0_dx(i0, i1) * Math.Cos(ch_Teki1_1_C_L_V3_Val0_0_0_dr(i0, i1))
                     ch_Teki1_1_C_L_V3_Val0_0_0_y(i0, i1) += ch_Teki1_1_C_L_V3_Val0_0_0_dy(i0, i1) * Math.Sin(ch_Teki1_1_C_L_V3_Val0_0_0_dr(i0, i1))
                     '
-                    If ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) <= -130 Or ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) >= B270 + WG * 2 + 130 _
-                       Or ch_Teki1_1_C_L_V3_Val0_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_C_L_V3_Val0_0_0_y(i0, i1) >= B480 + 60 Then
+                    If ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) <= -130 Or ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) >= B640 + WG * 2 + 130 _
+                       Or ch_Teki1_1_C_L_V3_Val0_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_C_L_V3_Val0_0_0_y(i0, i1) >= B720 + 60 Then
                         '境界線を越えた場合
-                        ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) = B270 + 2550
-                        ' A bullet past the margins is parked far right at x = B270 + 2550 and
-                        ' mid-height y, stopped and freed. With B480 = 480, y is 235.
-                        ch_Teki1_1_C_L_V3_Val0_0_0_y(i0, i1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_L_V3_Val0_0_0_x(i0, i1) = B640 + 2550
+                        ' A bullet past the margins is parked far right at x = B640 + 2550 and
+                        ' mid-height y, stopped and freed. With B720 = 720, y is 355.
+                        ch_Teki1_1_C_L_V3_Val0_0_0_y(i0, i1) = (B720 - 10) / 2
                         '
                         ch_Teki1_1_C_L_V3_Val0_0_0_dx(i0, i1) = 0
                         ch_Teki1_1_C_L_V3_Val0_0_0_dy(i0, i1) = 0
@@ -483,10 +483,10 @@ Partial Public Class Form1
         ' up to 64 and 59.
         For i0 As Integer = 0 To 64
             For i1 As Integer = 0 To 59
-                ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) = B270 + 2550
-                ' The target is Double, so this is a floating division. With B480 = 480 the result
-                ' is 235.
-                ch_Teki1_1_C_R_V3_Val0_0_0_y(i0, i1) = (B480 - 10) / 2
+                ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) = B640 + 2550
+                ' The target is Double, so this is a floating division. With B720 = 720 the result
+                ' is 355.
+                ch_Teki1_1_C_R_V3_Val0_0_0_y(i0, i1) = (B720 - 10) / 2
                 '
                 ch_Teki1_1_C_R_V3_Val0_0_0_dx(i0, i1) = 0
                 ch_Teki1_1_C_R_V3_Val0_0_0_dy(i0, i1) = 0

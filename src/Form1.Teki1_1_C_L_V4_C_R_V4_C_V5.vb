@@ -59,13 +59,13 @@ Partial Public Class Form1
                     ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) += ch_Teki1_1_C_L_V4_Val0_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_C_L_V4_Val0_0_0_dr(ie0, ie1))
                     ' A bullet is dropped only once it is 130 pixels past either side or 60 past
                     ' the top or bottom.
-                    If ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 _
-                        Or ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) >= B480 + 60 _
+                    If ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 _
+                        Or ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) >= B720 + 60 _
             Then
                         ' A freed slot is parked far to the right with zero speed, the same values
                         ' Init uses.
-                        ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_C_L_V4_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_C_L_V4_Val0_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_C_L_V4_Val0_0_0_active(ie0, ie1) = 0
@@ -117,8 +117,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_C_R_V4_Val0_0_0()
         For ie0 = 0 To 64
             For ie1 = 0 To 79
-                ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_C_R_V4_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_R_V4_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_C_R_V4_Val0_0_0_dr(ie0, ie1) = 0
@@ -234,11 +234,11 @@ Partial Public Class Form1
                     End If
                     ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) += ch_Teki1_1_C_R_V4_Val0_0_0_dx(ie0, ie1) * Math.Cos(ch_Teki1_1_C_R_V4_Val0_0_0_dr(ie0, ie1))
                     ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) += ch_Teki1_1_C_R_V4_Val0_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_C_R_V4_Val0_0_0_dr(ie0, ie1))
-                    If ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 _
-                        Or ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) >= B480 + 60 _
+                    If ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 _
+                        Or ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) >= B720 + 60 _
             Then
-                        ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_C_R_V4_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_C_R_V4_Val0_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_C_R_V4_Val0_0_0_active(ie0, ie1) = 0
@@ -276,8 +276,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_C_V5_Val0_0_0()
         For ie0 = 0 To 64
             For ie1 = 0 To 99
-                ch_Teki1_1_C_V5_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_V5_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_V5_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_V5_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_C_V5_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_V5_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_C_V5_Val0_0_0_dr(ie0, ie1) = 0

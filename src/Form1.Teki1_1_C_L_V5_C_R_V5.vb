@@ -101,9 +101,9 @@ Partial Public Class Form1
                     End If
                     ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) += ch_Teki1_1_C_L_V5_Val0_0_0_dx(i, m) * Math.Cos(ch_Teki1_1_C_L_V5_Val0_0_0_dr(i, m))
                     ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) += ch_Teki1_1_C_L_V5_Val0_0_0_dy(i, m) * Math.Sin(ch_Teki1_1_C_L_V5_Val0_0_0_dr(i, m))
-                    If ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) <= -130 Or ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) <= -60 Or ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) >= B480 + 60 Then
-                        ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) = B270 + 2550
-                        ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) = (B480 - 10) / 2
+                    If ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) <= -130 Or ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) <= -60 Or ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) >= B720 + 60 Then
+                        ch_Teki1_1_C_L_V5_Val0_0_0_x(i, m) = B640 + 2550
+                        ch_Teki1_1_C_L_V5_Val0_0_0_y(i, m) = (B720 - 10) / 2
                         ch_Teki1_1_C_L_V5_Val0_0_0_dx(i, m) = 0
                         ch_Teki1_1_C_L_V5_Val0_0_0_dy(i, m) = 0
                         ch_Teki1_1_C_L_V5_Val0_0_0_active(i, m) = 0
@@ -214,8 +214,8 @@ Partial Public Class Form1
             For m = 0 To 99
                 ' This is the same parking spot that the Move routine uses for a bullet that has
                 ' left the screen.
-                ch_Teki1_1_C_R_V5_Val0_0_0_x(i, m) = B270 + 2550
-                ch_Teki1_1_C_R_V5_Val0_0_0_y(i, m) = (B480 - 10) / 2
+                ch_Teki1_1_C_R_V5_Val0_0_0_x(i, m) = B640 + 2550
+                ch_Teki1_1_C_R_V5_Val0_0_0_y(i, m) = (B720 - 10) / 2
                 ch_Teki1_1_C_R_V5_Val0_0_0_dx(i, m) = 0
                 ch_Teki1_1_C_R_V5_Val0_0_0_dy(i, m) = 0
                 ch_Teki1_1_C_R_V5_Val0_0_0_dr(i, m) = 0
@@ -505,9 +505,9 @@ Partial Public Class Form1
                     ' past the top or bottom. It is parked far to the right with zero speed and
                     ' marked inactive. dr and drt keep their values, so Put must reset what a new
                     ' shot needs.
-                    If ch_Teki1_1_C_R_V5_Val0_0_0_x(i, m) <= -130 Or ch_Teki1_1_C_R_V5_Val0_0_0_x(i, m) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_R_V5_Val0_0_0_y(i, m) <= -60 Or ch_Teki1_1_C_R_V5_Val0_0_0_y(i, m) >= B480 + 60 Then
-                        ch_Teki1_1_C_R_V5_Val0_0_0_x(i, m) = B270 + 2550
-                        ch_Teki1_1_C_R_V5_Val0_0_0_y(i, m) = (B480 - 10) / 2
+                    If ch_Teki1_1_C_R_V5_Val0_0_0_x(i, m) <= -130 Or ch_Teki1_1_C_R_V5_Val0_0_0_x(i, m) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_R_V5_Val0_0_0_y(i, m) <= -60 Or ch_Teki1_1_C_R_V5_Val0_0_0_y(i, m) >= B720 + 60 Then
+                        ch_Teki1_1_C_R_V5_Val0_0_0_x(i, m) = B640 + 2550
+                        ch_Teki1_1_C_R_V5_Val0_0_0_y(i, m) = (B720 - 10) / 2
                         ch_Teki1_1_C_R_V5_Val0_0_0_dx(i, m) = 0
                         ch_Teki1_1_C_R_V5_Val0_0_0_dy(i, m) = 0
                         ch_Teki1_1_C_R_V5_Val0_0_0_active(i, m) = 0

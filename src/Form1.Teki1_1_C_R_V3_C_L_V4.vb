@@ -276,15 +276,15 @@ Partial Public Class Form1
                     ' Shots beyond these margins (130 pixels past each side, 60 above and below)
                     ' are parked far to the right with zero speed and marked idle for reuse.
                     If ch_Teki1_1_C_R_V3_Val0_0_0_x(ie0, ie1) <= -130.0# Or
-                       ch_Teki1_1_C_R_V3_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or
+                       ch_Teki1_1_C_R_V3_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or
                        ch_Teki1_1_C_R_V3_Val0_0_0_y(ie0, ie1) <= -60.0# Or
-                       ch_Teki1_1_C_R_V3_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+                       ch_Teki1_1_C_R_V3_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
 
 
                         ' Parked far to the right and halfway down, the same values the V4
                         ' initialiser uses for an idle slot.
-                        ch_Teki1_1_C_R_V3_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_C_R_V3_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_R_V3_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_C_R_V3_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_C_R_V3_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_C_R_V3_Val0_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_C_R_V3_Val0_0_0_active(ie0, ie1) = 0
@@ -431,8 +431,8 @@ Partial Public Class Form1
         For ie0 As Integer = 0 To 64
             ' 空き要素 番号(0～) 
             For ie1 As Integer = 0 To 79
-                ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_L_V4_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_L_V4_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_C_L_V4_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_L_V4_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_C_L_V4_Val0_0_0_dr(ie0, ie1) = 0.0#

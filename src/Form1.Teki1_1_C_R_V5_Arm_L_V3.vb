@@ -92,8 +92,8 @@ Partial Public Class Form1
 
         For j = 0 To 64
             For i = 0 To 59
-                ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) = B270 + 2550 '発生位置(座標) X
-                ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) = (B480 - 10) / 2 '発生位置(座標) Y
+                ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) = B640 + 2550 '発生位置(座標) X
+                ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) = (B720 - 10) / 2 '発生位置(座標) Y
                 ch_Teki1_1_Arm_L_V3_Val0_0_0_dx(j, i) = 0 '動き量 X
                 ch_Teki1_1_Arm_L_V3_Val0_0_0_dy(j, i) = 0 '動き量 Y
                 ch_Teki1_1_Arm_L_V3_Val0_0_0_dr(j, i) = 0 '動き 角度
@@ -309,14 +309,14 @@ Partial Public Class Form1
                     ' either vertical edge. This lets the rotated sprite leave the screen fully
                     ' before it vanishes.
                     If ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) <= -130 Or
-                        ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) >= B270 + WG * 2 + 130 Or
+                        ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) >= B640 + WG * 2 + 130 Or
                         ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) <= -60 Or
-                        ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) >= B480 + 60 Then
+                        ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) >= B720 + 60 Then
                         '画面外+130ならば、消去する
-                        ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) = B270 + 2550
+                        ch_Teki1_1_Arm_L_V3_Val0_0_0_x(j, i) = B640 + 2550
                         ' A removed shot is parked at the same spot Init uses, so Put starts from
                         ' a consistent state.
-                        ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) = (B480 - 10) / 2
+                        ch_Teki1_1_Arm_L_V3_Val0_0_0_y(j, i) = (B720 - 10) / 2
                         ch_Teki1_1_Arm_L_V3_Val0_0_0_dx(j, i) = 0
                         ch_Teki1_1_Arm_L_V3_Val0_0_0_dy(j, i) = 0
                         ch_Teki1_1_Arm_L_V3_Val0_0_0_active(j, i) = 0

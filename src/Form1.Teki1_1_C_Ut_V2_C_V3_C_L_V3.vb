@@ -64,12 +64,12 @@ Partial Public Class Form1
                     ch_Teki1_1_C_Ut_V2_Val0_0_0_y(i, j) += ch_Teki1_1_C_Ut_V2_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_C_Ut_V2_Val0_0_0_dr(i, j))
 
                     ' A shot is cleared once it is more than 130 px beyond either edge of the
-                    ' width B270 + WG × 2, or 60 px above 0 or below B480.
-                    If (ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) <= -130) Or (ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130) Or (ch_Teki1_1_C_Ut_V2_Val0_0_0_y(i, j) <= -60) Or (ch_Teki1_1_C_Ut_V2_Val0_0_0_y(i, j) >= B480 + 60) Then
+                    ' width B640 + WG × 2, or 60 px above 0 or below B720.
+                    If (ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) <= -130) Or (ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130) Or (ch_Teki1_1_C_Ut_V2_Val0_0_0_y(i, j) <= -60) Or (ch_Teki1_1_C_Ut_V2_Val0_0_0_y(i, j) >= B720 + 60) Then
                         ' Cleared shots are parked at the same spot, with zero speed, that Init
                         ' uses, so every inactive slot is in the same state.
-                        ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) = (B270 + 2550)
-                        ch_Teki1_1_C_Ut_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_C_Ut_V2_Val0_0_0_x(i, j) = (B640 + 2550)
+                        ch_Teki1_1_C_Ut_V2_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_C_Ut_V2_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_C_Ut_V2_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_C_Ut_V2_Val0_0_0_active(i, j) = 0
@@ -165,8 +165,8 @@ Partial Public Class Form1
             For j = 0 To 59
                 ' Every slot starts parked, with zero speed and inactive, the same state a cleared
                 ' shot gets in Move. The arrays must hold at least 65 rows by 60 columns.
-                ch_Teki1_1_C_V3_Val0_0_0_x(i, j) = (B270 + 2550)
-                ch_Teki1_1_C_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_C_V3_Val0_0_0_x(i, j) = (B640 + 2550)
+                ch_Teki1_1_C_V3_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_C_V3_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_C_V3_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_C_V3_Val0_0_0_dr(i, j) = 0
@@ -315,9 +315,9 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V3_Val0_0_0_x(i, j) += ch_Teki1_1_C_V3_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_C_V3_Val0_0_0_dr(i, j))
                     ch_Teki1_1_C_V3_Val0_0_0_y(i, j) += ch_Teki1_1_C_V3_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_C_V3_Val0_0_0_dr(i, j))
 
-                    If (ch_Teki1_1_C_V3_Val0_0_0_x(i, j) <= -130) Or (ch_Teki1_1_C_V3_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130) Or (ch_Teki1_1_C_V3_Val0_0_0_y(i, j) <= -60) Or (ch_Teki1_1_C_V3_Val0_0_0_y(i, j) >= B480 + 60) Then
-                        ch_Teki1_1_C_V3_Val0_0_0_x(i, j) = (B270 + 2550)
-                        ch_Teki1_1_C_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If (ch_Teki1_1_C_V3_Val0_0_0_x(i, j) <= -130) Or (ch_Teki1_1_C_V3_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130) Or (ch_Teki1_1_C_V3_Val0_0_0_y(i, j) <= -60) Or (ch_Teki1_1_C_V3_Val0_0_0_y(i, j) >= B720 + 60) Then
+                        ch_Teki1_1_C_V3_Val0_0_0_x(i, j) = (B640 + 2550)
+                        ch_Teki1_1_C_V3_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_C_V3_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_C_V3_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_C_V3_Val0_0_0_active(i, j) = 0
@@ -387,8 +387,8 @@ Partial Public Class Form1
         For i = 0 To 64
             For j = 0 To 59
                 ' Every slot starts in the same parked state as the V3 set.
-                ch_Teki1_1_C_L_V3_Val0_0_0_x(i, j) = (B270 + 2550)
-                ch_Teki1_1_C_L_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_C_L_V3_Val0_0_0_x(i, j) = (B640 + 2550)
+                ch_Teki1_1_C_L_V3_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_C_L_V3_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_C_L_V3_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_C_L_V3_Val0_0_0_dr(i, j) = 0

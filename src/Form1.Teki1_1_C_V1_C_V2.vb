@@ -20,14 +20,14 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) += (ch_Teki1_1_C_V1_Val0_0_0_dx(Num1, Num2) * Math.Cos(ch_Teki1_1_C_V1_Val0_0_0_dr(Num1, Num2)))
                     ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) += (ch_Teki1_1_C_V1_Val0_0_0_dy(Num1, Num2) * Math.Sin(ch_Teki1_1_C_V1_Val0_0_0_dr(Num1, Num2)))
                     ' The margins let shots travel past the visible edges before removal: 130 on
-                    ' x, where the right limit is B270 + 2 * WG + 130, and 60 on y.
-                    If (ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) <= -130) Or (ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) >= B270 + WG * 2 + 130) Or (ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) <= -60) Or (ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) >= B480 + 60) Then
-                        ' Parked slots sit at B270 + 2550 with zero speed, and dr is left
+                    ' x, where the right limit is B640 + 2 * WG + 130, and 60 on y.
+                    If (ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) <= -130) Or (ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) >= B640 + WG * 2 + 130) Or (ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) <= -60) Or (ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) >= B720 + 60) Then
+                        ' Parked slots sit at B640 + 2550 with zero speed, and dr is left
                         ' unchanged. InitTeki1_1_C_V2_Val0_0_0 uses the same park position.
-                        ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) = B270 + 2550
-                        ' This is floating division into a Double, so an odd B480 leaves a half.
-                        ' B480 = 480 gives 235.
-                        ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V1_Val0_0_0_x(Num1, Num2) = B640 + 2550
+                        ' This is floating division into a Double, so an odd B720 leaves a half.
+                        ' B720 = 720 gives 355.
+                        ch_Teki1_1_C_V1_Val0_0_0_y(Num1, Num2) = (B720 - 10) / 2
                         ch_Teki1_1_C_V1_Val0_0_0_dx(Num1, Num2) = 0
                         ch_Teki1_1_C_V1_Val0_0_0_dy(Num1, Num2) = 0
                         ch_Teki1_1_C_V1_Val0_0_0_active(Num1, Num2) = 0
@@ -241,8 +241,8 @@ Partial Public Class Form1
         Dim Num2 As Integer
         For Num1 = 0 To 64
             For Num2 = 0 To 39
-                ch_Teki1_1_C_V2_Val0_0_0_x(Num1, Num2) = B270 + 2550
-                ch_Teki1_1_C_V2_Val0_0_0_y(Num1, Num2) = (B480 - 10) / 2
+                ch_Teki1_1_C_V2_Val0_0_0_x(Num1, Num2) = B640 + 2550
+                ch_Teki1_1_C_V2_Val0_0_0_y(Num1, Num2) = (B720 - 10) / 2
                 ch_Teki1_1_C_V2_Val0_0_0_dx(Num1, Num2) = 0
                 ch_Teki1_1_C_V2_Val0_0_0_dy(Num1, Num2) = 0
                 ch_Teki1_1_C_V2_Val0_0_0_dr(Num1, Num2) = 0

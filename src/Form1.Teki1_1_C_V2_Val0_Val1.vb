@@ -177,15 +177,15 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V2_Val0_0_0_x(i, j) += ch_Teki1_1_C_V2_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_C_V2_Val0_0_0_dr(i, j))
                     ch_Teki1_1_C_V2_Val0_0_0_y(i, j) += ch_Teki1_1_C_V2_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_C_V2_Val0_0_0_dr(i, j))
                     ' A shot is removed once it is more than 130 px past either side or more than
-                    ' 60 px past the top or bottom. The width is taken as B270 + WG * 2 and the
-                    ' height as B480.
-                    If ch_Teki1_1_C_V2_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_C_V2_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_V2_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_V2_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    ' 60 px past the top or bottom. The width is taken as B640 + WG * 2 and the
+                    ' height as B720.
+                    If ch_Teki1_1_C_V2_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_C_V2_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_V2_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_V2_Val0_0_0_y(i, j) >= B720 + 60 Then
                         ' Removed shots are parked off screen at rest with active 0. The parking x
                         ' stays outside the right bound only while WG * 2 + 130 is less than 2550.
-                        ch_Teki1_1_C_V2_Val0_0_0_x(i, j) = B270 + 2550
+                        ch_Teki1_1_C_V2_Val0_0_0_x(i, j) = B640 + 2550
                         ' The "/" operator divides as floating point, so an odd difference keeps
-                        ' its half. For example, B480 = 481 gives 235.5.
-                        ch_Teki1_1_C_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ' its half. For example, a B720 of 721 would give 355.5.
+                        ch_Teki1_1_C_V2_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_C_V2_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_C_V2_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_C_V2_Val0_0_0_active(i, j) = 0
@@ -401,8 +401,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_C_V2_Val1_0_0()
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_C_V2_Val1_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_C_V2_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_C_V2_Val1_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_C_V2_Val1_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_C_V2_Val1_0_0_dx(i, j) = 0
                 ch_Teki1_1_C_V2_Val1_0_0_dy(i, j) = 0
                 ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) = 0

@@ -237,13 +237,13 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V2_Val1_0_0_y(i0, i1) = ch_Teki1_1_C_V2_Val1_0_0_y(i0, i1) + ch_Teki1_1_C_V2_Val1_0_0_dy(i0, i1) * System.Math.Sin(ch_Teki1_1_C_V2_Val1_0_0_dr(i0, i1))
 
                     ' A shot is removed only once it is 130 px beyond either side, or 60 px above
-                    ' or below the area B270 + WG * 2 wide and B480 high.
-                    If ch_Teki1_1_C_V2_Val1_0_0_x(i0, i1) <= -130 Or ch_Teki1_1_C_V2_Val1_0_0_x(i0, i1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_V2_Val1_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_C_V2_Val1_0_0_y(i0, i1) >= B480 + 60 Then
+                    ' or below the area B640 + WG * 2 wide and B720 high.
+                    If ch_Teki1_1_C_V2_Val1_0_0_x(i0, i1) <= -130 Or ch_Teki1_1_C_V2_Val1_0_0_x(i0, i1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_V2_Val1_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_C_V2_Val1_0_0_y(i0, i1) >= B720 + 60 Then
                         ' A freed slot is parked at the same off-screen spot with zero speed that
                         ' InitTeki1_1_C_V2_Val2_0_0 uses. Setting active to 0 lets Put fill the
                         ' slot again.
-                        ch_Teki1_1_C_V2_Val1_0_0_x(i0, i1) = B270 + 2550
-                        ch_Teki1_1_C_V2_Val1_0_0_y(i0, i1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V2_Val1_0_0_x(i0, i1) = B640 + 2550
+                        ch_Teki1_1_C_V2_Val1_0_0_y(i0, i1) = (B720 - 10) / 2
                         ch_Teki1_1_C_V2_Val1_0_0_dx(i0, i1) = 0
                         ch_Teki1_1_C_V2_Val1_0_0_dy(i0, i1) = 0
                         ch_Teki1_1_C_V2_Val1_0_0_active(i0, i1) = 0
@@ -355,7 +355,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Resets every Val2 slot to inactive, parked off screen at B270 + 2550 with zero speed, and
+    ''' Resets every Val2 slot to inactive, parked off screen at B640 + 2550 with zero speed, and
     ''' sets each enemy's counter to 0.
     ''' </summary>
     Private Sub InitTeki1_1_C_V2_Val2_0_0()
@@ -367,8 +367,8 @@ Partial Public Class Form1
 
             For ie1 = 0 To 39
 
-                ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_C_V2_Val2_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_V2_Val2_0_0_dy(ie0, ie1) = 0
 

@@ -173,15 +173,15 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) += ch_Teki1_1_C_V2_Val2_0_0_dx(ie0, ie1) * Math.Cos(ch_Teki1_1_C_V2_Val2_0_0_dr(ie0, ie1))
                     ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) += ch_Teki1_1_C_V2_Val2_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_C_V2_Val2_0_0_dr(ie0, ie1))
                     ' Shots are recycled only well past the screen: 130 pixels beyond either side
-                    ' (the right edge is B270 + 2 × WG) and 60 pixels above or below. A turning
+                    ' (the right edge is B640 + 2 × WG) and 60 pixels above or below. A turning
                     ' shot can swing out and come back before it is dropped.
-                    If ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) <= 0 - 130 Or ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) >= B270 + WG + WG + 130 Or ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) <= 0 - 60 Or ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) >= B480 + 60 Then
+                    If ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) <= 0 - 130 Or ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) >= B640 + WG + WG + 130 Or ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) <= 0 - 60 Or ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) >= B720 + 60 Then
                         ' The parked position matches InitTeki1_1_C_Ut_V2_Val0_0_0. With dx, dy
                         ' and active at 0, the slot stays parked until a Put reuses it.
-                        ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) = B270 + 2550
+                        ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) = B640 + 2550
                         ' VB "/" is floating-point division, so the half value keeps its fraction
                         ' in the Double array.
-                        ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_C_V2_Val2_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_C_V2_Val2_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_C_V2_Val2_0_0_active(ie0, ie1) = 0
@@ -280,8 +280,8 @@ Partial Public Class Form1
         ' The V2 loops use 65 × 40.
         For ie0 = 0 To 64
             For ie1 = 0 To 79
-                ch_Teki1_1_C_Ut_V2_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_Ut_V2_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_Ut_V2_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_Ut_V2_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_C_Ut_V2_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_Ut_V2_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_C_Ut_V2_Val0_0_0_dr(ie0, ie1) = 0

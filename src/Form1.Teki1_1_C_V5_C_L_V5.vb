@@ -169,12 +169,12 @@ Partial Public Class Form1
                         ' step is about (-1.8, +12.9).
                         ch_Teki1_1_C_V5_Val0_0_0_x(i0, i1) += ch_Teki1_1_C_V5_Val0_0_0_dx(i0, i1) * Cos(ch_Teki1_1_C_V5_Val0_0_0_dr(i0, i1))
                         ch_Teki1_1_C_V5_Val0_0_0_y(i0, i1) += ch_Teki1_1_C_V5_Val0_0_0_dy(i0, i1) * Sin(ch_Teki1_1_C_V5_Val0_0_0_dr(i0, i1))
-                        ' Leaving the margin (130 px beyond 0 and B270 + WG * 2 across, 60 px
-                        ' beyond 0 and B480 down) parks the slot and frees it.
-                        If ch_Teki1_1_C_V5_Val0_0_0_x(i0, i1) <= -130 Or (ch_Teki1_1_C_V5_Val0_0_0_x(i0, i1) >= (B270 + WG * 2 + 130)) Or _
-                                    ch_Teki1_1_C_V5_Val0_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_C_V5_Val0_0_0_y(i0, i1) >= (B480 + 60) Then
-                            ch_Teki1_1_C_V5_Val0_0_0_x(i0, i1) = (B270 + 2550)
-                            ch_Teki1_1_C_V5_Val0_0_0_y(i0, i1) = (B480 - 10) / 2
+                        ' Leaving the margin (130 px beyond 0 and B640 + WG * 2 across, 60 px
+                        ' beyond 0 and B720 down) parks the slot and frees it.
+                        If ch_Teki1_1_C_V5_Val0_0_0_x(i0, i1) <= -130 Or (ch_Teki1_1_C_V5_Val0_0_0_x(i0, i1) >= (B640 + WG * 2 + 130)) Or _
+                                    ch_Teki1_1_C_V5_Val0_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_C_V5_Val0_0_0_y(i0, i1) >= (B720 + 60) Then
+                            ch_Teki1_1_C_V5_Val0_0_0_x(i0, i1) = (B640 + 2550)
+                            ch_Teki1_1_C_V5_Val0_0_0_y(i0, i1) = (B720 - 10) / 2
                             ch_Teki1_1_C_V5_Val0_0_0_dx(i0, i1) = 0
                             ch_Teki1_1_C_V5_Val0_0_0_dy(i0, i1) = 0
                             ch_Teki1_1_C_V5_Val0_0_0_active(i0, i1) = 0
@@ -288,8 +288,8 @@ Partial Public Class Form1
 
             For i = 0 To 64
                 For j = 0 To 99
-                    ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) = (B270 + 2550)
-                    ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) = (B640 + 2550)
+                    ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
                     ch_Teki1_1_C_L_V5_Val0_0_0_dx(i, j) = 0
                     ch_Teki1_1_C_L_V5_Val0_0_0_dy(i, j) = 0
                     ch_Teki1_1_C_L_V5_Val0_0_0_dr(i, j) = 0

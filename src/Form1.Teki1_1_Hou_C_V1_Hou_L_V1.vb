@@ -212,10 +212,10 @@ Partial Public Class Form1
         For ii As Integer = 0 To 64 Step 1
             For jj As Integer = 0 To 20 - 1 Step 1
 
-                ' Every slot is parked at x = B270 + 2550 and y = (B480 - 10) / 2. A shot keeps
+                ' Every slot is parked at x = B640 + 2550 and y = (B720 - 10) / 2. A shot keeps
                 ' these if Put later matches no scene branch.
-                ch_Teki1_1_Hou_L_V1_Val0_0_0_x(ii, jj) = B270 + 2550 '地平線座標
-                ch_Teki1_1_Hou_L_V1_Val0_0_0_y(ii, jj) = (B480 - 10) / 2 'ジャンプの高さ
+                ch_Teki1_1_Hou_L_V1_Val0_0_0_x(ii, jj) = B640 + 2550 '地平線座標
+                ch_Teki1_1_Hou_L_V1_Val0_0_0_y(ii, jj) = (B720 - 10) / 2 'ジャンプの高さ
                 ch_Teki1_1_Hou_L_V1_Val0_0_0_dx(ii, jj) = 0
                 ch_Teki1_1_Hou_L_V1_Val0_0_0_dy(ii, jj) = 0
                 ch_Teki1_1_Hou_L_V1_Val0_0_0_dr(ii, jj) = 0

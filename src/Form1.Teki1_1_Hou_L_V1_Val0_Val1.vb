@@ -100,11 +100,11 @@ Partial Public Class Form1
                     ' An enemy is culled only once it is well past the edge: 130 px beyond either
                     ' side, or 60 px above or below. This lets large sprites leave the view fully
                     ' before they vanish.
-                    If ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+                    If ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) >= B720 + 60 Then
                         ' A culled enemy is parked off to the right, at mid-height, with zero
-                        ' speed and marked inactive. With B480 = 480 the parked y is 235.
-                        ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ' speed and marked inactive. With B720 = 720 the parked y is 355.
+                        ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                         ch_Teki1_1_Hou_L_V1_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_Hou_L_V1_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_Hou_L_V1_Val0_0_0_active(Kazu0, Kazu1) = 0
@@ -351,8 +351,8 @@ Partial Public Class Form1
 
         For Kazu0 = 0 To 64  '“G‹@”z’u—p
             For Kazu1 = 0 To 19                        '“G‹@”z’u—p
-                ch_Teki1_1_Hou_L_V1_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_Hou_L_V1_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_Hou_L_V1_Val1_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_Hou_L_V1_Val1_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                 ch_Teki1_1_Hou_L_V1_Val1_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_Hou_L_V1_Val1_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_Hou_L_V1_Val1_0_0_dr(Kazu0, Kazu1) = 0

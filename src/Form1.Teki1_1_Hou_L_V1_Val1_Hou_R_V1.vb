@@ -168,10 +168,10 @@ Partial Public Class Form1
 
                     ' Shots are dropped 130 pixels beyond the left or right bound and 60 pixels
                     ' beyond the top or bottom bound.
-                    If ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) <= -130 Or ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) <= -60 Or ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) <= -130 Or ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) <= -60 Or ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) >= B720 + 60 Then
                         ' Parks the shot at the same off-screen point Init uses.
-                        ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_Hou_L_V1_Val1_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_Hou_L_V1_Val1_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_Hou_L_V1_Val1_0_0_dx(i, j) = 0
                         ch_Teki1_1_Hou_L_V1_Val1_0_0_dy(i, j) = 0
                         ch_Teki1_1_Hou_L_V1_Val1_0_0_active(i, j) = 0
@@ -354,7 +354,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Parks every R slot off-screen and idle. B270 and B480 must already hold their values, and
+    ''' Parks every R slot off-screen and idle. B640 and B720 must already hold their values, and
     ''' the arrays must be dimensioned to at least (64, 19).
     ''' </summary>
     Private Sub InitTeki1_1_Hou_R_V1_Val0_0_0()
@@ -363,8 +363,8 @@ Partial Public Class Form1
 
         For i = 0 To 64
             For j = 0 To 19
-                ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_Hou_R_V1_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_Hou_R_V1_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Hou_R_V1_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Hou_R_V1_Val0_0_0_dr(i, j) = 0

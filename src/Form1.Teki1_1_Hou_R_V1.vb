@@ -266,16 +266,16 @@ Partial Public Class Form1
                     ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) += ch_Teki1_1_Hou_R_V1_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_Hou_R_V1_Val0_0_0_dr(Kazu0, Kazu1))
                     ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_Hou_R_V1_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_Hou_R_V1_Val0_0_0_dr(Kazu0, Kazu1))
                     ' The margins (130 in x, 60 in y) let a shot pass fully out of view before it
-                    ' is removed. The right edge is B270 + WG*2 + 130.
+                    ' is removed. The right edge is B640 + WG*2 + 130.
                     If (ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) <= -130) Or
-   (ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130) Or
+   (ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130) Or
    (ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) <= -60) Or
-   (ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60) Then
+   (ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) >= B720 + 60) Then
                         ' A removed shot is moved to a fixed place far to the right with zero
                         ' speed, then marked free so Put can reuse its slot. "/" is floating
-                        ' division, so for an odd B480 the parked y keeps its .5.
-                        ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ' division, so for an odd B720 the parked y keeps its .5.
+                        ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                         ch_Teki1_1_Hou_R_V1_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_Hou_R_V1_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 0

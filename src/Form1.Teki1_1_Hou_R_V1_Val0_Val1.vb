@@ -248,8 +248,8 @@ Partial Public Class Form1
 			For j As Integer = 0 To 19
 				' Inactive shots are parked at this fixed x and y, so a row that Put does not
 				' place for the current stage keeps this position.
-				ch_Teki1_1_Hou_R_V1_Val1_0_0_x(i, j) = B270 + 2550
-				ch_Teki1_1_Hou_R_V1_Val1_0_0_y(i, j) = (B480 - 10) / 2
+				ch_Teki1_1_Hou_R_V1_Val1_0_0_x(i, j) = B640 + 2550
+				ch_Teki1_1_Hou_R_V1_Val1_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_Hou_R_V1_Val1_0_0_dx(i, j) = 0
 				ch_Teki1_1_Hou_R_V1_Val1_0_0_dy(i, j) = 0
 				ch_Teki1_1_Hou_R_V1_Val1_0_0_dr(i, j) = 0

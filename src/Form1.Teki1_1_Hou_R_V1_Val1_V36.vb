@@ -67,12 +67,12 @@ Partial Public Class Form1
                     '範囲確認
 
                     If _
-                    ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) <= -130 Or ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) >= B270 + WG * 2 + 130 Or _
-                    ch_Teki1_1_Hou_R_V1_Val1_0_0_y(n, i) <= -60 Or ch_Teki1_1_Hou_R_V1_Val1_0_0_y(n, i) >= B480 + 60 Then
+                    ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) <= -130 Or ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) >= B640 + WG * 2 + 130 Or _
+                    ch_Teki1_1_Hou_R_V1_Val1_0_0_y(n, i) <= -60 Or ch_Teki1_1_Hou_R_V1_Val1_0_0_y(n, i) >= B720 + 60 Then
                         ' Parks the shot far right of the play area at the same spot
-                        ' InitTeki1_1_V36_Val0_0_0 uses; e.g. with B480 = 480 the y becomes 235.
-                        ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) = B270 + 2550
-                        ch_Teki1_1_Hou_R_V1_Val1_0_0_y(n, i) = (B480 - 10) / 2
+                        ' InitTeki1_1_V36_Val0_0_0 uses; e.g. with B720 = 720 the y becomes 355.
+                        ch_Teki1_1_Hou_R_V1_Val1_0_0_x(n, i) = B640 + 2550
+                        ch_Teki1_1_Hou_R_V1_Val1_0_0_y(n, i) = (B720 - 10) / 2
                         ch_Teki1_1_Hou_R_V1_Val1_0_0_dx(n, i) = 0
                         ch_Teki1_1_Hou_R_V1_Val1_0_0_dy(n, i) = 0
                         ch_Teki1_1_Hou_R_V1_Val1_0_0_active(n, i) = 0
@@ -248,8 +248,8 @@ Partial Public Class Form1
         For n = 0 To 64
             Dim i As Integer
             For i = 0 To 35
-                ch_Teki1_1_V36_Val0_0_0_x(n, i) = B270 + 2550
-                ch_Teki1_1_V36_Val0_0_0_y(n, i) = (B480 - 10) / 2
+                ch_Teki1_1_V36_Val0_0_0_x(n, i) = B640 + 2550
+                ch_Teki1_1_V36_Val0_0_0_y(n, i) = (B720 - 10) / 2
                 ch_Teki1_1_V36_Val0_0_0_dx(n, i) = 0
                 ch_Teki1_1_V36_Val0_0_0_dy(n, i) = 0
                 ch_Teki1_1_V36_Val0_0_0_dr(n, i) = 0 '弾方向

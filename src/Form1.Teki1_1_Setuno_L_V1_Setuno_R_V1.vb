@@ -37,14 +37,14 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Parks all 65 turrets by 20 slots off to the right at x = B270 + 2550 and at y = (B480 - 10)
+    ''' Parks all 65 turrets by 20 slots off to the right at x = B640 + 2550 and at y = (B720 - 10)
     ''' / 2, inactive with zero speed. It also clears each turret's launch counter.
     ''' </summary>
     Private Sub InitTeki1_1_Setuno_L_V1_Val2_0_0()
         For i As Integer = 0 To 64
             For M As Integer = 0 To 19
-                ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) = B270 + 2550
-                ch_Teki1_1_Setuno_L_V1_Val2_0_0_y(i, M) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) = B640 + 2550
+                ch_Teki1_1_Setuno_L_V1_Val2_0_0_y(i, M) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_L_V1_Val2_0_0_dx(i, M) = 0
                 ch_Teki1_1_Setuno_L_V1_Val2_0_0_dy(i, M) = 0
                 ch_Teki1_1_Setuno_L_V1_Val2_0_0_dr(i, M) = 0
@@ -132,9 +132,9 @@ Partial Public Class Form1
                     ' A bullet is freed only after it passes 130 pixels beyond the left or right
                     ' bound or 60 beyond the top or bottom. It returns to the parked state set by
                     ' Init, and dr is left as is.
-                    If (ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) <= -130 Or ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Setuno_L_V1_Val2_0_0_y(i, M) <= -60 Or ch_Teki1_1_Setuno_L_V1_Val2_0_0_y(i, M) >= B480 + 60) Then
-                        ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) = B270 + 2550
-                        ch_Teki1_1_Setuno_L_V1_Val2_0_0_y(i, M) = (B480 - 10) / 2
+                    If (ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) <= -130 Or ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Setuno_L_V1_Val2_0_0_y(i, M) <= -60 Or ch_Teki1_1_Setuno_L_V1_Val2_0_0_y(i, M) >= B720 + 60) Then
+                        ch_Teki1_1_Setuno_L_V1_Val2_0_0_x(i, M) = B640 + 2550
+                        ch_Teki1_1_Setuno_L_V1_Val2_0_0_y(i, M) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_L_V1_Val2_0_0_dx(i, M) = 0
                         ch_Teki1_1_Setuno_L_V1_Val2_0_0_dy(i, M) = 0
                         ch_Teki1_1_Setuno_L_V1_Val2_0_0_active(i, M) = 0
@@ -183,8 +183,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_Setuno_R_V1_Val0_0_0()
         For i As Integer = 0 To 64
             For M As Integer = 0 To 19
-                ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) = B270 + 2550
-                ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) = B640 + 2550
+                ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_R_V1_Val0_0_0_dx(i, M) = 0
                 ch_Teki1_1_Setuno_R_V1_Val0_0_0_dy(i, M) = 0
                 ch_Teki1_1_Setuno_R_V1_Val0_0_0_dr(i, M) = 0
@@ -281,9 +281,9 @@ Partial Public Class Form1
                 If (ch_Teki1_1_Setuno_R_V1_Val0_0_0_active(i, M) = 1) Then
                     ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) += ch_Teki1_1_Setuno_R_V1_Val0_0_0_dx(i, M) * Math.Cos(ch_Teki1_1_Setuno_R_V1_Val0_0_0_dr(i, M))
                     ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) += ch_Teki1_1_Setuno_R_V1_Val0_0_0_dy(i, M) * Math.Sin(ch_Teki1_1_Setuno_R_V1_Val0_0_0_dr(i, M))
-                    If (ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) <= -130 Or ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) <= -60 Or ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) >= B480 + 60) Then
-                        ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) = B270 + 2550
-                        ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) = (B480 - 10) / 2
+                    If (ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) <= -130 Or ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) <= -60 Or ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) >= B720 + 60) Then
+                        ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(i, M) = B640 + 2550
+                        ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(i, M) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_R_V1_Val0_0_0_dx(i, M) = 0
                         ch_Teki1_1_Setuno_R_V1_Val0_0_0_dy(i, M) = 0
                         ch_Teki1_1_Setuno_R_V1_Val0_0_0_active(i, M) = 0
@@ -353,8 +353,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_Setuno_R_V1_Val1_0_0()
         For i As Integer = 0 To 64
             For M As Integer = 0 To 19
-                ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(i, M) = B270 + 2550
-                ch_Teki1_1_Setuno_R_V1_Val1_0_0_y(i, M) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(i, M) = B640 + 2550
+                ch_Teki1_1_Setuno_R_V1_Val1_0_0_y(i, M) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_R_V1_Val1_0_0_dx(i, M) = 0
                 ch_Teki1_1_Setuno_R_V1_Val1_0_0_dy(i, M) = 0
                 ch_Teki1_1_Setuno_R_V1_Val1_0_0_dr(i, M) = 0

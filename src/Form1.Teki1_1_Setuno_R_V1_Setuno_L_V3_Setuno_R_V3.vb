@@ -71,9 +71,9 @@ Partial Public Class Form1
                     ch_Teki1_1_Setuno_R_V1_Val1_0_0_y(j, i) += ch_Teki1_1_Setuno_R_V1_Val1_0_0_dy(j, i) * Math.Sin(ch_Teki1_1_Setuno_R_V1_Val1_0_0_dr(j, i))
                     ' The margins let a bullet leave the view fully before it is freed. The parked
                     ' position and zeroed speed match Init.
-                    If (ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(j, i) <= -130 Or ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(j, i) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Setuno_R_V1_Val1_0_0_y(j, i) <= -60 Or ch_Teki1_1_Setuno_R_V1_Val1_0_0_y(j, i) >= B480 + 60) Then
-                        ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(j, i) = B270 + 2550
-                        ch_Teki1_1_Setuno_R_V1_Val1_0_0_y(j, i) = (B480 - 10) / 2
+                    If (ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(j, i) <= -130 Or ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(j, i) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Setuno_R_V1_Val1_0_0_y(j, i) <= -60 Or ch_Teki1_1_Setuno_R_V1_Val1_0_0_y(j, i) >= B720 + 60) Then
+                        ch_Teki1_1_Setuno_R_V1_Val1_0_0_x(j, i) = B640 + 2550
+                        ch_Teki1_1_Setuno_R_V1_Val1_0_0_y(j, i) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_R_V1_Val1_0_0_dx(j, i) = 0
                         ch_Teki1_1_Setuno_R_V1_Val1_0_0_dy(j, i) = 0
                         ch_Teki1_1_Setuno_R_V1_Val1_0_0_active(j, i) = 0
@@ -124,8 +124,8 @@ Partial Public Class Form1
         ' volley counter starts at 0.
         For j As Integer = 0 To 64
             For i As Integer = 0 To 10 * 2 - 1
-                ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) = B270 + 2550
-                ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) = B640 + 2550
+                ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_R_V1_Val2_0_0_dx(j, i) = 0
                 ch_Teki1_1_Setuno_R_V1_Val2_0_0_dy(j, i) = 0
                 ch_Teki1_1_Setuno_R_V1_Val2_0_0_dr(j, i) = 0
@@ -194,9 +194,9 @@ Partial Public Class Form1
                 If (ch_Teki1_1_Setuno_R_V1_Val2_0_0_active(j, i) = 1) Then
                     ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) += ch_Teki1_1_Setuno_R_V1_Val2_0_0_dx(j, i) * Math.Cos(ch_Teki1_1_Setuno_R_V1_Val2_0_0_dr(j, i))
                     ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) += ch_Teki1_1_Setuno_R_V1_Val2_0_0_dy(j, i) * Math.Sin(ch_Teki1_1_Setuno_R_V1_Val2_0_0_dr(j, i))
-                    If (ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) <= -130 Or ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) <= -60 Or ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) >= B480 + 60) Then
-                        ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) = B270 + 2550
-                        ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) = (B480 - 10) / 2
+                    If (ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) <= -130 Or ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) <= -60 Or ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) >= B720 + 60) Then
+                        ch_Teki1_1_Setuno_R_V1_Val2_0_0_x(j, i) = B640 + 2550
+                        ch_Teki1_1_Setuno_R_V1_Val2_0_0_y(j, i) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_R_V1_Val2_0_0_dx(j, i) = 0
                         ch_Teki1_1_Setuno_R_V1_Val2_0_0_dy(j, i) = 0
                         ch_Teki1_1_Setuno_R_V1_Val2_0_0_active(j, i) = 0
@@ -235,8 +235,8 @@ Partial Public Class Form1
         For j As Integer = 0 To 64
             ' This pattern keeps 60 slots per enemy, three groups of 20.
             For i As Integer = 0 To 30 * 2 - 1
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) = B270 + 2550
-                ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) = B640 + 2550
+                ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_L_V3_Val0_0_0_dx(j, i) = 0
                 ch_Teki1_1_Setuno_L_V3_Val0_0_0_dy(j, i) = 0
                 ch_Teki1_1_Setuno_L_V3_Val0_0_0_dr(j, i) = 0
@@ -319,9 +319,9 @@ Partial Public Class Form1
                 If (ch_Teki1_1_Setuno_L_V3_Val0_0_0_active(j, i) = 1) Then
                     ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) += ch_Teki1_1_Setuno_L_V3_Val0_0_0_dx(j, i) * Math.Cos(ch_Teki1_1_Setuno_L_V3_Val0_0_0_dr(j, i))
                     ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) += ch_Teki1_1_Setuno_L_V3_Val0_0_0_dy(j, i) * Math.Sin(ch_Teki1_1_Setuno_L_V3_Val0_0_0_dr(j, i))
-                    If (ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) <= -130 Or ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) <= -60 Or ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) >= B480 + 60) Then
-                        ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) = B270 + 2550
-                        ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) = (B480 - 10) / 2
+                    If (ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) <= -130 Or ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) <= -60 Or ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) >= B720 + 60) Then
+                        ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(j, i) = B640 + 2550
+                        ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(j, i) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_L_V3_Val0_0_0_dx(j, i) = 0
                         ch_Teki1_1_Setuno_L_V3_Val0_0_0_dy(j, i) = 0
                         ch_Teki1_1_Setuno_L_V3_Val0_0_0_active(j, i) = 0
@@ -361,8 +361,8 @@ Partial Public Class Form1
         For j As Integer = 0 To 64
             ' This mirror pattern also keeps 60 slots per enemy, parked and inactive at start.
             For i As Integer = 0 To 30 * 2 - 1
-                ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(j, i) = B270 + 2550
-                ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(j, i) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(j, i) = B640 + 2550
+                ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(j, i) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_R_V3_Val0_0_0_dx(j, i) = 0
                 ch_Teki1_1_Setuno_R_V3_Val0_0_0_dy(j, i) = 0
                 ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(j, i) = 0

@@ -93,12 +93,12 @@ Partial Public Class Form1
                 If ch_Teki1_1_Setuno_R_V3_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) += ch_Teki1_1_Setuno_R_V3_Val0_0_0_dx(Kazu0, Kazu1) * System.Math.Cos(ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(Kazu0, Kazu1))
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_Setuno_R_V3_Val0_0_0_dy(Kazu0, Kazu1) * System.Math.Sin(ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(Kazu0, Kazu1))
-                    ' A shot is retired once x <= -130 or x >= B270 + WG * 2 + 130, or y <= -60 or
-                    ' y >= B480 + 60. It is parked at the same spot Init uses, its speed is zeroed
+                    ' A shot is retired once x <= -130 or x >= B640 + WG * 2 + 130, or y <= -60 or
+                    ' y >= B720 + 60. It is parked at the same spot Init uses, its speed is zeroed
                     ' and it is made inactive.
-                    If ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                    If ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) >= B720 + 60 Then
+                        ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_R_V3_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_Setuno_R_V3_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_Setuno_R_V3_Val0_0_0_active(Kazu0, Kazu1) = 0
@@ -164,8 +164,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_Setuno_L_V6_Val0_0_0()
         For Kazu0 As Integer = 0 To 65 - 1
             For Kazu1 As Integer = 0 To 120 - 1
-                ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_L_V6_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_Setuno_L_V6_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_Setuno_L_V6_Val0_0_0_dr(Kazu0, Kazu1) = 0
@@ -280,9 +280,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_Setuno_L_V6_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) += ch_Teki1_1_Setuno_L_V6_Val0_0_0_dx(Kazu0, Kazu1) * System.Math.Cos(ch_Teki1_1_Setuno_L_V6_Val0_0_0_dr(Kazu0, Kazu1))
                     ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_Setuno_L_V6_Val0_0_0_dy(Kazu0, Kazu1) * System.Math.Sin(ch_Teki1_1_Setuno_L_V6_Val0_0_0_dr(Kazu0, Kazu1))
-                    If ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                    If ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) >= B720 + 60 Then
+                        ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_L_V6_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_Setuno_L_V6_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_Setuno_L_V6_Val0_0_0_active(Kazu0, Kazu1) = 0
@@ -333,8 +333,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_Setuno_R_V6_Val0_0_0()
         For Kazu0 As Integer = 0 To 65 - 1
             For Kazu1 As Integer = 0 To 120 - 1
-                ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_R_V6_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_Setuno_R_V6_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_Setuno_R_V6_Val0_0_0_dr(Kazu0, Kazu1) = 0

@@ -22,12 +22,12 @@ Partial Public Class Form1
                     ' top or bottom, is parked far to the right at mid-height. It gets zero speed
                     ' and its slot is freed for reuse, in the same state Init leaves it.
                     If ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(i, j) <= -130 Or _
-                       ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or
+                       ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or
                        ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(i, j) <= -60 Or
-                       ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(i, j) >= B480 + 60 Then
+                       ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(i, j) >= B720 + 60 Then
 
-                        ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_R_V6_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_Setuno_R_V6_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_Setuno_R_V6_Val0_0_0_active(i, j) = 0
@@ -98,8 +98,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_Setuno_L_V7_Val0_0_0()
         For i = 0 To 64
             For j = 0 To 139
-                ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_L_V7_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Setuno_L_V7_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Setuno_L_V7_Val0_0_0_dr(i, j) = 0
@@ -246,9 +246,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_Setuno_L_V7_Val0_0_0_active(i, j) = 1 Then
                     ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) = ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) + ch_Teki1_1_Setuno_L_V7_Val0_0_0_dx(i, j) * COS(ch_Teki1_1_Setuno_L_V7_Val0_0_0_dr(i, j))
                     ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) = ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) + ch_Teki1_1_Setuno_L_V7_Val0_0_0_dy(i, j) * SIN(ch_Teki1_1_Setuno_L_V7_Val0_0_0_dr(i, j))
-                    If ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) >= B720 + 60 Then
+                        ch_Teki1_1_Setuno_L_V7_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_Setuno_L_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_L_V7_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_Setuno_L_V7_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_Setuno_L_V7_Val0_0_0_active(i, j) = 0
@@ -334,8 +334,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_Setuno_R_V7_Val0_0_0()
         For i = 0 To 64
             For j = 0 To 139
-                ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_Setuno_R_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_Setuno_R_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_Setuno_R_V7_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Setuno_R_V7_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Setuno_R_V7_Val0_0_0_dr(i, j) = 0

@@ -82,9 +82,9 @@ Partial Public Class Form1
 			j = 0
 			Do While j <= 19
 				' 更新
-				ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) = B270 + 2550
-				' (B480 - 10) / 2 is a floating division, and the result is kept as Double.
-				ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) = (B480 - 10) / 2
+				ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) = B640 + 2550
+				' (B720 - 10) / 2 is a floating division, and the result is kept as Double.
+				ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) = (B720 - 10) / 2
 				ch_Teki1_1_Hou_C_V1_Val0_0_0_dx(i, j) = 0
 				ch_Teki1_1_Hou_C_V1_Val0_0_0_dy(i, j) = 0
 				ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i, j) = 0
@@ -303,11 +303,11 @@ Partial Public Class Form1
 					ch_Teki1_1_Setuno_R_V7_Val0_0_0_y(i, j) += ch_Teki1_1_Setuno_R_V7_Val0_0_0_dy(i, j) * System.Math.Sin(ch_Teki1_1_Setuno_R_V7_Val0_0_0_dr(i, j))
 					
 					' 画面外なら初期化
-					If (ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130) Or ch_Teki1_1_Setuno_R_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Setuno_R_V7_Val0_0_0_y(i, j) >= B480 + 60 Then
+					If (ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130) Or ch_Teki1_1_Setuno_R_V7_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Setuno_R_V7_Val0_0_0_y(i, j) >= B720 + 60 Then
 						' This is the same parking state as the init routine, so an expired slot
 						' and a never-used slot look alike.
-						ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) = B270 + 2550
-						ch_Teki1_1_Setuno_R_V7_Val0_0_0_y(i, j) = (B480 - 10) / 2
+						ch_Teki1_1_Setuno_R_V7_Val0_0_0_x(i, j) = B640 + 2550
+						ch_Teki1_1_Setuno_R_V7_Val0_0_0_y(i, j) = (B720 - 10) / 2
 						ch_Teki1_1_Setuno_R_V7_Val0_0_0_dx(i, j) = 0
 						ch_Teki1_1_Setuno_R_V7_Val0_0_0_dy(i, j) = 0
 						ch_Teki1_1_Setuno_R_V7_Val0_0_0_active(i, j) = 0
@@ -355,9 +355,9 @@ Partial Public Class Form1
 					ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) += ch_Teki1_1_Hou_C_V1_Val0_0_0_dy(i, j) * System.Math.Sin(ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i, j))
 					
 					' 画面外なら初期化
-					If (ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130) Or ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) >= B480 + 60 Then
-						ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) = B270 + 2550
-						ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) = (B480 - 10) / 2
+					If (ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130) Or ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) >= B720 + 60 Then
+						ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) = B640 + 2550
+						ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i, j) = (B720 - 10) / 2
 						ch_Teki1_1_Hou_C_V1_Val0_0_0_dx(i, j) = 0
 						ch_Teki1_1_Hou_C_V1_Val0_0_0_dy(i, j) = 0
 						ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i, j) = 0

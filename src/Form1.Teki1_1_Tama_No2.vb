@@ -21,9 +21,9 @@ Partial Public Class Form1
         If m_Back_No = 2 Then 'No2
             For i = 53 To 55
                 ' VB's And does not short-circuit, so ch_Teki1_1_Py(i) is read even when
-                ' m_GameTime is outside 500..5200. All bounds are inclusive. With B480 = 480, for
-                ' example, Py must be from 100 to 380.
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                ' m_GameTime is outside 500..5200. All bounds are inclusive. With B720 = 720, for
+                ' example, Py must be from 100 to 620.
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_C_V1_Val0_0_0(i)
                 End If
             Next
@@ -31,25 +31,25 @@ Partial Public Class Form1
             ' after the window closes or after their enemy leaves the area.
             Call MoveTeki1_1_C_V1_Val0_0_0()
             For i = 33 To 36
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_C_V2_Val0_0_0(i)
                 End If
             Next
             ' Enemies 45..48 get the same V2 pattern as 33..36. Both loops feed the single Move
             ' call below.
             For i = 45 To 48
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_C_V2_Val0_0_0(i)
                 End If
             Next
             Call MoveTeki1_1_C_V2_Val0_0_0()
             For i = 37 To 44
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_C_V5_Val0_0_0(i)
                 End If
             Next
             For i = 49 To 50
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_C_V5_Val0_0_0(i)
                 End If
             Next
@@ -57,7 +57,7 @@ Partial Public Class Form1
             ' Enemies 53..55 fire the L and R V5 shots together with the centre V1 shots they
             ' fired earlier in this method.
             For i = 53 To 55
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_C_L_V5_Val0_0_0(i)
                     SetTeki1_1_C_R_V5_Val0_0_0(i)
                 End If
@@ -67,7 +67,7 @@ Partial Public Class Form1
             ' This loop covers enemy 56 only. The arm shots open at 200, earlier than the 500 used
             ' by most patterns.
             For i = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_Arm_L_V5_Val0_0_0(i)
                     SetTeki1_1_Arm_R_V5_Val0_0_0(i)
                 End If
@@ -75,11 +75,11 @@ Partial Public Class Form1
             Call MoveTeki1_1_Arm_L_V5_Val0_0_0()
             Call MoveTeki1_1_Arm_R_V5_Val0_0_0()
             For i = 45 To 48
-                ' This test also checks Px, which must lie from 10 + WG to B270 - 10 + WG. With WG
-                ' = 20 and B270 = 270, that is 30..280. The lower limit for Py is B480 + 100
-                ' rather than B480 - 100, so these enemies keep firing past the point where the
+                ' This test also checks Px, which must lie from 10 + WG to B640 - 10 + WG. With WG
+                ' = 20 and B640 = 640, that is 30..650. The lower limit for Py is B720 + 100
+                ' rather than B720 - 100, so these enemies keep firing past the point where the
                 ' centre patterns stop.
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_YW_V2_Val0_0_0(i)
                     SetTeki1_1_YW_V2_Val1_0_0(i)
                     SetTeki1_1_YW_V2_Val2_0_0(i)
@@ -88,7 +88,7 @@ Partial Public Class Form1
             For i = 53 To 56
                 ' This is the same YW pattern as the loop above, but for enemies 53..56 the window
                 ' runs to 6200 instead of 5200.
-                If m_GameTime >= 500 And m_GameTime <= 6200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 6200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_YW_V2_Val0_0_0(i)
                     SetTeki1_1_YW_V2_Val1_0_0(i)
                     SetTeki1_1_YW_V2_Val2_0_0(i)
@@ -100,30 +100,30 @@ Partial Public Class Form1
             ' Cannon centre shots come from enemies 0..36 and 51..52. Indices 37..50 and 53..56
             ' are skipped by this pattern.
             For i = 0 To 36
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_Hou_C_V1_Val0_0_0(i)
                 End If
             Next
             For i = 51 To 52
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_Hou_C_V1_Val0_0_0(i)
                 End If
             Next
             Call MoveTeki1_1_Hou_C_V1_Val0_0_0()
             For i = 33 To 36
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_Hou_L_V1_Val0_0_0(i)
                     SetTeki1_1_Hou_R_V1_Val0_0_0(i)
                 End If
             Next
             For i = 45 To 48
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_Hou_L_V1_Val0_0_0(i)
                     SetTeki1_1_Hou_R_V1_Val0_0_0(i)
                 End If
             Next
             For i = 53 To 55
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_Hou_L_V1_Val0_0_0(i)
                     SetTeki1_1_Hou_R_V1_Val0_0_0(i)
                 End If
@@ -131,13 +131,13 @@ Partial Public Class Form1
             Call MoveTeki1_1_Hou_L_V1_Val0_0_0()
             Call MoveTeki1_1_Hou_R_V1_Val0_0_0()
             For i = 33 To 36
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_Hou_L_V1_Val1_0_0(i)
                     SetTeki1_1_Hou_R_V1_Val1_0_0(i)
                 End If
             Next
             For i = 45 To 48
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_Hou_L_V1_Val1_0_0(i)
                     SetTeki1_1_Hou_R_V1_Val1_0_0(i)
                 End If
@@ -145,7 +145,7 @@ Partial Public Class Form1
             Call MoveTeki1_1_Hou_L_V1_Val1_0_0()
             Call MoveTeki1_1_Hou_R_V1_Val1_0_0()
             For i = 33 To 55
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_V36_Val0_0_0(i)
                 End If
             Next
@@ -154,7 +154,7 @@ Partial Public Class Form1
             Call MoveTeki1_1_V36_Val0_0_0()
             Call MoveTeki1_1_V36_Val0_0_1()
             For i = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_Setuno_L_V7_Val0_0_0(i)
                     SetTeki1_1_Setuno_R_V7_Val0_0_0(i)
                 End If
@@ -164,24 +164,24 @@ Partial Public Class Form1
             ' Centre En shots come from 0..44 and 49..52. Enemies 45..48 and 53..56 fire the L and
             ' R variant below instead.
             For i = 0 To 44
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_V18_108_En_C_Val0_0_0(i)
                 End If
             Next
             For i = 49 To 52
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_V18_108_En_C_Val0_0_0(i)
                 End If
             Next
             Call MoveTeki1_1_V18_108_En_C_Val0_0_0()
             For i = 45 To 48
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_V18_108_En_L_Val0_0_0(i)
                     SetTeki1_1_V18_108_En_R_Val0_0_0(i)
                 End If
             Next
             For i = 53 To 56
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     SetTeki1_1_V18_108_En_L_Val0_0_0(i)
                     SetTeki1_1_V18_108_En_R_Val0_0_0(i)
                 End If
@@ -192,7 +192,7 @@ Partial Public Class Form1
             ' Enemies 45..48 fire YW_BW Val0 through Val6. Enemy 56 fires only Val0 through Val4,
             ' but all seven Move calls run regardless.
             For i = 45 To 48
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_YW_BW_V2_Val0_0_0(i)
                     SetTeki1_1_YW_BW_V2_Val1_0_0(i)
                     SetTeki1_1_YW_BW_V2_Val2_0_0(i)
@@ -203,7 +203,7 @@ Partial Public Class Form1
                 End If
             Next
             For i = 56 To 56
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_YW_BW_V2_Val0_0_0(i)
                     SetTeki1_1_YW_BW_V2_Val1_0_0(i)
                     SetTeki1_1_YW_BW_V2_Val2_0_0(i)
@@ -221,56 +221,56 @@ Partial Public Class Form1
             For i = 33 To 56
                 ' The BW patterns need Py of at least 150, higher than the 60..100 minimum used
                 ' elsewhere. This pattern covers every enemy from 33 to 56.
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val0_0_0(i)
                 End If
             Next
             Call MoveTeki1_1_BW_V2_Val0_0_0()
             For i = 33 To 36
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val1_0_0(i)
                 End If
             Next
             For i = 45 To 48
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val1_0_0(i)
                 End If
             Next
             For i = 53 To 56
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val1_0_0(i)
                 End If
             Next
             Call MoveTeki1_1_BW_V2_Val1_0_0()
             For i = 45 To 48
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val2_0_0(i)
                 End If
             Next
             For i = 53 To 56
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val2_0_0(i)
                 End If
             Next
             Call MoveTeki1_1_BW_V2_Val2_0_0()
             For i = 45 To 48
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val3_0_0(i)
                 End If
             Next
             For i = 53 To 56
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val3_0_0(i)
                 End If
             Next
             Call MoveTeki1_1_BW_V2_Val3_0_0()
             For i = 45 To 48
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val4_0_0(i)
                 End If
             Next
             For i = 53 To 56
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val4_0_0(i)
                 End If
             Next
@@ -278,25 +278,25 @@ Partial Public Class Form1
             ' BW Val5 through Val8 are fired by enemy 56 alone. Each one still uses the same time
             ' and area test.
             For i = 56 To 56
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val5_0_0(i)
                 End If
             Next
             Call MoveTeki1_1_BW_V2_Val5_0_0()
             For i = 56 To 56
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val6_0_0(i)
                 End If
             Next
             Call MoveTeki1_1_BW_V2_Val6_0_0()
             For i = 56 To 56
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val7_0_0(i)
                 End If
             Next
             Call MoveTeki1_1_BW_V2_Val7_0_0()
             For i = 56 To 56
-                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     SetTeki1_1_BW_V2_Val8_0_0(i)
                 End If
             Next

@@ -16,10 +16,10 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             For i As Integer = 0 To 27
                 ' VB's And does not short-circuit, so Py(i) is read even outside the time window,
-                ' and an index past the array end throws at any time. With B480 = 480 the vertical
-                ' window is Py 100 to 380.
+                ' and an index past the array end throws at any time. With B720 = 720 the vertical
+                ' window is Py 100 to 620.
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_C_V1_Val0_0_0(i)
                 End If
@@ -31,7 +31,7 @@ Partial Public Class Form1
 
             For i As Integer = 20 To 27
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_C_V2_Val0_0_0(i)
                 End If
@@ -42,7 +42,7 @@ Partial Public Class Form1
             ' and enemy 27 alone gets a third variant in the next block.
             For i As Integer = 25 To 27
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_C_V2_Val1_0_0(i)
                 End If
@@ -51,7 +51,7 @@ Partial Public Class Form1
 
             For i As Integer = 27 To 27
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_C_V2_Val2_0_0(i)
                 End If
@@ -60,7 +60,7 @@ Partial Public Class Form1
 
             For i As Integer = 28 To 55
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_C_V3_Val0_0_0(i)
                 End If
@@ -69,7 +69,7 @@ Partial Public Class Form1
 
             For i As Integer = 0 To 26
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_C_L_V3_Val0_0_0(i)
                     ' Left and right are set inside the same check, so the pair always fires
@@ -83,7 +83,7 @@ Partial Public Class Form1
 
             For i As Integer = 25 To 25
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_C_L_V4_Val0_0_0(i)
                     SetTeki1_1_C_R_V4_Val0_0_0(i)
@@ -94,7 +94,7 @@ Partial Public Class Form1
 
             For i As Integer = 26 To 27
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_C_L_V5_Val0_0_0(i)
                     SetTeki1_1_C_R_V5_Val0_0_0(i)
@@ -109,7 +109,7 @@ Partial Public Class Form1
                 ' The Arm, V36, Hou and Setuno patterns open at 200, earlier than the 500 used by
                 ' the other patterns.
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_Arm_L_V3_Val0_0_0(i)
                     SetTeki1_1_Arm_R_V3_Val0_0_0(i)
@@ -120,7 +120,7 @@ Partial Public Class Form1
 
             For i As Integer = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_Arm_L_V5_Val0_0_0(i)
                     SetTeki1_1_Arm_R_V5_Val0_0_0(i)
@@ -131,7 +131,7 @@ Partial Public Class Form1
 
             For i As Integer = 20 To 24
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_Arm_L_V7_Val0_0_0(i)
                     SetTeki1_1_Arm_R_V7_Val0_0_0(i)
@@ -141,7 +141,7 @@ Partial Public Class Form1
             ' single move pass below, so it runs once per frame.
             For i As Integer = 27 To 27
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_Arm_L_V7_Val0_0_0(i)
                     SetTeki1_1_Arm_R_V7_Val0_0_0(i)
@@ -152,12 +152,12 @@ Partial Public Class Form1
 
 
             For i As Integer = 25 To 25
-                ' Wide (YW) patterns also require Px between 10+WG and B270-10+WG. They accept Py
-                ' from 60 up to 100 past B480 and stay open until 6200. With WG = 0 and B270 =
+                ' Wide (YW) patterns also require Px between 10+WG and B640-10+WG. They accept Py
+                ' from 60 up to 100 past B720 and stay open until 6200. With WG = 0 and B640 =
                 ' 270, Px must lie between 10 and 260.
                 If m_GameTime >= 500 And m_GameTime <= 6200 And _
-                     ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                     ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_YW_V2_Val2_0_0(i)
                 End If
@@ -165,16 +165,16 @@ Partial Public Class Form1
 
             For i As Integer = 26 To 26
                 If m_GameTime >= 500 And m_GameTime <= 6200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_YW_V2_Val0_0_0(i)
                 End If
             Next
             For i As Integer = 27 To 27
                 If m_GameTime >= 500 And m_GameTime <= 6200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_YW_V2_Val1_0_0(i)
                     SetTeki1_1_YW_V2_Val2_0_0(i)
@@ -183,8 +183,8 @@ Partial Public Class Form1
 
             For i As Integer = 53 To 56
                 If m_GameTime >= 500 And m_GameTime <= 6200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                    ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                    ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_YW_V2_Val0_0_0(i)
                     SetTeki1_1_YW_V2_Val1_0_0(i)
@@ -199,7 +199,7 @@ Partial Public Class Form1
 
             For i As Integer = 0 To 27
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_V36_Val0_0_0(i)
                 End If
@@ -211,7 +211,7 @@ Partial Public Class Form1
                 ' Hou starts at Py 60, earlier in the descent than the 100 used by the other
                 ' patterns.
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                     ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                     ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_Hou_L_V1_Val0_0_0(i)
                     SetTeki1_1_Hou_R_V1_Val0_0_0(i)
@@ -222,7 +222,7 @@ Partial Public Class Form1
 
             For i As Integer = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_Setuno_L_V3_Val0_0_0(i)
                     SetTeki1_1_Setuno_R_V3_Val0_0_0(i)
@@ -233,7 +233,7 @@ Partial Public Class Form1
 
             For i As Integer = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 And _
-                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                     ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_Setuno_L_V6_Val0_0_0(i)
                     SetTeki1_1_Setuno_R_V6_Val0_0_0(i)
@@ -246,8 +246,8 @@ Partial Public Class Form1
                 ' Aimed En patterns need Py of at least 180, so they start only after the enemy is
                 ' further down than for the straight shots.
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_V18_108_En_C_Val0_0_0(i)
                 End If
@@ -255,8 +255,8 @@ Partial Public Class Form1
 
             For i As Integer = 28 To 55
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_V18_108_En_C_Val0_0_0(i)
                 End If
@@ -266,8 +266,8 @@ Partial Public Class Form1
 
             For i As Integer = 20 To 27
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_V18_108_En_L_Val0_0_0(i)
                     SetTeki1_1_V18_108_En_R_Val0_0_0(i)
@@ -278,8 +278,8 @@ Partial Public Class Form1
 
             For i As Integer = 20 To 24
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B720 - 100 Then
                     '上から降りる
                     SetTeki1_1_V18_108_En_L_Val1_0_0(i)
                     SetTeki1_1_V18_108_En_R_Val1_0_0(i)
@@ -290,11 +290,11 @@ Partial Public Class Form1
 
 
             For i As Integer = 0 To 4
-                ' Spread (BW) patterns accept Py from 150 up to 100 past B480, so they keep firing
-                ' lower than the patterns capped at B480 - 100.
+                ' Spread (BW) patterns accept Py from 150 up to 100 past B720, so they keep firing
+                ' lower than the patterns capped at B720 - 100.
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_BW_V2_Val0_0_0(i)
                 End If
@@ -302,8 +302,8 @@ Partial Public Class Form1
 
             For i As Integer = 20 To 24
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_BW_V2_Val0_0_0(i)
                 End If
@@ -311,8 +311,8 @@ Partial Public Class Form1
 
             For i As Integer = 26 To 27
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_BW_V2_Val0_0_0(i)
                 End If
@@ -324,8 +324,8 @@ Partial Public Class Form1
 
             For i As Integer = 20 To 24
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_BW_V2_Val1_0_0(i)
                 End If
@@ -333,8 +333,8 @@ Partial Public Class Form1
 
             For i As Integer = 26 To 27
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_BW_V2_Val1_0_0(i)
                 End If
@@ -343,8 +343,8 @@ Partial Public Class Form1
 
             For i As Integer = 20 To 24
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_BW_V2_Val2_0_0(i)
                 End If
@@ -353,8 +353,8 @@ Partial Public Class Form1
 
             For i As Integer = 56 To 56
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                     ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_BW_L_V9_Val0_0_0(i)
                     SetTeki1_1_BW_R_V9_Val0_0_0(i)
@@ -369,8 +369,8 @@ Partial Public Class Form1
             For i As Integer = 5 To 19
                 '右から左へ動く3D物体（敵）
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                 ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                 ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                 ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                 ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_BW_L_V3_Val0_0_0(i)
                     SetTeki1_1_BW_R_V3_Val0_0_0(i)
@@ -379,8 +379,8 @@ Partial Public Class Form1
 
             For i As Integer = 25 To 25
                 If m_GameTime >= 500 And m_GameTime <= 5200 And _
-                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And _
-                    ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+                    ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And _
+                    ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
                     '上から降りる
                     SetTeki1_1_BW_L_V3_Val0_0_0(i)
                     SetTeki1_1_BW_R_V3_Val0_0_0(i)

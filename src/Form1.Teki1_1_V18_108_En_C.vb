@@ -165,11 +165,11 @@ Partial Public Class Form1
                     ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) += ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(i, j))
                     'VC176
                     'VC175
-                    If ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) >= B720 + 60 Then
                         ' Off-screen bullets are parked far right with zero speed and marked
                         ' inactive, which frees the slot for PutTeki1_1_V18_108_En_C_Val0_0_0.
-                        ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) = (B480 - 5 - 5) / 2
+                        ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) = (B720 - 5 - 5) / 2
                         ch_Teki1_1_V18_108_En_C_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_V18_108_En_C_Val0_0_0_active(i, j) = 0

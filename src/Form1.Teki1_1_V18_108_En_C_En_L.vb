@@ -285,12 +285,12 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_V18_108_En_L_Val0_0_0()
         For N0 As Integer = 0 To 64
             For N1 As Integer = 0 To 107
-                ' Every enemy starts at the same point, 2550 past B270. For example, if B270 is
+                ' Every enemy starts at the same point, 2550 past B640. For example, if B640 is
                 ' 270, x is 2820.
-                ch_Teki1_1_V18_108_En_L_Val0_0_0_x(N0, N1) = B270 + 2550 '初期化x初期位置
-                ' This is floating division stored as Double. For example, if B480 is 480, y is
-                ' (480 - 10) / 2 = 235.
-                ch_Teki1_1_V18_108_En_L_Val0_0_0_y(N0, N1) = (B480 - 10) / 2 '初期化y初期位置
+                ch_Teki1_1_V18_108_En_L_Val0_0_0_x(N0, N1) = B640 + 2550 '初期化x初期位置
+                ' This is floating division stored as Double. For example, if B720 is 720, y is
+                ' (720 - 10) / 2 = 355.
+                ch_Teki1_1_V18_108_En_L_Val0_0_0_y(N0, N1) = (B720 - 10) / 2 '初期化y初期位置
                 ' dx and dy are Integer, so speeds can only hold whole units.
                 ch_Teki1_1_V18_108_En_L_Val0_0_0_dx(N0, N1) = 0 '初期化dx速度x軸
                 ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(N0, N1) = 0 '初期化dy速度y軸

@@ -328,17 +328,17 @@ Partial Public Class Form1
                     ch_Teki1_1_V18_108_En_L_Val0_0_0_y(i, j) += ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(i, j) * Sin(ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(i, j))
 
                     ' The margins let bullets leave the screen fully before being freed: 130
-                    ' pixels on each side horizontally and 60 vertically. The right edge is B270 +
+                    ' pixels on each side horizontally and 60 vertically. The right edge is B640 +
                     ' 2 * WG.
                     If ch_Teki1_1_V18_108_En_L_Val0_0_0_x(i, j) <= -130 _
-                    Or ch_Teki1_1_V18_108_En_L_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 _
+                    Or ch_Teki1_1_V18_108_En_L_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 _
                     Or ch_Teki1_1_V18_108_En_L_Val0_0_0_y(i, j) <= -60 _
-                    Or ch_Teki1_1_V18_108_En_L_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    Or ch_Teki1_1_V18_108_En_L_Val0_0_0_y(i, j) >= B720 + 60 Then
 
                         ' A freed bullet is parked far to the right with zero speed, and its slot
                         ' becomes reusable by PutTeki.
-                        ch_Teki1_1_V18_108_En_L_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_L_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_V18_108_En_L_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_V18_108_En_L_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_V18_108_En_L_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(i, j) = 0
 

@@ -260,11 +260,11 @@ Partial Public Class Form1
         ' 107), and cnt at least 64. Every slot ends inactive with zero motion.
         For j = 0 To 64
             For i = 0 To 107
-                ' x is set 2550 past B270, and y to (B480 - 10) / 2. The "/" operator gives a
-                ' Double, so an odd difference keeps its half; for example, B480 of 481 gives
-                ' 235.5.
-                ch_Teki1_1_V18_108_En_L_Val1_0_0_x(j, i) = B270 + 2550
-                ch_Teki1_1_V18_108_En_L_Val1_0_0_y(j, i) = (B480 - 10) / 2
+                ' x is set 2550 past B640, and y to (B720 - 10) / 2. The "/" operator gives a
+                ' Double, so an odd difference keeps its half; for example, a B720 of 721 would
+                ' give 355.5.
+                ch_Teki1_1_V18_108_En_L_Val1_0_0_x(j, i) = B640 + 2550
+                ch_Teki1_1_V18_108_En_L_Val1_0_0_y(j, i) = (B720 - 10) / 2
                 ch_Teki1_1_V18_108_En_L_Val1_0_0_dx(j, i) = 0
                 ch_Teki1_1_V18_108_En_L_Val1_0_0_dy(j, i) = 0
                 ch_Teki1_1_V18_108_En_L_Val1_0_0_dr(j, i) = 0

@@ -45,14 +45,14 @@ Partial Public Class Form1
                     ' past the top or bottom before it is dropped, so a rotated sprite is fully
                     ' out of sight first.
                     If ch_Teki1_1_V18_108_En_L_Val1_0_0_x(i1, i2) <= -130 Or _
-              ch_Teki1_1_V18_108_En_L_Val1_0_0_x(i1, i2) >= B270 + (WG * 2) + 130 Or _
+              ch_Teki1_1_V18_108_En_L_Val1_0_0_x(i1, i2) >= B640 + (WG * 2) + 130 Or _
               ch_Teki1_1_V18_108_En_L_Val1_0_0_y(i1, i2) <= -60 Or _
-              ch_Teki1_1_V18_108_En_L_Val1_0_0_y(i1, i2) >= B480 + 60 Then
+              ch_Teki1_1_V18_108_En_L_Val1_0_0_y(i1, i2) >= B720 + 60 Then
                         ' A retired bullet is parked far to the right of the screen with zero
                         ' speed, which is the same state InitTeki1_1_V18_108_En_R_Val0_0_0 gives
                         ' the right-hand set.
-                        ch_Teki1_1_V18_108_En_L_Val1_0_0_x(i1, i2) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_L_Val1_0_0_y(i1, i2) = (B480 - 10) / 2
+                        ch_Teki1_1_V18_108_En_L_Val1_0_0_x(i1, i2) = B640 + 2550
+                        ch_Teki1_1_V18_108_En_L_Val1_0_0_y(i1, i2) = (B720 - 10) / 2
                         ch_Teki1_1_V18_108_En_L_Val1_0_0_dx(i1, i2) = 0
                         ch_Teki1_1_V18_108_En_L_Val1_0_0_dy(i1, i2) = 0
                         ch_Teki1_1_V18_108_En_L_Val1_0_0_active(i1, i2) = 0
@@ -136,8 +136,8 @@ Partial Public Class Form1
         '初期化
         For iTw1_1 = 0 To 64
             For iTw1_2 = 0 To 107
-                ch_Teki1_1_V18_108_En_R_Val0_0_0_x(iTw1_1, iTw1_2) = B270 + 2550
-                ch_Teki1_1_V18_108_En_R_Val0_0_0_y(iTw1_1, iTw1_2) = (B480 - 10) / 2
+                ch_Teki1_1_V18_108_En_R_Val0_0_0_x(iTw1_1, iTw1_2) = B640 + 2550
+                ch_Teki1_1_V18_108_En_R_Val0_0_0_y(iTw1_1, iTw1_2) = (B720 - 10) / 2
                 ch_Teki1_1_V18_108_En_R_Val0_0_0_dx(iTw1_1, iTw1_2) = 0
                 ch_Teki1_1_V18_108_En_R_Val0_0_0_dy(iTw1_1, iTw1_2) = 0
                 ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(iTw1_1, iTw1_2) = 0
@@ -428,11 +428,11 @@ Partial Public Class Form1
                     ' Bounds are checked after the step, so a bullet is retired in the same step
                     ' that carries it out.
                     If ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i1, i2) <= -130 Or _
-              ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i1, i2) >= B270 + (WG * 2) + 130 Or _
+              ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i1, i2) >= B640 + (WG * 2) + 130 Or _
               ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i1, i2) <= -60 Or _
-              ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i1, i2) >= B480 + 60 Then
-                        ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i1, i2) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i1, i2) = (B480 - 10) / 2
+              ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i1, i2) >= B720 + 60 Then
+                        ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i1, i2) = B640 + 2550
+                        ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i1, i2) = (B720 - 10) / 2
                         ch_Teki1_1_V18_108_En_R_Val0_0_0_dx(i1, i2) = 0
                         ch_Teki1_1_V18_108_En_R_Val0_0_0_dy(i1, i2) = 0
                         ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i1, i2) = 0

@@ -177,10 +177,10 @@ Partial Public Class Form1
 		
 			For i As Integer = 0 To 64
 	    For j As Integer = 0 To 107
-	      ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) = B270+2550
+	      ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) = B640+2550
 	      ' All parked slots share this single point. Slots that Put does not reposition keep it
 	      ' as both their start and their aim origin.
-	      ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) = (B480-10)/2
+	      ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) = (B720-10)/2
 	      ch_Teki1_1_V18_108_En_R_Val1_0_0_dx(i, j) = 0
 	      ch_Teki1_1_V18_108_En_R_Val1_0_0_dy(i, j) = 0
 	      ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(i, j) = 0

@@ -20,17 +20,17 @@ Partial Public Class Form1
                     ' Bullets may travel 130 past either side and 60 past the top or bottom before
                     ' being recycled. Or does not short-circuit, so all four comparisons are
                     ' evaluated.
-                    If ch_Teki1_1_V18_108_En_R_Val1_0_0_x(j, i) <= -130 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_x(j, i) >= B270 + (WG * 2) + 130 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_y(j, i) <= -60 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_y(j, i) >= B480 + 60 Then
+                    If ch_Teki1_1_V18_108_En_R_Val1_0_0_x(j, i) <= -130 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_x(j, i) >= B640 + (WG * 2) + 130 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_y(j, i) <= -60 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_y(j, i) >= B720 + 60 Then
                         ' This is the same parked position the init routine uses for free slots,
                         ' far to the right of the visible area.
-                        ch_Teki1_1_V18_108_En_R_Val1_0_0_x(j, i) = (B270 + (2550))
-                        ch_Teki1_1_V18_108_En_R_Val1_0_0_y(j, i) = (B480 - 10) / 2
+                        ch_Teki1_1_V18_108_En_R_Val1_0_0_x(j, i) = (B640 + (2550))
+                        ch_Teki1_1_V18_108_En_R_Val1_0_0_y(j, i) = (B720 - 10) / 2
                         ch_Teki1_1_V18_108_En_R_Val1_0_0_dx(j, i) = 0
                         ch_Teki1_1_V18_108_En_R_Val1_0_0_dy(j, i) = 0
                         ch_Teki1_1_V18_108_En_R_Val1_0_0_active(j, i) = 0
                     End If
 
-                    ' A bullet parked in this same pass still reaches the test below, at x = B270
+                    ' A bullet parked in this same pass still reaches the test below, at x = B640
                     ' + 2550.
                     If ch_Teki1_1_V18_108_En_R_Val1_0_0_x(j, i) > 0 Then
                         ' If the ship is inactive or already flagged, no test is made.
@@ -101,8 +101,8 @@ Partial Public Class Form1
 
         For j As Integer = 0 To 64
             For i As Integer = 0 To 39
-                ch_Teki1_1_YW_V2_Val0_0_0_x(j, i) = (B270 + (2550))
-                ch_Teki1_1_YW_V2_Val0_0_0_y(j, i) = (B480 - 10) / 2
+                ch_Teki1_1_YW_V2_Val0_0_0_x(j, i) = (B640 + (2550))
+                ch_Teki1_1_YW_V2_Val0_0_0_y(j, i) = (B720 - 10) / 2
                 ch_Teki1_1_YW_V2_Val0_0_0_dx(j, i) = 0
                 ch_Teki1_1_YW_V2_Val0_0_0_dy(j, i) = 0
                 ch_Teki1_1_YW_V2_Val0_0_0_dr(j, i) = 0

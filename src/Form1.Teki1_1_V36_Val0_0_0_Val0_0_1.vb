@@ -115,13 +115,13 @@ Partial Public Class Form1
                     ch_Teki1_1_V36_Val0_0_0_x(i, j) += (ch_Teki1_1_V36_Val0_0_0_dx(i, j)) * (Math.Cos(ch_Teki1_1_V36_Val0_0_0_dr(i, j)))
                     ch_Teki1_1_V36_Val0_0_0_y(i, j) += (ch_Teki1_1_V36_Val0_0_0_dy(i, j)) * (Math.Sin(ch_Teki1_1_V36_Val0_0_0_dr(i, j)))
                     ' A meteor is removed once its position passes 130 beyond the left or right
-                    ' edge of the playfield, whose right edge is B270 + WG * 2, or 60 beyond the
+                    ' edge of the playfield, whose right edge is B640 + WG * 2, or 60 beyond the
                     ' top or bottom.
-                    If ch_Teki1_1_V36_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_V36_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_V36_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V36_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_V36_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_V36_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_V36_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V36_Val0_0_0_y(i, j) >= B720 + 60 Then
                         ' Removed meteors are parked far to the right of the removal bound, at
-                        ' half height; with B480 = 480 the y is 235.
-                        ch_Teki1_1_V36_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V36_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ' half height; with B720 = 720 the y is 355.
+                        ch_Teki1_1_V36_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_V36_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_V36_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V36_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_V36_Val0_0_0_active(i, j) = 0
@@ -155,8 +155,8 @@ Partial Public Class Form1
         For i As Integer = 0 To 64
             For j As Integer = 0 To 35
                 '敵の配列の初期化 :1_0_1（打ち上げ花火）
-                ch_Teki1_1_V36_Val0_0_1_x(i, j) = B270 + 2550
-                ch_Teki1_1_V36_Val0_0_1_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_V36_Val0_0_1_x(i, j) = B640 + 2550
+                ch_Teki1_1_V36_Val0_0_1_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_V36_Val0_0_1_dx(i, j) = 0
                 ch_Teki1_1_V36_Val0_0_1_dy(i, j) = 0
                 ch_Teki1_1_V36_Val0_0_1_dr(i, j) = 0

@@ -236,18 +236,18 @@ Partial Public Class Form1
                     ch_Teki1_1_V36_Val0_0_1_dy(Kazu0, Kazu1) *
                     Math.Sin(ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1))
 
-                    ' The margins are 130 px on the left and right, beyond 0 to B270 + WG*2, and
-                    ' 60 px above and below, beyond 0 to B480. Reaching either edge, inclusive,
+                    ' The margins are 130 px on the left and right, beyond 0 to B640 + WG*2, and
+                    ' 60 px above and below, beyond 0 to B720. Reaching either edge, inclusive,
                     ' removes the bullet.
                     If (ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) <= -130 Or
-                    ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130 Or
+                    ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130 Or
                     ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or
-                    ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) >= B480 + 60) Then
+                    ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) >= B720 + 60) Then
 
                         ' A removed bullet is parked at a fixed point with zero velocity and
                         ' marked free for PutTeki1_1_V36_Val0_0_1 to reuse.
-                        ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = (B720 - 10) / 2
                         ch_Teki1_1_V36_Val0_0_1_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V36_Val0_0_1_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V36_Val0_0_1_active(Kazu0, Kazu1) = 0

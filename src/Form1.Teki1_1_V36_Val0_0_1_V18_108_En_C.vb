@@ -237,11 +237,11 @@ Partial Public Class Form1
         Dim i, j As Integer
         For j = 0 To 64
             For i = 0 To 107
-                ' Every member starts at the same x, 2550 past B270, whatever its row or index.
-                ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) = B270 + 2550
-                ' VB "/" is floating division, so the result keeps its fraction. For example, B480
-                ' = 480 gives y = 235, and B480 = 481 gives 235.5.
-                ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) = (B480 - 10) / 2
+                ' Every member starts at the same x, 2550 past B640, whatever its row or index.
+                ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) = B640 + 2550
+                ' VB "/" is floating division, so the result keeps its fraction. For example, B720
+                ' = 720 gives y = 355, and were it 721 it would give 355.5.
+                ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) = (B720 - 10) / 2
                 ' dx and dy are Integer, unlike x and y, which are Double.
                 ch_Teki1_1_V18_108_En_C_Val0_0_0_dx(j, i) = 0
                 ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(j, i) = 0

@@ -109,14 +109,14 @@ Partial Public Class Form1
                     ' and dy are separate per-axis speeds in pixels per tick.
                     ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) = ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) + ch_Teki1_1_YW_BW_V2_Val0_0_0_dx(ie0, ie1) * Math.Cos(ch_Teki1_1_YW_BW_V2_Val0_0_0_dr(ie0, ie1))
                     ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) = ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) + ch_Teki1_1_YW_BW_V2_Val0_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_YW_BW_V2_Val0_0_0_dr(ie0, ie1))
-                    ' A bullet is retired once it is 330 px beyond 0 or beyond B270 + WG*2
-                    ' horizontally, or 60 px beyond 0 or beyond B480 vertically.
-                    If ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) <= -330 Or ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 330 Or ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+                    ' A bullet is retired once it is 330 px beyond 0 or beyond B640 + WG*2
+                    ' horizontally, or 60 px beyond 0 or beyond B720 vertically.
+                    If ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) <= -330 Or ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 330 Or ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
                         ' The retired slot gets the same parked state that
                         ' InitTeki1_1_YW_BW_V2_Val1_0_0 leaves a slot in: far right, halfway down,
                         ' zero speed, active 0.
-                        ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_active(ie0, ie1) = 0
@@ -238,15 +238,15 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Indexes 65 enemies by 40 bullet slots, so the arrays must already be sized to at least (64,
-    ''' 39) and cnt to at least 64. Every slot is parked at x = B270 + 2550, y = (B480 - 10) / 2,
+    ''' 39) and cnt to at least 64. Every slot is parked at x = B640 + 2550, y = (B720 - 10) / 2,
     ''' inactive, with all counters at zero.
     ''' </summary>
     Private Sub InitTeki1_1_YW_BW_V2_Val1_0_0()
         Dim Kazu0, Kazu1 As Integer
         For Kazu0 = 0 To 64
             For Kazu1 = 0 To 39
-                ch_Teki1_1_YW_BW_V2_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_YW_BW_V2_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_YW_BW_V2_Val1_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_YW_BW_V2_Val1_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                 ch_Teki1_1_YW_BW_V2_Val1_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_YW_BW_V2_Val1_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_YW_BW_V2_Val1_0_0_dr(Kazu0, Kazu1) = 0

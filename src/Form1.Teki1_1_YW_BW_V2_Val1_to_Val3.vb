@@ -29,11 +29,11 @@ Partial Public Class Form1
                     ch_Teki1_1_YW_BW_V2_Val1_0_0_y(ie0, ie1) += ch_Teki1_1_YW_BW_V2_Val1_0_0_dy(ie0, ie1) * Sin(ch_Teki1_1_YW_BW_V2_Val1_0_0_dr(ie0, ie1))
                     ' The margins of 330 px sideways and 60 px vertically let a projectile travel
                     ' well past the edges before its slot is recycled.
-                    If ch_Teki1_1_YW_BW_V2_Val1_0_0_x(ie0, ie1) <= -330.0 Or ch_Teki1_1_YW_BW_V2_Val1_0_0_x(ie0, ie1) >= B270 + WG * 2 + 330 Or ch_Teki1_1_YW_BW_V2_Val1_0_0_y(ie0, ie1) <= -60.0 Or ch_Teki1_1_YW_BW_V2_Val1_0_0_y(ie0, ie1) >= B480 + 60 Then
+                    If ch_Teki1_1_YW_BW_V2_Val1_0_0_x(ie0, ie1) <= -330.0 Or ch_Teki1_1_YW_BW_V2_Val1_0_0_x(ie0, ie1) >= B640 + WG * 2 + 330 Or ch_Teki1_1_YW_BW_V2_Val1_0_0_y(ie0, ie1) <= -60.0 Or ch_Teki1_1_YW_BW_V2_Val1_0_0_y(ie0, ie1) >= B720 + 60 Then
                         ' A freed slot is parked at the same spot Init uses, with zero speed, so
                         ' it stays there until it is spawned again.
-                        ch_Teki1_1_YW_BW_V2_Val1_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_YW_BW_V2_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_YW_BW_V2_Val1_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_YW_BW_V2_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_YW_BW_V2_Val1_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_YW_BW_V2_Val1_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_YW_BW_V2_Val1_0_0_active(ie0, ie1) = 0
@@ -122,8 +122,8 @@ Partial Public Class Form1
             For ie1 = 0 To 39
                 ' Every slot starts parked at the same position Move uses for recycling, inactive
                 ' and with zero speed.
-                ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_YW_BW_V2_Val2_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_YW_BW_V2_Val2_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_YW_BW_V2_Val2_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_YW_BW_V2_Val2_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_YW_BW_V2_Val2_0_0_dr(ie0, ie1) = 0.0
@@ -298,9 +298,9 @@ Partial Public Class Form1
                     ' With dx = dy = 14 from spawn, each tick moves the projectile 14 px along dr.
                     ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) += ch_Teki1_1_YW_BW_V2_Val2_0_0_dx(ie0, ie1) * Cos(ch_Teki1_1_YW_BW_V2_Val2_0_0_dr(ie0, ie1))
                     ch_Teki1_1_YW_BW_V2_Val2_0_0_y(ie0, ie1) += ch_Teki1_1_YW_BW_V2_Val2_0_0_dy(ie0, ie1) * Sin(ch_Teki1_1_YW_BW_V2_Val2_0_0_dr(ie0, ie1))
-                    If ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) <= -330.0 Or ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) >= B270 + WG * 2 + 330 Or ch_Teki1_1_YW_BW_V2_Val2_0_0_y(ie0, ie1) <= -60.0 Or ch_Teki1_1_YW_BW_V2_Val2_0_0_y(ie0, ie1) >= B480 + 60 Then
-                        ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_YW_BW_V2_Val2_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                    If ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) <= -330.0 Or ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) >= B640 + WG * 2 + 330 Or ch_Teki1_1_YW_BW_V2_Val2_0_0_y(ie0, ie1) <= -60.0 Or ch_Teki1_1_YW_BW_V2_Val2_0_0_y(ie0, ie1) >= B720 + 60 Then
+                        ch_Teki1_1_YW_BW_V2_Val2_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_YW_BW_V2_Val2_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_YW_BW_V2_Val2_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_YW_BW_V2_Val2_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_YW_BW_V2_Val2_0_0_active(ie0, ie1) = 0
@@ -379,8 +379,8 @@ Partial Public Class Form1
         '敵の初期化
         For ie0 = 0 To 64
             For ie1 = 0 To 39
-                ch_Teki1_1_YW_BW_V2_Val3_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_YW_BW_V2_Val3_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_YW_BW_V2_Val3_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_YW_BW_V2_Val3_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_YW_BW_V2_Val3_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_YW_BW_V2_Val3_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_YW_BW_V2_Val3_0_0_dr(ie0, ie1) = 0.0

@@ -152,9 +152,9 @@ Partial Public Class Form1
                     ' A bullet is retired once it is 330 pixels beyond either side or 60 pixels
                     ' above or below the playfield. It is parked at the same spot Init uses, with
                     ' zero speed.
-                    If ch_Teki1_1_YW_BW_V2_Val3_0_0_x(i, j) <= -330 Or ch_Teki1_1_YW_BW_V2_Val3_0_0_x(i, j) >= B270 + (WG * 2) + 330 Or ch_Teki1_1_YW_BW_V2_Val3_0_0_y(i, j) <= -60 Or ch_Teki1_1_YW_BW_V2_Val3_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_YW_BW_V2_Val3_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_YW_BW_V2_Val3_0_0_y(i, j) = ((B480 - 10) / 2)
+                    If ch_Teki1_1_YW_BW_V2_Val3_0_0_x(i, j) <= -330 Or ch_Teki1_1_YW_BW_V2_Val3_0_0_x(i, j) >= B640 + (WG * 2) + 330 Or ch_Teki1_1_YW_BW_V2_Val3_0_0_y(i, j) <= -60 Or ch_Teki1_1_YW_BW_V2_Val3_0_0_y(i, j) >= B720 + 60 Then
+                        ch_Teki1_1_YW_BW_V2_Val3_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_YW_BW_V2_Val3_0_0_y(i, j) = ((B720 - 10) / 2)
                         ch_Teki1_1_YW_BW_V2_Val3_0_0_dx(i, j) = 0
                         ch_Teki1_1_YW_BW_V2_Val3_0_0_dy(i, j) = 0
                         ch_Teki1_1_YW_BW_V2_Val3_0_0_active(i, j) = 0
@@ -242,8 +242,8 @@ Partial Public Class Form1
 
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) = ((B480 - 10) / 2)
+                ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) = ((B720 - 10) / 2)
                 ch_Teki1_1_YW_BW_V2_Val4_0_0_dx(i, j) = 0
                 ch_Teki1_1_YW_BW_V2_Val4_0_0_dy(i, j) = 0
                 ch_Teki1_1_YW_BW_V2_Val4_0_0_dr(i, j) = 0
@@ -380,9 +380,9 @@ Partial Public Class Form1
                     End If
                     ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) += ch_Teki1_1_YW_BW_V2_Val4_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_YW_BW_V2_Val4_0_0_dr(i, j))
                     ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) += ch_Teki1_1_YW_BW_V2_Val4_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_YW_BW_V2_Val4_0_0_dr(i, j))
-                    If ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) <= -330 Or ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) >= B270 + (WG * 2) + 330 Or ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) <= -60 Or ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) = ((B480 - 10) / 2)
+                    If ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) <= -330 Or ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) >= B640 + (WG * 2) + 330 Or ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) <= -60 Or ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) >= B720 + 60 Then
+                        ch_Teki1_1_YW_BW_V2_Val4_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_YW_BW_V2_Val4_0_0_y(i, j) = ((B720 - 10) / 2)
                         ch_Teki1_1_YW_BW_V2_Val4_0_0_dx(i, j) = 0
                         ch_Teki1_1_YW_BW_V2_Val4_0_0_dy(i, j) = 0
                         ch_Teki1_1_YW_BW_V2_Val4_0_0_active(i, j) = 0

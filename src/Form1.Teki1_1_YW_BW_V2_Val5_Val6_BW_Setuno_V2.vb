@@ -22,8 +22,8 @@ Partial Public Class Form1
         For Kazu0 As Integer = 0 To 64
             For Kazu1 As Integer = 0 To 39
                 ' Free slots wait at this parked point until they are spawned.
-                ch_Teki1_1_YW_BW_V2_Val5_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_YW_BW_V2_Val5_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_YW_BW_V2_Val5_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_YW_BW_V2_Val5_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 
                 ch_Teki1_1_YW_BW_V2_Val5_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_YW_BW_V2_Val5_0_0_dy(Kazu0, Kazu1) = 0
@@ -178,11 +178,11 @@ Partial Public Class Form1
                     ch_Teki1_1_YW_BW_V2_Val5_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_YW_BW_V2_Val5_0_0_dy(Kazu0, Kazu1) * System.Math.Sin(ch_Teki1_1_YW_BW_V2_Val5_0_0_dr(Kazu0, Kazu1))
 
                     '画面から外れた弾を消す
-                    If ch_Teki1_1_YW_BW_V2_Val5_0_0_x(Kazu0, Kazu1) <= -330 Or ch_Teki1_1_YW_BW_V2_Val5_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 330 Or ch_Teki1_1_YW_BW_V2_Val5_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_YW_BW_V2_Val5_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+                    If ch_Teki1_1_YW_BW_V2_Val5_0_0_x(Kazu0, Kazu1) <= -330 Or ch_Teki1_1_YW_BW_V2_Val5_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 330 Or ch_Teki1_1_YW_BW_V2_Val5_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_YW_BW_V2_Val5_0_0_y(Kazu0, Kazu1) >= B720 + 60 Then
                         ' A shot more than 330 pixels past either side, or 60 pixels above or
                         ' below the screen, is parked and freed for reuse.
-                        ch_Teki1_1_YW_BW_V2_Val5_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_YW_BW_V2_Val5_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_YW_BW_V2_Val5_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_YW_BW_V2_Val5_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 
                         ch_Teki1_1_YW_BW_V2_Val5_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_YW_BW_V2_Val5_0_0_dy(Kazu0, Kazu1) = 0
@@ -247,8 +247,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_YW_BW_V2_Val6_0_0()
         For Kazu0 As Integer = 0 To 64
             For Kazu1 As Integer = 0 To 39
-                ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 
                 ch_Teki1_1_YW_BW_V2_Val6_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_YW_BW_V2_Val6_0_0_dy(Kazu0, Kazu1) = 0
@@ -373,9 +373,9 @@ Partial Public Class Form1
                     ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_YW_BW_V2_Val6_0_0_dy(Kazu0, Kazu1) * System.Math.Sin(ch_Teki1_1_YW_BW_V2_Val6_0_0_dr(Kazu0, Kazu1))
 
                     '画面から外れた弾を消す
-                    If ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) <= -330 Or ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 330 Or ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                    If ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) <= -330 Or ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 330 Or ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) >= B720 + 60 Then
+                        ch_Teki1_1_YW_BW_V2_Val6_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_YW_BW_V2_Val6_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 
                         ch_Teki1_1_YW_BW_V2_Val6_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_YW_BW_V2_Val6_0_0_dy(Kazu0, Kazu1) = 0
@@ -431,8 +431,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_BW_Setuno_V2_Val0_0_0()
         For Kazu0 As Integer = 0 To 64
             For Kazu1 As Integer = 0 To 39
-                ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 
                 ch_Teki1_1_BW_Setuno_V2_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val0_0_0_dy(Kazu0, Kazu1) = 0

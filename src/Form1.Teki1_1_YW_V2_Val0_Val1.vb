@@ -154,12 +154,12 @@ Partial Public Class Form1
                     ' Removal margins are wide at the sides (330) and narrow at top and bottom
                     ' (60). Curving bullets can travel up to 330 past the sides before they are
                     ' culled.
-                    If (Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) <= -330 Or Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 330 Or Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) <= -60 Or Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) >= B480 + 60) Then
+                    If (Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) <= -330 Or Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 330 Or Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) <= -60 Or Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) >= B720 + 60) Then
                         ' A removed bullet is parked at the same position the Val1 group's init
                         ' uses, with zero speed and active 0. The hit test below still runs this
                         ' tick, using the parked position.
-                        Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        Me.ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        Me.ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         Me.ch_Teki1_1_YW_V2_Val0_0_0_dx(ie0, ie1) = 0
                         Me.ch_Teki1_1_YW_V2_Val0_0_0_dy(ie0, ie1) = 0
                         Me.ch_Teki1_1_YW_V2_Val0_0_0_active(ie0, ie1) = 0
@@ -359,8 +359,8 @@ Partial Public Class Form1
             For ie1 = 0 To 39
                 ' This is the same parked position the Val0 group uses when a bullet leaves the
                 ' play area.
-                Me.ch_Teki1_1_YW_V2_Val1_0_0_x(ie0, ie1) = B270 + 2550
-                Me.ch_Teki1_1_YW_V2_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                Me.ch_Teki1_1_YW_V2_Val1_0_0_x(ie0, ie1) = B640 + 2550
+                Me.ch_Teki1_1_YW_V2_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 Me.ch_Teki1_1_YW_V2_Val1_0_0_dx(ie0, ie1) = 0
                 Me.ch_Teki1_1_YW_V2_Val1_0_0_dy(ie0, ie1) = 0
                 Me.ch_Teki1_1_YW_V2_Val1_0_0_dr(ie0, ie1) = 0

@@ -235,13 +235,13 @@ Partial Public Class Form1
                     End If
                     ch_Teki1_1_YW_V2_Val1_0_0_x(i0, i1) += ch_Teki1_1_YW_V2_Val1_0_0_dx(i0, i1) * Math.Cos(ch_Teki1_1_YW_V2_Val1_0_0_dr(i0, i1))
                     ch_Teki1_1_YW_V2_Val1_0_0_y(i0, i1) += ch_Teki1_1_YW_V2_Val1_0_0_dy(i0, i1) * Math.Sin(ch_Teki1_1_YW_V2_Val1_0_0_dr(i0, i1))
-                    ' A bullet retires once it is more than 330 past either side of the B270 +
-                    ' 2*WG width, or more than 60 past the top or bottom of B480.
-                    If ch_Teki1_1_YW_V2_Val1_0_0_x(i0, i1) <= -330 Or ch_Teki1_1_YW_V2_Val1_0_0_x(i0, i1) >= B270 + WG * 2 + 330 Or ch_Teki1_1_YW_V2_Val1_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_YW_V2_Val1_0_0_y(i0, i1) >= B480 + 60 Then
-                        ' Retired slots are parked far to the right with zero speed. With B480 =
+                    ' A bullet retires once it is more than 330 past either side of the B640 +
+                    ' 2*WG width, or more than 60 past the top or bottom of B720.
+                    If ch_Teki1_1_YW_V2_Val1_0_0_x(i0, i1) <= -330 Or ch_Teki1_1_YW_V2_Val1_0_0_x(i0, i1) >= B640 + WG * 2 + 330 Or ch_Teki1_1_YW_V2_Val1_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_YW_V2_Val1_0_0_y(i0, i1) >= B720 + 60 Then
+                        ' Retired slots are parked far to the right with zero speed. With B720 =
                         ' 480 the parked y is 235.
-                        ch_Teki1_1_YW_V2_Val1_0_0_x(i0, i1) = B270 + 15 * 170
-                        ch_Teki1_1_YW_V2_Val1_0_0_y(i0, i1) = (B480 - 10) / 2
+                        ch_Teki1_1_YW_V2_Val1_0_0_x(i0, i1) = B640 + 15 * 170
+                        ch_Teki1_1_YW_V2_Val1_0_0_y(i0, i1) = (B720 - 10) / 2
                         ch_Teki1_1_YW_V2_Val1_0_0_dx(i0, i1) = 0
                         ch_Teki1_1_YW_V2_Val1_0_0_dy(i0, i1) = 0
                         ch_Teki1_1_YW_V2_Val1_0_0_active(i0, i1) = 0

@@ -136,10 +136,10 @@ Partial Public Class Form1
         ' The arrays must already be sized to at least 65 by 40, or this loop throws.
         For ie0 = 0 To 64
             For ie1 = 0 To 39
-                ' Idle shots are parked 2550 beyond B270 in x. For y, a B480 of 480 would give
-                ' 235.
-                ch_Teki1_1_YW_V2_Val2_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_YW_V2_Val2_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ' Idle shots are parked 2550 beyond B640 in x. For y, B720 = 720 gives
+                ' 355.
+                ch_Teki1_1_YW_V2_Val2_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_YW_V2_Val2_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_YW_V2_Val2_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_YW_V2_Val2_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_YW_V2_Val2_0_0_dr(ie0, ie1) = 0

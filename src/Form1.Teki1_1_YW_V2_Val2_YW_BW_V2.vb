@@ -112,14 +112,14 @@ Partial Public Class Form1
                     ' The allowed area reaches 330 past each side horizontally and 60 past the top
                     ' and bottom. A bullet is dropped once it crosses any one of these bounds.
                     If ch_Teki1_1_YW_V2_Val2_0_0_x(Kazu0, Kazu1) <= -330 Or
-                       ch_Teki1_1_YW_V2_Val2_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 330 Or
+                       ch_Teki1_1_YW_V2_Val2_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 330 Or
                        ch_Teki1_1_YW_V2_Val2_0_0_y(Kazu0, Kazu1) <= -60 + 0 Or
-                       ch_Teki1_1_YW_V2_Val2_0_0_y(Kazu0, Kazu1) >= B480 + 60 - 0 Then
+                       ch_Teki1_1_YW_V2_Val2_0_0_y(Kazu0, Kazu1) >= B720 + 60 - 0 Then
                         ' A dropped bullet is parked at the same coordinates
                         ' InitTeki1_1_YW_BW_V2_Val0_0_0 uses, with zero speed and active = 0. Both
                         ' loops then skip it until active is set back to 1.
-                        ch_Teki1_1_YW_V2_Val2_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_YW_V2_Val2_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_YW_V2_Val2_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_YW_V2_Val2_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                         ch_Teki1_1_YW_V2_Val2_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_YW_V2_Val2_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_YW_V2_Val2_0_0_active(Kazu0, Kazu1) = 0
@@ -364,8 +364,8 @@ Partial Public Class Form1
 
         For Kazu0 = 0 To 64
             For Kazu1 = 0 To 39
-                ch_Teki1_1_YW_BW_V2_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_YW_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_YW_BW_V2_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_YW_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                 ch_Teki1_1_YW_BW_V2_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_YW_BW_V2_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_YW_BW_V2_Val0_0_0_dr(Kazu0, Kazu1) = 0

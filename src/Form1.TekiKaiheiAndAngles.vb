@@ -285,13 +285,13 @@ Partial Public Class Form1
 
     Private Sub Tama1_1_KakuDo2(ByVal ti1_1 As Integer)
         'Rot1_2も状況カウンターの代わりに使っている
-        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B480 + 60 Then
+        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B720 + 60 Then
 
             '角度を変化
             ch_Teki1_1_Rot1_1(ti1_1) = ch_Teki1_1_Rot1_1(ti1_1) + 1
             ' Rot1_1 runs 1 to 360 and resets at 361, so one cycle is 361 calls. Rot1_2 climbs to
             ' +90 at call 90, returns to its start at 180, falls to -90 at 270 and is back at its
-            ' start at 360. The upper Py limit depends on B480, so B480 must be set before this
+            ' start at 360. The upper Py limit depends on B720, so B720 must be set before this
             ' runs.
             If ch_Teki1_1_Rot1_1(ti1_1) >= 1 And ch_Teki1_1_Rot1_1(ti1_1) <= 90 Then ch_Teki1_1_Rot1_2(ti1_1) = ch_Teki1_1_Rot1_2(ti1_1) + 1
             If ch_Teki1_1_Rot1_1(ti1_1) >= 91 And ch_Teki1_1_Rot1_1(ti1_1) <= 180 Then ch_Teki1_1_Rot1_2(ti1_1) = ch_Teki1_1_Rot1_2(ti1_1) - 1
@@ -306,7 +306,7 @@ Partial Public Class Form1
 
     Private Sub Enkei1_1_KakuDo2(ByVal ti1_1 As Integer)
         'Rot1_3も状況カウンターの代わりに使っている
-        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B480 + 60 Then
+        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B720 + 60 Then
 
             '角度を変化
             ch_Teki1_1_Rot1_3(ti1_1) = ch_Teki1_1_Rot1_3(ti1_1) + 1
@@ -333,9 +333,9 @@ Partial Public Class Form1
 
             ch_Teki1_1_Px(ti1_1) = 3550
             ' Uses "/" so the half is computed as a Double and rounded back to Integer with
-            ' banker's rounding: B270 = 271 and WG = 0 give 241 / 2 = 120.5, stored as 120. B270 =
-            ' 270 gives exactly 120.
-            ch_Teki1_1_Py(ti1_1) = (B270 - 30) / 2 + WG
+            ' banker's rounding: were B640 271, with WG = 0 it would give 241 / 2 = 120.5, stored as
+            ' 120. B640 = 640 gives exactly 305.
+            ch_Teki1_1_Py(ti1_1) = (B640 - 30) / 2 + WG
             'ハリヤマの死んだ時のキラキラアニメ
             If m_Back_No >= 1 And m_Back_No <= 7 Then
                 ' Shot timers are cleared only on stages 1 to 7 and only for slots 0 to 9. Other

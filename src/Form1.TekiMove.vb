@@ -13,12 +13,12 @@ Partial Public Class Form1
         If ch_Teki1_1_Active(ti1_1) = 1 Then
 
             '---------------------------------------------------------------- 大きく上下しながら前進
-            If ch_Teki1_1_Py(ti1_1) >= 30 And ch_Teki1_1_Py(ti1_1) <= B480 + 600 Then
+            If ch_Teki1_1_Py(ti1_1) >= 30 And ch_Teki1_1_Py(ti1_1) <= B720 + 600 Then
 
                 ' BkfCt is bumped before it is read, so it takes the values 1..20 and is cleared
                 ' on the frame it reaches 20. BkfCnt rises by 1 for 10 frames and then falls by 1
                 ' for 10 frames: it peaks at +10 and is back where it started every 20 frames.
-                ' This runs only while Py is between 30 and B480 + 600, and B480 + 600 is also the
+                ' This runs only while Py is between 30 and B720 + 600, and B720 + 600 is also the
                 ' y value at which the slot is removed.
                 If ch_Teki1_1_BkfCt1_1(ti1_1) >= 0 And ch_Teki1_1_BkfCt1_1(ti1_1) <= 20 Then
                     ch_Teki1_1_BkfCt1_1(ti1_1) = ch_Teki1_1_BkfCt1_1(ti1_1) + 1
@@ -639,10 +639,10 @@ Partial Public Class Form1
                 If ti1_1 >= 0 And ti1_1 <= 3 Then
 
 
-                    ' The sway counter runs only while Py is between -460 and B480 + 160. Outside
+                    ' The sway counter runs only while Py is between -460 and B720 + 160. Outside
                     ' that band Mr is left unchanged, but the move below still applies every
                     ' frame.
-                    If ch_Teki1_1_Py(ti1_1) >= -460 And ch_Teki1_1_Py(ti1_1) <= B480 + 160 Then
+                    If ch_Teki1_1_Py(ti1_1) >= -460 And ch_Teki1_1_Py(ti1_1) <= B720 + 160 Then
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 121 Then
                             ch_Teki1_1_Mrt1_1(ti1_1) = ch_Teki1_1_Mrt1_1(ti1_1) + 1
                         End If
@@ -913,7 +913,7 @@ Partial Public Class Form1
 
                     ' This uses the same band-limited sway as the H1 slots: -90, +180, -90 over a
                     ' 121-frame cycle, for a net of 0.
-                    If ch_Teki1_1_Py(ti1_1) >= -460 And ch_Teki1_1_Py(ti1_1) <= B480 + 160 Then
+                    If ch_Teki1_1_Py(ti1_1) >= -460 And ch_Teki1_1_Py(ti1_1) <= B720 + 160 Then
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 121 Then
                             ch_Teki1_1_Mrt1_1(ti1_1) = ch_Teki1_1_Mrt1_1(ti1_1) + 1
                         End If
@@ -1061,14 +1061,14 @@ Partial Public Class Form1
 
             '----------------------------------------------------------------後処理 画面の外に出たら消去
             If ch_Teki1_1_Px(ti1_1) <= WG - 730 Or _
-               ch_Teki1_1_Px(ti1_1) >= WG + B270 + 700 Or _
+               ch_Teki1_1_Px(ti1_1) >= WG + B640 + 700 Or _
                ch_Teki1_1_Py(ti1_1) <= -2600 Or _
-               ch_Teki1_1_Py(ti1_1) >= B480 + 600 _
+               ch_Teki1_1_Py(ti1_1) >= B720 + 600 _
                 Then
                 ' The slot is parked and made inactive before the contact test runs. Clearing
                 ' Active does not skip the rest of this frame, so a slot removed here is still
-                ' tested for contact, at its parked position (B270 - 30) / 2, Er6550.
-                ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2
+                ' tested for contact, at its parked position (B640 - 30) / 2, Er6550.
+                ch_Teki1_1_Px(ti1_1) = (B640 - 30) / 2
                 ch_Teki1_1_Py(ti1_1) = Er6550
                 ch_Teki1_1_Active(ti1_1) = 0
             End If

@@ -14,7 +14,7 @@ Partial Public Class Form1
         If m_GameTime >= -599 And m_GameTime <= 0 Then
 
             Using gs As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                gs.DrawImage(Me.PicGameSelect00.Image, WG, 0, B270, B480)
+                gs.DrawImage(Me.PicGameSelect00.Image, WG, 0, B640, B720)
                 ' The cursor box is 92 x 44 (1871-1779 by 563-519). m_Boss_Game_On selects one of two
                 ' positions, and any value other than 0 or 1 draws no cursor.
                 If m_Boss_Game_On = 0 Then gs.DrawImage(Me.PicGameSelect01.Image, WG + 481, 459, (1871 - 1779), 563 - 519)
@@ -30,12 +30,12 @@ Partial Public Class Form1
         ' frame is drawn throughout -799..-600.
         If m_GameTime >= -799 And m_GameTime <= -700 Then
             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                gCanvas.DrawImage(Me.PicPlay_Text_0_0.Image, WG, 0, B270, B480)
+                gCanvas.DrawImage(Me.PicPlay_Text_0_0.Image, WG, 0, B640, B720)
             End Using
         End If
         If m_GameTime >= -699 And m_GameTime <= -600 Then
             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                gCanvas.DrawImage(Me.PicPlay_Text_0_1.Image, WG, 0, B270, B480)
+                gCanvas.DrawImage(Me.PicPlay_Text_0_1.Image, WG, 0, B640, B720)
             End Using
         End If
 
@@ -45,12 +45,12 @@ Partial Public Class Form1
         ' These windows cover -999..-800, directly after the title ends at -1000.
         If m_GameTime >= -999 And m_GameTime <= -900 Then
             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                gCanvas.DrawImage(Me.PicStart_Text_0_0.Image, WG, 0, B270, B480)
+                gCanvas.DrawImage(Me.PicStart_Text_0_0.Image, WG, 0, B640, B720)
             End Using
         End If
         If m_GameTime >= -899 And m_GameTime <= -800 Then
             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                gCanvas.DrawImage(Me.PicStart_Text_0_1.Image, WG, 0, B270, B480)
+                gCanvas.DrawImage(Me.PicStart_Text_0_1.Image, WG, 0, B640, B720)
             End Using
         End If
 
@@ -61,7 +61,7 @@ Partial Public Class Form1
         ' are drawn over a cleared frame.
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                gCanvas.FillRectangle(Brushes.Black, 0, 0, B1280, B480)
+                gCanvas.FillRectangle(Brushes.Black, 0, 0, B1280, B720)
             End Using
         End If
         ' The spin-in lasts 37 ticks. With t = m_GameTime + 1200 the rotation is 10*t degrees, so
@@ -77,27 +77,27 @@ Partial Public Class Form1
             g.Transform = tranmat2
             ' The left edge moves right 8.85 per tick while the width shrinks by 17.7, twice that,
             ' so the image shrinks toward a fixed centre line. At t = 36: x = CInt(318.6) = 319, y
-            ' = 0, width = B1280 - 637.2 rounded, height = B480*2 - 720.
-            g.DrawImage(Img00, CInt(0 + 8.85 * (m_GameTime + 1200)), CInt(-360 + 10 * (m_GameTime + 1200)), CInt(B1280 - 17.7 * (m_GameTime + 1200)), B480 * 2 - 20 * (m_GameTime + 1200))
+            ' = 0, width = B1280 - 637.2 rounded, height = B720*2 - 720.
+            g.DrawImage(Img00, CInt(0 + 8.85 * (m_GameTime + 1200)), CInt(-360 + 10 * (m_GameTime + 1200)), CInt(B1280 - 17.7 * (m_GameTime + 1200)), B720 * 2 - 20 * (m_GameTime + 1200))
             g.Dispose()
             tranmat2.Dispose()
         End If
         If m_GameTime >= -1163 And m_GameTime <= -1000 Then
             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                gCanvas.DrawImage(Img00, WG, 0, B270, B480)
+                gCanvas.DrawImage(Img00, WG, 0, B640, B720)
             End Using
         End If
 
     End Sub
     ''' <summary>
-    ''' Copies only the two side strips, 0..WG and from WG + B270, at 1:1 because source and
-    ''' destination rectangles match. The central B270-wide column is left as drawn.
+    ''' Copies only the two side strips, 0..WG and from WG + B640, at 1:1 because source and
+    ''' destination rectangles match. The central B640-wide column is left as drawn.
     ''' </summary>
     Private Sub DisplayTitle00_Kabegami00(ByVal CanvasWork As System.Drawing.Bitmap, ByVal Img00 As System.Drawing.Image)
 
         Using gk As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-            gk.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-            gk.DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+            gk.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B720)), New Rectangle(New Point(0, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
+            gk.DrawImage(Img00, New Rectangle(New Point(WG + B640, 0), New Size(WG, B720)), New Rectangle(New Point(WG + B640, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
         End Using
 
     End Sub
@@ -111,10 +111,10 @@ Partial Public Class Form1
             If m_Kabegami00_On = 1 Then
                 DisplayTitle00_Kabegami00(CanvasWork, Me.PicKabegami00.Image)
             Else
-                ' This fill uses fixed coordinates 0 and 960 with width 320, not WG and B270.
+                ' This fill uses fixed coordinates 0 and 960 with width 320, not WG and B640.
                 Using gf As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                    gf.FillRectangle(Brushes.Black, 0, 0, 320, B480)
-                    gf.FillRectangle(Brushes.Black, 960, 0, 320, B480)
+                    gf.FillRectangle(Brushes.Black, 0, 0, 320, B720)
+                    gf.FillRectangle(Brushes.Black, 960, 0, 320, B720)
                 End Using
             End If
         End If
@@ -128,18 +128,18 @@ Partial Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' This draws the side strips twice, at ch_Back0_0_0_Py - B480 and at ch_Back0_0_0_Py, so the
-    ''' two copies stack with no seam. For example, Py = 100 covers 100 - B480 to 100 and 100 to 100
-    ''' + B480. The strips are fully covered only while Py stays between 0 and B480.
+    ''' This draws the side strips twice, at ch_Back0_0_0_Py - B720 and at ch_Back0_0_0_Py, so the
+    ''' two copies stack with no seam. For example, Py = 100 covers 100 - B720 to 100 and 100 to 100
+    ''' + B720. The strips are fully covered only while Py stays between 0 and B720.
     ''' </summary>
     Private Sub Display_Ptn_Back_Wide_0_0(ByVal CanvasWork As System.Drawing.Bitmap, ByVal Img00 As System.Drawing.Image)
 
         Using gb As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-            gb.DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py - B480), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-            gb.DrawImage(Img00, New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py - B480), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+            gb.DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py - B720), New Size(WG, B720)), New Rectangle(New Point(0, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
+            gb.DrawImage(Img00, New Rectangle(New Point(WG + B640, ch_Back0_0_0_Py - B720), New Size(WG, B720)), New Rectangle(New Point(WG + B640, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
 
-            gb.DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-            gb.DrawImage(Img00, New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+            gb.DrawImage(Img00, New Rectangle(New Point(0, ch_Back0_0_0_Py), New Size(WG, B720)), New Rectangle(New Point(0, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
+            gb.DrawImage(Img00, New Rectangle(New Point(WG + B640, ch_Back0_0_0_Py), New Size(WG, B720)), New Rectangle(New Point(WG + B640, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
         End Using
 
     End Sub
@@ -170,8 +170,8 @@ Partial Public Class Form1
                 End If
             Else
                 Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                    gCanvas.FillRectangle(Brushes.Black, 0, 0, 320, B480)
-                    gCanvas.FillRectangle(Brushes.Black, 960, 0, 320, B480)
+                    gCanvas.FillRectangle(Brushes.Black, 0, 0, 320, B720)
+                    gCanvas.FillRectangle(Brushes.Black, 960, 0, 320, B720)
                 End Using
             End If
         End If

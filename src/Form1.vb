@@ -15,12 +15,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The values decide the sizes, not the names: B480 holds 720 and B270 holds 640. CanvasWork
-    ''' below takes its width from B1280 and its height from B480.
+    ''' CanvasWork below takes its width from B1280 and its height from B720.
     ''' </summary>
     Dim B1280 As Integer = 1280
-    Dim B480 As Integer = 720
-    Dim B270 As Integer = 640
+    Dim B720 As Integer = 720
+    Dim B640 As Integer = 640
     ''' <summary>
     ''' ch_Back0_0_0_Dx further down copies this value during construction. Keep this declaration
     ''' above that one, or the copy would see 0.
@@ -31,12 +30,12 @@ Partial Public Class Form1
     Dim HG768 As Integer = 768
     ''' <summary>
     ''' Visual Basic runs field initializers in the order they are written, and before the
-    ''' constructor body. B1280 and B480 must therefore stay declared above this line. If they were
+    ''' constructor body. B1280 and B720 must therefore stay declared above this line. If they were
     ''' moved below it, they would still be 0 here, and Bitmap would throw ArgumentException for a
     ''' zero size. With the current values the canvas is 1280 by 720. At the default 32 bits per
     ''' pixel that is 1280 × 720 × 4 = 3,686,400 bytes.
     ''' </summary>
-    Public CanvasWork As New Bitmap(B1280, B480)
+    Public CanvasWork As New Bitmap(B1280, B720)
     ''' <summary>
     ''' A Dim field at class level is Private. Only Form1, including its other partial files, can
     ''' reach it, unlike the Public fields such as CanvasWork and the scores.
