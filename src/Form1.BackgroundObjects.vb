@@ -224,9 +224,7 @@ Partial Public Class Form1
                 Call PutTeki1_1p(19, WG + ((B640 - 30) / 2) + 235, -200, 3, 3)
 
                 Call PutTeki1_1p(24, WG + ((B640 - 30) / 2) - 92, -200, 3, 3)
-                ' Slot 29 here comes from the cloud MAX constant, not a literal. Changing that
-                ' constant also moves this enemy to another slot.
-                Call PutTeki1_1p(ch_Back1_0_0_Obj00_MAX, WG + ((B640 - 30) / 2) + 92, -200, 3, 3)
+                Call PutTeki1_1p(29, WG + ((B640 - 30) / 2) + 92, -200, 3, 3)
 
             End If
 

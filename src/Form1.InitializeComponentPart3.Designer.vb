@@ -279,7 +279,7 @@ Partial Public Class Form1
         Me.PicJiki3_Bfr00_Shot01.Name = "PicJiki3_Bfr00_Shot01"
         Me.PicJiki3_Bfr00_Shot01.Size = New System.Drawing.Size(16, 18)
         Me.PicJiki3_Bfr00_Shot01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicJiki3_Bfr00_Shot01.TabIndex = ch_Back1_0_0_Obj00_MAX
+        Me.PicJiki3_Bfr00_Shot01.TabIndex = 29
         Me.PicJiki3_Bfr00_Shot01.TabStop = False
         Me.PicJiki3_Bfr00_Shot01.Visible = False
         '

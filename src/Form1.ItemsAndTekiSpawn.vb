@@ -67,7 +67,7 @@ Partial Public Class Form1
                                 ch_Item1_1_x(iwk1, iwk2) = ch_Teki1_1_Px(iwk1) + 15 + ch_Back1_0_0_Obj00_Rt1_2
                                 ch_Item1_1_y(iwk1, iwk2) = ch_Teki1_1_Py(iwk1) + 15
                             End If
-                            If (iwk1 >= 10 And iwk1 <= 14) Or (iwk1 >= 25 And iwk1 <= ch_Back1_0_0_Obj00_MAX) Then
+                            If (iwk1 >= 10 And iwk1 <= 14) Or (iwk1 >= 25 And iwk1 <= 29) Then
                                 ch_Item1_1_x(iwk1, iwk2) = ch_Teki1_1_Px(iwk1) + 15 - ch_Back1_0_0_Obj00_Rt1_2
                                 ch_Item1_1_y(iwk1, iwk2) = ch_Teki1_1_Py(iwk1) + 15
                             End If
@@ -104,7 +104,7 @@ Partial Public Class Form1
                                 ch_Item1_1_x(iwk1, iwk2) = ch_Teki1_1_Px(iwk1) + 15 + ch_Back1_0_0_Obj00_Rt1_2
                                 ch_Item1_1_y(iwk1, iwk2) = ch_Teki1_1_Py(iwk1) + 15
                             End If
-                            If (iwk1 >= 20 And iwk1 <= ch_Back1_0_0_Obj00_MAX) Then
+                            If (iwk1 >= 20 And iwk1 <= 29) Then
                                 ch_Item1_1_x(iwk1, iwk2) = ch_Teki1_1_Px(iwk1) + 15 - ch_Back1_0_0_Obj00_Rt1_2
                                 ch_Item1_1_y(iwk1, iwk2) = ch_Teki1_1_Py(iwk1) + 15
                             End If

@@ -42,7 +42,7 @@ Partial Public Class Form1
 						If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
 							Dim gw As Graphics
 							gw = Graphics.FromImage(CanvasWork)
-							gw.DrawImage(PicShot1_0_Stf00.Image, ch_Jiki1_1_Px - 2 * 3, ch_Jiki1_1_Py - ch_Back1_0_0_Obj00_MAX, 62, 38)
+							gw.DrawImage(PicShot1_0_Stf00.Image, ch_Jiki1_1_Px - 2 * 3, ch_Jiki1_1_Py - 29, 62, 38)
 							gw.Dispose()
 							ch_Jiki1_1_Shot1_1_Stf(i) = 0
 						End If
@@ -116,7 +116,7 @@ Partial Public Class Form1
 						If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
 							Dim gw As Graphics
 							gw = Graphics.FromImage(CanvasWork)
-							gw.DrawImage(PicShot3_0_Stf00.Image, CInt(ch_Jiki1_1_Px - 14 / 2), ch_Jiki1_1_Py - ch_Back1_0_0_Obj00_MAX, 64, 38)
+							gw.DrawImage(PicShot3_0_Stf00.Image, CInt(ch_Jiki1_1_Px - 14 / 2), ch_Jiki1_1_Py - 29, 64, 38)
 							gw.Dispose()
 							ch_Jiki1_1_Shot1_1_Stf(i) = 0
 						End If
@@ -154,7 +154,7 @@ Partial Public Class Form1
 						If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
 							Dim gw As Graphics
 							gw = Graphics.FromImage(CanvasWork)
-							gw.DrawImage(PicShot4_0_Stf00.Image, CInt(ch_Jiki1_1_Px - 28 / 2), ch_Jiki1_1_Py - ch_Back1_0_0_Obj00_MAX, 78, 68)
+							gw.DrawImage(PicShot4_0_Stf00.Image, CInt(ch_Jiki1_1_Px - 28 / 2), ch_Jiki1_1_Py - 29, 78, 68)
 							gw.Dispose()
 							ch_Jiki1_1_Shot1_1_Stf(i) = 0
 						End If

@@ -636,9 +636,7 @@ Partial Public Class Form1
                     ' Stage 2 scans enemy slots 0-64, but only slots named in a branch below are
                     ' tested. Each enemy box is 30 wide and 60 tall from (Px, Py). It is shifted
                     ' right by ch_Back1_0_0_Obj00_Rt1_2 for 0-9 and 20-24, left by it for 10-19
-                    ' and from 25 up to ch_Back1_0_0_Obj00_MAX, and not shifted for 30-57. If
-                    ' ch_Back1_0_0_Obj00_MAX is 30 or more, those slots get both a shifted and an
-                    ' unshifted test, and either can score.
+                    ' and 25-29, and not shifted for 30-57.
                     nc = 0
                     Do
                         If (nc >= 0 And nc <= 4) Or (nc >= 20 And nc <= 24) Then
@@ -659,8 +657,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Active(i) = 0
                                 ' Stb(i, nc) records that shot i hit enemy nc; it is only ever set
                                 ' to 1 here. Its second dimension, like the enemy arrays, must
-                                ' cover every index a branch can reach: up to 57, and up to
-                                ' ch_Back1_0_0_Obj00_MAX where that is higher.
+                                ' cover every index a branch can reach: up to 57.
                                 ch_Jiki1_1_Shot1_1_Stb(i, nc) = 1
                             End If
                         End If
@@ -673,7 +670,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Stb(i, nc) = 1
                             End If
                         End If
-                        If (nc >= 10 And nc <= 14) Or (nc >= 25 And nc <= ch_Back1_0_0_Obj00_MAX) Then
+                        If (nc >= 10 And nc <= 14) Or (nc >= 25 And nc <= 29) Then
                             If ch_Teki1_1_Py(nc) >= 190 And ch_Jiki1_1_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Px(nc) - ch_Back1_0_0_Obj00_Rt1_2 And ch_Jiki1_1_Shot1_1_Px(i) <= ch_Teki1_1_Px(nc) + 30 - ch_Back1_0_0_Obj00_Rt1_2 And ch_Jiki1_1_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Py(nc) And ch_Jiki1_1_Shot1_1_Py(i) <= ch_Teki1_1_Py(nc) + 60 Then
                                 If m_Laser_On = 0 Then
                                     ch_Teki1_1_BonBon(nc) = 1
@@ -720,13 +717,12 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Stb(i, nc) = 1
                             End If
                         End If
-                        ' nc runs 0 to 64 inclusive; slots 58-64 are tested only through the range
-                        ' ending at ch_Back1_0_0_Obj00_MAX.
+                        ' nc runs 0 to 64 inclusive; slots 58-64 are not tested.
                         nc += 1
                     Loop Until nc > 64
                 ElseIf m_Back_No = 3 Then
                     ' Stage 3 shifts differently from stage 2: 0-9 unshifted, 10-19 shifted right,
-                    ' and 20 up to ch_Back1_0_0_Obj00_MAX shifted left; 30-57 are tested as on
+                    ' and 20-29 shifted left; 30-57 are tested as on
                     ' stage 2.
                     na = 0
                     Do
@@ -748,7 +744,7 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_Stb(i, na) = 1
                             End If
                         End If
-                        If na >= 20 And na <= ch_Back1_0_0_Obj00_MAX Then
+                        If na >= 20 And na <= 29 Then
                             If ch_Teki1_1_Py(na) >= 190 And ch_Jiki1_1_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Px(na) - ch_Back1_0_0_Obj00_Rt1_2 And ch_Jiki1_1_Shot1_1_Px(i) <= ch_Teki1_1_Px(na) + 30 - ch_Back1_0_0_Obj00_Rt1_2 And ch_Jiki1_1_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Py(na) And ch_Jiki1_1_Shot1_1_Py(i) <= ch_Teki1_1_Py(na) + 60 Then
                                 If m_Laser_On = 0 Then
                                     ch_Teki1_1_BonBon(na) = 1

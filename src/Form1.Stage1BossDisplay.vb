@@ -17,18 +17,18 @@ Partial Public Class Form1
         ' The pivot is the draw position plus 44 (half the 88 width) at the image's top edge, so
         ' the part swings about its top centre. Left parts subtract the Rt1_2 and Rt1_3 terms
         ' where right parts add them, which keeps each pair mirrored about the enemy.
-        mat1.RotateAt(-1 * ch_Teki1_1_Rt1_10(ti1_1), New Point(CInt(ch_Teki1_1_Px(ti1_1) - ch_Back1_0_0_Obj00_MAX - 44 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 0.2 * ch_Teki1_1_Rt1_3(ti1_1) + 44), ch_Teki1_1_Py(ti1_1) - 15 + 18 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1)))
+        mat1.RotateAt(-1 * ch_Teki1_1_Rt1_10(ti1_1), New Point(CInt(ch_Teki1_1_Px(ti1_1) - 29 - 44 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 0.2 * ch_Teki1_1_Rt1_3(ti1_1) + 44), ch_Teki1_1_Py(ti1_1) - 15 + 18 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1)))
         ' A Graphics from FromImage starts with an identity transform. A fresh one per rotated
         ' part keeps each rotation from carrying into the next part.
         Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
         g1.Transform = mat1
-        g1.DrawImage(PicSt1_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - ch_Back1_0_0_Obj00_MAX - 44 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 0.2 * ch_Teki1_1_Rt1_3(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 + 18 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1)), 88, 100)
+        g1.DrawImage(PicSt1_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 29 - 44 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 0.2 * ch_Teki1_1_Rt1_3(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 + 18 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1)), 88, 100)
 
         Dim mat2 As New System.Drawing.Drawing2D.Matrix()
-        mat2.RotateAt(-1 * ch_Teki1_1_Rt1_10(ti1_1), New Point(CInt(ch_Teki1_1_Px(ti1_1) - ch_Back1_0_0_Obj00_MAX + 44 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 0.2 * ch_Teki1_1_Rt1_3(ti1_1) + 44), ch_Teki1_1_Py(ti1_1) - 15 + 18 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1)))
+        mat2.RotateAt(-1 * ch_Teki1_1_Rt1_10(ti1_1), New Point(CInt(ch_Teki1_1_Px(ti1_1) - 29 + 44 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 0.2 * ch_Teki1_1_Rt1_3(ti1_1) + 44), ch_Teki1_1_Py(ti1_1) - 15 + 18 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1)))
         Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
         g2.Transform = mat2
-        g2.DrawImage(PicSt1_Fbs0_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - ch_Back1_0_0_Obj00_MAX + 44 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 0.2 * ch_Teki1_1_Rt1_3(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 + 18 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1)), 88, 100)
+        g2.DrawImage(PicSt1_Fbs0_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 29 + 44 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 0.2 * ch_Teki1_1_Rt1_3(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 + 18 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1)), 88, 100)
 
         Dim mat3 As New System.Drawing.Drawing2D.Matrix()
         ' These two turn half as far as the pair above and in the same direction. CSng is needed

@@ -168,22 +168,22 @@ Partial Public Class Form1
 
                             '上下アームダメージ＆ハッチダメージPic（二重）　　※ハッチ falseは無し 
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            ' The arm's height depends on ch_Back1_0_0_Obj00_MAX, one value shared
-                            ' by every slot, and it rises 2 px per Rt1_2 step. Rt1_3 pushes each
+                            ' The arm's height is the same for every slot, and it rises 2 px per Rt1_2
+                            ' step. Rt1_3 pushes each
                             ' arm outward 3.6 px per step. The strip's x offset is +25 - 2.3 *
                             ' BkfCnt1_1 and its width is 4.6 * BkfCnt1_1, so it stays centred 25
                             ' px in, half the 50 px arm, as it widens. Its bottom stays 16 px
                             ' below the arm's top.
-                            g1J1.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J1.Dispose()
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
+                            g1J1.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
                             g1J1.Dispose()
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J1.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J1.Dispose()
                             g1J1 = Graphics.FromImage(CanvasWork)
-                            g1J1.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
+                            g1J1.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
                             g1J1.Dispose()
 
                         End If
@@ -268,10 +268,10 @@ Partial Public Class Form1
                             g1J2.DrawImage(PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 37, 40, 50)    '上下アームハッチ [右]
 
                             '上下アームダメージ＆ハッチダメージPic（二重）　　※ハッチ falseは無し 
-                            g1J2.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
-                            g1J2.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
-                            g1J2.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
-                            g1J2.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
+                            g1J2.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J2.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i) - 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
+                            g1J2.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            g1J2.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
                             g1J2.Dispose()
 
                         End If

@@ -118,15 +118,13 @@ Partial Public Class Form1
 
                         '０－２：中ボス部品　ライダー５機
                         '　　　：中ボス部品　空気砲１０機
-                        If 10 <= nn And nn <= 14 Or 25 <= nn And nn <= ch_Back1_0_0_Obj00_MAX Then
+                        If 10 <= nn And nn <= 14 Or 25 <= nn And nn <= 29 Then
 
                             'ライダー回転
                             Call Teki1_1_Kaihei9_10(nn)
 
-                            ' This branch covers 10 to 14 and 25 up to ch_Back1_0_0_Obj00_MAX. And
-                            ' binds tighter than Or in Visual Basic, so the test forms two ranges.
-                            ' The later groups start at 30, so a value of 30 or more makes this
-                            ' block also draw those parts.
+                            ' This branch covers 10 to 14 and 25 to 29. And binds tighter than Or in
+                            ' Visual Basic, so the test forms two ranges.
                             Dim g2 As System.Drawing.Graphics
                             Dim mtx_R2 As New System.Drawing.Drawing2D.Matrix
 
@@ -878,7 +876,7 @@ Partial Public Class Form1
 
                             '縦サーフェス0-2片側１　バルカン1(補正)　20 -> 0 -> -20
                             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                                gCanvas.DrawImage(PicSt2_Sfs1_1_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn) + 16), ch_Teki1_1_Py(nn) - 10 - 37 + ch_Back1_0_0_Obj00_MAX - 12 * ch_Teki1_1_BkfCnt1_1(nn), 18, 12 * ch_Teki1_1_BkfCnt1_1(nn))
+                                gCanvas.DrawImage(PicSt2_Sfs1_1_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn) + 16), ch_Teki1_1_Py(nn) - 10 - 37 + 29 - 12 * ch_Teki1_1_BkfCnt1_1(nn), 18, 12 * ch_Teki1_1_BkfCnt1_1(nn))
                             End Using
 
                             '縦サーフェス0-2片側１
@@ -888,7 +886,7 @@ Partial Public Class Form1
 
                             '縦サーフェス0-2片側１　バルカン1(補正)　20 -> 0 -> -20
                             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-                                gCanvas.DrawImage(PicSt2_Sfs1_1_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.4) * ch_Teki1_1_Rt1_2(nn) + 16), ch_Teki1_1_Py(nn) - 10 - 37 + ch_Back1_0_0_Obj00_MAX - 12 * ch_Teki1_1_BkfCnt1_1(nn), 18, 12 * ch_Teki1_1_BkfCnt1_1(nn))
+                                gCanvas.DrawImage(PicSt2_Sfs1_1_Bkf00.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.4) * ch_Teki1_1_Rt1_2(nn) + 16), ch_Teki1_1_Py(nn) - 10 - 37 + 29 - 12 * ch_Teki1_1_BkfCnt1_1(nn), 18, 12 * ch_Teki1_1_BkfCnt1_1(nn))
                             End Using
 
                             '縦サーフェス0-2片側１

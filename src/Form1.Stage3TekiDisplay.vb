@@ -262,11 +262,7 @@ Partial Public Class Form1
                             Graphics_Teki1_1_St3_2_3.Dispose()
                         End If
 
-                        ' The upper bound is ch_Back1_0_0_Obj00_MAX, not a constant. If it is 30
-                        ' or more, slots from 30 up also match the later bands: they get both sets
-                        ' of parts, and Teki1_1_Kaihei9_10 is called twice for them in one frame.
-                        ' If it is below 20, this band draws nothing.
-                        If i >= 20 And i <= ch_Back1_0_0_Obj00_MAX Then
+                        If i >= 20 And i <= 29 Then
                             Call Teki1_1_Kaihei9_10(i)
                             'ステルス機体(後ろ)　ｄk
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
@@ -493,7 +489,7 @@ Partial Public Class Form1
 
                             'ステルス機体(前)   湾曲部　両翼  n　Sfs1_5　bkf00として追加
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                                gCanvas.DrawImage(PicSt3_Sfs1_5_Bkf00.Image, ch_Teki1_1_Px(i) - ch_Back1_0_0_Obj00_MAX, ch_Teki1_1_Py(i) - 15 - 143 - 25 + 10 - 180 + 18 * ch_Teki1_1_BkfCnt1_1(i), 88, 180 - 18 * ch_Teki1_1_BkfCnt1_1(i))
+                                gCanvas.DrawImage(PicSt3_Sfs1_5_Bkf00.Image, ch_Teki1_1_Px(i) - 29, ch_Teki1_1_Py(i) - 15 - 143 - 25 + 10 - 180 + 18 * ch_Teki1_1_BkfCnt1_1(i), 88, 180 - 18 * ch_Teki1_1_BkfCnt1_1(i))
                             End Using
                             'ステルス機体(前)   湾曲部　両翼  n　Sfs1_5　bkf00がないときに
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)

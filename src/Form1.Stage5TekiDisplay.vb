@@ -350,9 +350,8 @@ Partial Public Class Form1
                             End If
                             g.Dispose()
                         End If
-                        ' The upper end of this group is ch_Back1_0_0_Obj00_MAX, not a literal,
-                        ' and its parts are turned 135 degrees.
-                        If i >= 27 And i <= ch_Back1_0_0_Obj00_MAX Then
+                        ' This group's parts are turned 135 degrees.
+                        If i >= 27 And i <= 29 Then
                             Dim g As Graphics
                             Dim mx As New System.Drawing.Drawing2D.Matrix
                             mx.RotateAt(135, New Point(ch_Teki1_1_Px(i) + 15, ch_Teki1_1_Py(i) + 15))
@@ -509,26 +508,26 @@ Partial Public Class Form1
                             Dim mx2 As New System.Drawing.Drawing2D.Matrix
                             ' Outer pair. As with the 14 to 17 group, the left nozzle turns by the
                             ' negative angle here and the right one by the positive.
-                            mx2.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 35, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 35))
+                            mx2.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 35, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + 29 + 35))
                             g2 = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2.Transform = mx2
-                            g2.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX, 70, 70)
+                            g2.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + 29, 70, 70)
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
-                                g2.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48 - Rnd.Next(12), 44, 66)
+                                g2.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + 29 + 48 - Rnd.Next(12), 44, 66)
                             Else
-                                g2.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48, 44, 66)
+                                g2.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + 29 + 48, 44, 66)
                             End If
                             g2.Dispose()
                             Dim g2b As Graphics
                             Dim mx2b As New System.Drawing.Drawing2D.Matrix
-                            mx2b.RotateAt((1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 35, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 35))
+                            mx2b.RotateAt((1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 35, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + 29 + 35))
                             g2b = System.Drawing.Graphics.FromImage(CanvasWork)
                             g2b.Transform = mx2b
-                            g2b.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX, 70, 70)
+                            g2b.DrawImage(PicSt5_Sfs3_8.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + 29, 70, 70)
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
-                                g2b.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48 - Rnd.Next(12), 44, 66)
+                                g2b.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + 29 + 48 - Rnd.Next(12), 44, 66)
                             Else
-                                g2b.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 48, 44, 66)
+                                g2b.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + 29 + 48, 44, 66)
                             End If
                             g2b.Dispose()
                         End If

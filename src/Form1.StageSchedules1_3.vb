@@ -165,10 +165,7 @@ Partial Public Class Form1
             End If
 
 567:        If m_GameTime = 2100 Then
-                ' ch_Back1_0_0_Obj00_MAX is 29, so this uses slot 29, between 28 and 30. Changing
-                ' the constant moves this enemy to another slot and can collide with one already
-                ' scheduled.
-                PutTeki1_1p(ch_Back1_0_0_Obj00_MAX, (B640 - 30) / 2 + 100 + WG - 220, -300, 4, 4)
+                PutTeki1_1p(29, (B640 - 30) / 2 + 100 + WG - 220, -300, 4, 4)
             End If
 568:        If m_GameTime = 2110 Then
                 PutTeki1_1p(30, (B640 - 30) / 2 + 100 + WG + 220, -300, 4, 4)

@@ -40,11 +40,9 @@ Partial Public Class Form1
                         ch_Teki1_1_BW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 25 _
                                                                      - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) _
                                                                      - 3.6 * ch_Teki1_1_Rt1_3(Kazu0)
-                        ' This works out to Py − 44 − 2·Rt1_2 because ch_Back1_0_0_Obj00_MAX (29)
-                        ' is part of the offset. Changing that constant also moves these launch
-                        ' points.
+                        ' This works out to Py − 44 − 2·Rt1_2.
                         ch_Teki1_1_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 20 _
-                                                                  - ch_Back1_0_0_Obj00_MAX + 20 _
+                                                                  - 29 + 20 _
                                                                   - 2 * ch_Teki1_1_Rt1_2(Kazu0)
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -52,7 +50,7 @@ Partial Public Class Form1
                                                                      + 0.8 * ch_Teki1_1_Rt1_2(Kazu0) _
                                                                      + 3.6 * ch_Teki1_1_Rt1_3(Kazu0) + 50
                         ch_Teki1_1_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 20 _
-                                                                  - ch_Back1_0_0_Obj00_MAX + 20 _
+                                                                  - 29 + 20 _
                                                                   - 2 * ch_Teki1_1_Rt1_2(Kazu0)
                     End If
                 End If

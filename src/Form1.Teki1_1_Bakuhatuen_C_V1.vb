@@ -56,7 +56,7 @@ Partial Public Class Form1
 								ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) = ch_Teki1_1_Px(i) + 15 + ch_Back1_0_0_Obj00_Rt1_2
 								ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) = ch_Teki1_1_Py(i) + 15
 							End If
-							If (i >= 10 And i <= 14) Or (i >= 25 And i <= ch_Back1_0_0_Obj00_MAX) Then
+							If (i >= 10 And i <= 14) Or (i >= 25 And i <= 29) Then
 								'(プレイヤーの位置 + プレイヤーの大きさ / 2) + 背景のズレ量
 								ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) = ch_Teki1_1_Px(i) + 15 - ch_Back1_0_0_Obj00_Rt1_2
 								ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) = ch_Teki1_1_Py(i) + 15
@@ -77,7 +77,7 @@ Partial Public Class Form1
 								ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) = ch_Teki1_1_Px(i) + 15 + ch_Back1_0_0_Obj00_Rt1_2
 								ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) = ch_Teki1_1_Py(i) + 15
 							End If
-							If (i >= 20 And i <= ch_Back1_0_0_Obj00_MAX) Then
+							If (i >= 20 And i <= 29) Then
 								'(プレイヤーの位置 + プレイヤーの大きさ / 2) + 背景のズレ量
 								ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) = ch_Teki1_1_Px(i) + 15 - ch_Back1_0_0_Obj00_Rt1_2
 								ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) = ch_Teki1_1_Py(i) + 15

@@ -23,7 +23,7 @@ Partial Public Class Form1
                 If Kazu0 >= 0 And Kazu0 <= 9 Then
                     If Kazu1 >= 0 And Kazu1 <= 59 Then
                         '中央固定
-                        ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - ch_Back1_0_0_Obj00_MAX
+                        ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - 29
                         ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 9
                     End If
                     ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = 90 * Math.PI / 180
@@ -67,7 +67,7 @@ Partial Public Class Form1
                 If Kazu0 >= 0 And Kazu0 <= 9 Then
                     If Kazu1 >= 0 And Kazu1 <= 59 Then
                         '中央固定
-                        ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - ch_Back1_0_0_Obj00_MAX
+                        ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - 29
                         ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 11
                     End If
                     ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = 90 * Math.PI / 180

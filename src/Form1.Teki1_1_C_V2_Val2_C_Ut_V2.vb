@@ -303,19 +303,19 @@ Partial Public Class Form1
                 If Kazu0 >= 12 And Kazu0 <= 15 Then
                     ' Slots 0 to 39 start left and 40 to 79 start right, mirrored about Px + 15.
                     ' Left x simplifies to Px − 10 − 0.8 Rt1_2 − 3.6 Rt1_3 and right x to Px + 40
-                    ' + 0.8 Rt1_2 + 3.6 Rt1_3. With Obj00_MAX at 29, y is Py + 76 − 2 Rt1_2. With
+                    ' + 0.8 Rt1_2 + 3.6 Rt1_3. y is Py + 76 − 2 Rt1_2. With
                     ' Rt1_2 = 10 and Rt1_3 = 5: x = Px − 36 and Px + 66, y = Py + 56.
                     If Kazu1 >= 0 And Kazu1 <= 39 Then
                         'X座標
                         ch_Teki1_1_C_Ut_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 3.6 * ch_Teki1_1_Rt1_3(Kazu0) + 25
                         'Y座標
-                        ch_Teki1_1_C_Ut_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(Kazu0) + 120
+                        ch_Teki1_1_C_Ut_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(Kazu0) + 120
                     End If
                     If Kazu1 >= 40 And Kazu1 <= 79 Then
                         'X座標
                         ch_Teki1_1_C_Ut_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(Kazu0) + 3.6 * ch_Teki1_1_Rt1_3(Kazu0) + 25
                         'Y座標
-                        ch_Teki1_1_C_Ut_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(Kazu0) + 120
+                        ch_Teki1_1_C_Ut_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(Kazu0) + 120
                     End If
                     '角度
                     ch_Teki1_1_C_Ut_V2_Val0_0_0_dr(Kazu0, Kazu1) = Math.PI / 2

@@ -46,7 +46,7 @@ Partial Public Class Form1
                         Dim g As System.Drawing.Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = graphicsMatrix
 
-                        If Jj >= 0 And Jj <= ch_Back1_0_0_Obj00_MAX Then
+                        If Jj >= 0 And Jj <= 29 Then
                             ' The destination offsets are half the sprite size (26x40 gives -13,
                             ' -20), so the image stays centred on the rotation pivot. Change
                             ' offset and size together, or the sprite swings around the point.
@@ -60,8 +60,6 @@ Partial Public Class Form1
                                 GraphicsUnit.Pixel)
                         End If
 
-                        ' When ch_Back1_0_0_Obj00_MAX is 30 or more, indices 30 to 36 also pass
-                        ' the first range and get both images, with this one drawn over the first.
                         If Jj >= 30 And Jj <= 32 Then
                             g.DrawImage(
                                 PicSt2_Hou0_1_Val01.Image,
@@ -127,9 +125,9 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
 
-            ' Scene 3 walks rows 0 to ch_Back1_0_0_Obj00_MAX, all with one 38x52 sprite centred at
+            ' Scene 3 walks rows 0 to 29, all with one 38x52 sprite centred at
             ' -19, -26.
-            For Jj As Integer = 0 To ch_Back1_0_0_Obj00_MAX Step 1
+            For Jj As Integer = 0 To 29 Step 1
                 For Kk As Integer = 0 To 20 - 1 Step 1
 
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(Jj, Kk) = 1 Then

@@ -322,10 +322,10 @@ Partial Public Class Form1
                         ch_Teki1_1_Hou_R_V1_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     End If
                 End If
-                ' The radius is 81. The y pivot also includes ch_Back1_0_0_Obj00_MAX.
+                ' The radius is 81.
                 If Kazu0 = 34 Then
                     ch_Teki1_1_Hou_R_V1_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(Kazu0) + 2.9 * ch_Teki1_1_Rt1_3(Kazu0) + 3.4 * ch_Teki1_1_Rt1_4(Kazu0) + 65 + 35 + 81 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-                    ch_Teki1_1_Hou_R_V1_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 20 - 47 + 12 - 81 + 22 + ch_Back1_0_0_Obj00_MAX + 35 + 81 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+                    ch_Teki1_1_Hou_R_V1_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 20 - 47 + 12 - 81 + 22 + 29 + 35 + 81 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_Hou_R_V1_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     End If

@@ -154,7 +154,7 @@ Partial Public Class Form1
 				End If
 				
 				' 玉を配置(3)
-				If (Kazu0 >= 10 And Kazu0 <= 14) Or (Kazu0 >= 25 And Kazu0 <= ch_Back1_0_0_Obj00_MAX) Then
+				If (Kazu0 >= 10 And Kazu0 <= 14) Or (Kazu0 >= 25 And Kazu0 <= 29) Then
 					' This mirrors the first group: the angle turns the other way (90 minus) and
 					' Rt1_2 is subtracted instead of added.
 					ch_Teki1_1_Hou_C_V1_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - ch_Back1_0_0_Obj00_Rt1_2 + 92 * System.Math.Cos((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
@@ -411,7 +411,7 @@ Partial Public Class Form1
 		If m_Back_No = 3 Then
 			'A
 			'去ね去ね星人、お邪魔のセット
-			If Kazu0 >= 0 And Kazu0 <= ch_Back1_0_0_Obj00_MAX Then
+			If Kazu0 >= 0 And Kazu0 <= 29 Then
 				Dim i As Integer
 				For i = 0 To 19
 					Call SetPtn5Teki1_1_Hou_C_V1_Val0_0_0(Kazu0, i)

@@ -144,8 +144,8 @@ Partial Public Class Form1
 			MoveTeki1_1_V36_Val0_0_1()
 
 			'-> 緑色の移動物 速度）遅い　攻撃）大きくジャンプ　移動）逆弧状移動
-			For Index As Integer = 0 To ch_Back1_0_0_Obj00_MAX
-				' Slots 0 to 29 via ch_Back1_0_0_Obj00_MAX, with a lower y bound of 60 rather than
+			For Index As Integer = 0 To 29
+				' Slots 0 to 29, with a lower y bound of 60 rather than
 				' 100.
 				If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(Index) >= 0 + 60 And ch_Teki1_1_Py(Index) <= B720 - 100 Then
 					'-> 敵の設定
@@ -212,7 +212,7 @@ Partial Public Class Form1
 			MoveTeki1_1_Setuno_R_V7_Val0_0_0()
 
 			'-> シックスタンの死兵 速度）速い　攻撃）敵吸い込み　移動）急降下
-			For Index As Integer = 0 To ch_Back1_0_0_Obj00_MAX
+			For Index As Integer = 0 To 29
 				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(Index) >= 0 + 10 + WG And ch_Teki1_1_Px(Index) <= B640 - 10 + WG And ch_Teki1_1_Py(Index) >= 0 + 80 And ch_Teki1_1_Py(Index) <= B720 - 100 Then
 					'-> 敵の設定
 					SetTeki1_1_V18_108_En_C_Val0_0_0(Index)

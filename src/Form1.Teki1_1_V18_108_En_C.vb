@@ -46,7 +46,7 @@ Partial Public Class Form1
                 If (Kazu0 >= 0 And Kazu0 <= 4) Or (Kazu0 >= 20 And Kazu0 <= 24) Then ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + ch_Back1_0_0_Obj00_Rt1_2 : ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15
                 If (Kazu0 >= 5 And Kazu0 <= 9) Then ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + ch_Back1_0_0_Obj00_Rt1_2 : ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15
                 '2-2
-                If (Kazu0 >= 10 And Kazu0 <= 14) Or (Kazu0 >= 25 And Kazu0 <= ch_Back1_0_0_Obj00_MAX) Then ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - ch_Back1_0_0_Obj00_Rt1_2 : ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15
+                If (Kazu0 >= 10 And Kazu0 <= 14) Or (Kazu0 >= 25 And Kazu0 <= 29) Then ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - ch_Back1_0_0_Obj00_Rt1_2 : ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15
                 If (Kazu0 >= 15 And Kazu0 <= 19) Then ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - ch_Back1_0_0_Obj00_Rt1_2 : ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15
                 '2-3
                 If (Kazu0 >= 30 And Kazu0 <= 44) Or (Kazu0 >= 49 And Kazu0 <= 52) Then ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 : ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15
@@ -54,7 +54,7 @@ Partial Public Class Form1
             If m_Back_No = 3 Then
                 If (Kazu0 >= 0 And Kazu0 <= 9) Or (Kazu0 >= 37 And Kazu0 <= 43) Or (Kazu0 = 56) Then ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 : ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15
                 If (Kazu0 >= 10 And Kazu0 <= 19) Then ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + ch_Back1_0_0_Obj00_Rt1_2 : ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15
-                If (Kazu0 >= 20 And Kazu0 <= ch_Back1_0_0_Obj00_MAX) Then ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - ch_Back1_0_0_Obj00_Rt1_2 : ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15
+                If (Kazu0 >= 20 And Kazu0 <= 29) Then ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - ch_Back1_0_0_Obj00_Rt1_2 : ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15
             End If
             ' dx and dy must stay equal, or the ring stretches into an ellipse. At 16 the bullet
             ' moves 16 pixels per frame along dr.
@@ -100,7 +100,7 @@ Partial Public Class Form1
     ''' fire.
     ''' </summary>
     Private Sub SetTeki1_1_V18_108_En_C_Val0_0_0(ByVal Kazu0 As Integer)
-        If (m_Back_No = 1 And ((Kazu0 >= 0 And Kazu0 <= 27) Or (Kazu0 >= 39 And Kazu0 <= 54))) Or (m_Back_No = 2 And ((Kazu0 >= 0 And Kazu0 <= 44) Or (Kazu0 >= 49 And Kazu0 <= 52))) Or (m_Back_No = 3 And ((Kazu0 >= 0 And Kazu0 <= ch_Back1_0_0_Obj00_MAX) Or (Kazu0 >= 36 And Kazu0 <= 43) Or (Kazu0 = 56))) Or (m_Back_No = 4 And ((Kazu0 >= 0 And Kazu0 <= 24) Or (Kazu0 >= 28 And Kazu0 <= 55))) Or (m_Back_No = 5 And ((Kazu0 >= 0 And Kazu0 <= 9) Or (Kazu0 >= 18 And Kazu0 <= 32) Or (Kazu0 = 34))) Then
+        If (m_Back_No = 1 And ((Kazu0 >= 0 And Kazu0 <= 27) Or (Kazu0 >= 39 And Kazu0 <= 54))) Or (m_Back_No = 2 And ((Kazu0 >= 0 And Kazu0 <= 44) Or (Kazu0 >= 49 And Kazu0 <= 52))) Or (m_Back_No = 3 And ((Kazu0 >= 0 And Kazu0 <= 29) Or (Kazu0 >= 36 And Kazu0 <= 43) Or (Kazu0 = 56))) Or (m_Back_No = 4 And ((Kazu0 >= 0 And Kazu0 <= 24) Or (Kazu0 >= 28 And Kazu0 <= 55))) Or (m_Back_No = 5 And ((Kazu0 >= 0 And Kazu0 <= 9) Or (Kazu0 >= 18 And Kazu0 <= 32) Or (Kazu0 = 34))) Then
             'VC185
             ch_Teki1_1_V18_108_En_C_Val0_0_0_cnt(Kazu0) += 1
             ' Rings fire at counts 10, 15, 30, 35, 50 and 55. That gives three pairs 5 frames

@@ -121,8 +121,8 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
             ' Stage 3 uses the same sprite for all three of its row ranges: 0 to
-            ' ch_Back1_0_0_Obj00_MAX, 36 to 43, and row 56 alone.
-            For N0 As Integer = 0 To ch_Back1_0_0_Obj00_MAX
+            ' 29, 36 to 43, and row 56 alone.
+            For N0 As Integer = 0 To 29
                 For N1 As Integer = 0 To 107
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(N0, N1) = 1 Then
                         Dim Mat2 As New Drawing2D.Matrix

@@ -15,7 +15,7 @@ Partial Public Class Form1
                 If Kazu0 >= 12 And Kazu0 <= 15 Then
                     ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 3.6 * ch_Teki1_1_Rt1_3(Kazu0)
                     ' The constant terms sum to +16, so y = Py + 16 - 2 * Rt1_2.
-                    ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(Kazu0) + 60
+                    ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(Kazu0) + 60
                     ' The heading starts at 3π/2 (270 degrees) and drops 10 degrees per bullet, so
                     ' indices 0 to 35 cover a full circle. For example, Kazu1 = 9 gives 3π/2 - π/2
                     ' = π.

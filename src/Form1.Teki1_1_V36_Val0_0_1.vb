@@ -15,9 +15,9 @@ Partial Public Class Form1
                 If Kazu0 >= 12 And Kazu0 <= 15 Then
                     ' x = Px + 65 + 0.8*Rt1_2 + 3.6*Rt1_3. With Rt1_2 = Rt1_3 = 0 that is Px + 65.
                     ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 10 + 25) + 0.8 * ch_Teki1_1_Rt1_2(Kazu0) + 3.6 * ch_Teki1_1_Rt1_3(Kazu0) + 50
-                    ' Once the constant 29 is folded in, this is y = Py + 16 - 2*Rt1_2. Rt1_2 = 5
+                    ' This is y = Py + 16 - 2*Rt1_2. Rt1_2 = 5
                     ' gives Py + 6.
-                    ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 20 - ch_Back1_0_0_Obj00_MAX + 20 - 2 * ch_Teki1_1_Rt1_2(Kazu0) + 60
+                    ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(Kazu0) + 60
                     ' 4.71238898038469 is 3π/2. Screen y grows downward, so slot 0 flies straight
                     ' up (cos ≈ 0, sin = -1). Each slot adds 10°, so slots 0 to 35 cover the full
                     ' 360° ring.

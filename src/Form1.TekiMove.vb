@@ -475,14 +475,13 @@ Partial Public Class Form1
             ' In stage 2 most slots simply drift along y; only slots 30..32 and 56 follow curved
             ' paths.
             If m_Back_No = 2 Then
-                If ti1_1 >= 0 And ti1_1 <= ch_Back1_0_0_Obj00_MAX Then
+                If ti1_1 >= 0 And ti1_1 <= 29 Then
                     ' Math.Cos(Math.PI / 2) returns about 6.1e-17, not exactly 0. The Dx term
                     ' therefore adds almost nothing, and the slot drifts along y by Dy each frame.
                     ch_Teki1_1_Px(ti1_1) = ch_Teki1_1_Px(ti1_1) + ch_Teki1_1_Dx(ti1_1) * Math.Cos(Math.PI / 2)
                     ch_Teki1_1_Py(ti1_1) = ch_Teki1_1_Py(ti1_1) + ch_Teki1_1_Dy(ti1_1) * Math.Sin(Math.PI / 2)
                 End If
-                ' The four ranges join into 33..55. For a slot that is also within
-                ' 0..ch_Back1_0_0_Obj00_MAX, this step adds to the drift above in the same frame.
+                ' The four ranges join into 33..55.
                 If (ti1_1 >= 33 And ti1_1 <= 36) Or (ti1_1 >= 37 And ti1_1 <= 44) Or (ti1_1 >= 45 And ti1_1 <= 48) Or (ti1_1 >= 49 And ti1_1 <= 55) Then
                     ch_Teki1_1_Px(ti1_1) = ch_Teki1_1_Px(ti1_1) + ch_Teki1_1_Dx(ti1_1) * Math.Cos(Math.PI / 2)
                     ch_Teki1_1_Py(ti1_1) = ch_Teki1_1_Py(ti1_1) + ch_Teki1_1_Dy(ti1_1) * Math.Sin(Math.PI / 2)
@@ -578,8 +577,8 @@ Partial Public Class Form1
 
             If m_Back_No = 3 Then
                 ' And binds tighter than Or in Visual Basic, so this test reads as
-                ' (0..ch_Back1_0_0_Obj00_MAX) or (30..43).
-                If ti1_1 >= 0 And ti1_1 <= ch_Back1_0_0_Obj00_MAX Or ti1_1 >= 30 And ti1_1 <= 43 Then
+                ' (0..29) or (30..43).
+                If ti1_1 >= 0 And ti1_1 <= 29 Or ti1_1 >= 30 And ti1_1 <= 43 Then
                     ch_Teki1_1_Px(ti1_1) = ch_Teki1_1_Px(ti1_1) + ch_Teki1_1_Dx(ti1_1) * Math.Cos(Math.PI / 2)
                     ch_Teki1_1_Py(ti1_1) = ch_Teki1_1_Py(ti1_1) + ch_Teki1_1_Dy(ti1_1) * Math.Sin(Math.PI / 2)
                 End If

@@ -515,7 +515,7 @@ Partial Public Class Form1
         MoveTeki1_1(28)
         ' The constant is 29, which keeps the enemy index run 0..56 unbroken. Changing it would
         ' skip 29 and move one index twice.
-        MoveTeki1_1(ch_Back1_0_0_Obj00_MAX)
+        MoveTeki1_1(29)
         MoveTeki1_1(30)
         MoveTeki1_1(31)
         MoveTeki1_1(32)
