@@ -371,7 +371,7 @@ Partial Public Class Form1
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
 
             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                gCanvas.DrawImage(ImageCg, CInt(200 + WG), CInt(320 + SuuY), CInt(240), CInt(80))
+                gCanvas.DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
             End Using
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then

@@ -181,8 +181,6 @@ Partial Public Class Form1
     Private Sub SetTeki1_1_Arm_R_V3_Val1_0_0(ByVal Kazu0 As Integer)
         Dim i As Integer
 
-        Dim Kazu1 As Integer
-
         ' The counter advances once per call and drives all the timing checks in the SetPtn
         ' routines.
         ch_Teki1_1_Arm_R_V3_Val1_0_0_cnt(Kazu0) += 1

@@ -116,18 +116,18 @@ Partial Public Class Form1
                     If ch_Teki1_1_BW_R_V2_Val0_0_0_active(m, n) = 1 Then
 
                         Dim Gx As Graphics
-                        Dim myMaxtrix As New System.Drawing.Drawing2D.Matrix()
+                        Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
                         ' The sprite turns about the bullet centre by its heading minus 90°,
                         ' rounded to whole degrees. For example, a heading of 250° turns it 160°.
                         ' The destination rectangle is centred on (x, y) so the pivot and the
                         ' sprite centre coincide.
-                        myMaxtrix.RotateAt(CInt(-90 + ch_Teki1_1_BW_R_V2_Val0_0_0_dr(m, n) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n)), CInt(ch_Teki1_1_BW_R_V2_Val0_0_0_y(m, n))))
+                        myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_BW_R_V2_Val0_0_0_dr(m, n) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n)), CInt(ch_Teki1_1_BW_R_V2_Val0_0_0_y(m, n))))
                         Gx = Graphics.FromImage(CanvasWork)
-                        Gx.Transform = myMaxtrix
+                        Gx.Transform = myMatrix
                         ' Source and destination sizes are equal, so the sprite is drawn unscaled.
                         Gx.DrawImage(PicSt3_Sfs2_13_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V2_Val0_0_0_x(m, n) - 10), CInt(ch_Teki1_1_BW_R_V2_Val0_0_0_y(m, n) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
                         Gx.Dispose()
-                        myMaxtrix.Dispose()
+                        myMatrix.Dispose()
 
                     End If
                 Next n
@@ -368,13 +368,13 @@ Partial Public Class Form1
                     If ch_Teki1_1_BW_L_V3_Val0_0_0_active(m, n) = 1 Then
 
                         Dim Gx As Graphics
-                        Dim myMaxtrix As New System.Drawing.Drawing2D.Matrix()
-                        myMaxtrix.RotateAt(CInt(-90 + ch_Teki1_1_BW_L_V3_Val0_0_0_dr(m, n) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n)), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n))))
+                        Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
+                        myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_BW_L_V3_Val0_0_0_dr(m, n) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n)), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n))))
                         Gx = Graphics.FromImage(CanvasWork)
-                        Gx.Transform = myMaxtrix
+                        Gx.Transform = myMatrix
                         Gx.DrawImage(PicSt3_Sfs2_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) - 10), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) - 29)), New Size(20, 58)), New Rectangle(New Point(0, 0), New Size(20, 58)), GraphicsUnit.Pixel)
                         Gx.Dispose()
-                        myMaxtrix.Dispose()
+                        myMatrix.Dispose()
 
                     End If
                 Next n
@@ -408,13 +408,13 @@ Partial Public Class Form1
                     If ch_Teki1_1_BW_L_V3_Val0_0_0_active(m, n) = 1 Then
 
                         Dim Gx As Graphics
-                        Dim myMaxtrix As New System.Drawing.Drawing2D.Matrix()
-                        myMaxtrix.RotateAt(CInt(-90 + ch_Teki1_1_BW_L_V3_Val0_0_0_dr(m, n) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n)), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n))))
+                        Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
+                        myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_BW_L_V3_Val0_0_0_dr(m, n) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n)), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n))))
                         Gx = Graphics.FromImage(CanvasWork)
-                        Gx.Transform = myMaxtrix
+                        Gx.Transform = myMatrix
                         Gx.DrawImage(PicSt4_Sfs1_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) - 7), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) - 22)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
                         Gx.Dispose()
-                        myMaxtrix.Dispose()
+                        myMatrix.Dispose()
 
                     End If
                 Next n
@@ -429,13 +429,13 @@ Partial Public Class Form1
                     If ch_Teki1_1_BW_L_V3_Val0_0_0_active(m, n) = 1 Then
 
                         Dim Gx As Graphics
-                        Dim myMaxtrix As New System.Drawing.Drawing2D.Matrix()
-                        myMaxtrix.RotateAt(CInt(-90 + ch_Teki1_1_BW_L_V3_Val0_0_0_dr(m, n) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n)), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n))))
+                        Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
+                        myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_BW_L_V3_Val0_0_0_dr(m, n) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n)), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n))))
                         Gx = Graphics.FromImage(CanvasWork)
-                        Gx.Transform = myMaxtrix
+                        Gx.Transform = myMatrix
                         Gx.DrawImage(PicSt5_Sfs3_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(m, n) - 9), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(m, n) - 21)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
                         Gx.Dispose()
-                        myMaxtrix.Dispose()
+                        myMatrix.Dispose()
 
                     End If
                 Next n

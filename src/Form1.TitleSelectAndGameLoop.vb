@@ -55,7 +55,7 @@ Partial Public Class Form1
         End If
 
     End Sub
-    Private Sub DislayTitle1_2(ByVal CanvasWork As System.Drawing.Bitmap, ByVal Img00 As System.Drawing.Image)
+    Private Sub DisplayTitle1_2(ByVal CanvasWork As System.Drawing.Bitmap, ByVal Img00 As System.Drawing.Image)
 
         ' The black fill spans the whole title period, so both the spin-in and the static title
         ' are drawn over a cleared frame.
@@ -451,7 +451,7 @@ Partial Public Class Form1
         DisplayGameSelect1_1_1(CanvasWork)
         DisplayPlay_Text00(CanvasWork)
         DisplayStart_Text00(CanvasWork)
-        DislayTitle1_2(CanvasWork, Me.PicTitle00.Image)
+        DisplayTitle1_2(CanvasWork, Me.PicTitle00.Image)
         DisplayKabegami0_0(CanvasWork)
         ' The same Bitmap is reused every tick. Me.Refresh at the end of the tick repaints the
         ' form with it.
