@@ -41,8 +41,8 @@ Partial Public Class Form1
                 ' BkfCnt1_1 = 5 gives 30 px. The left and right flame columns come from x 0 and x
                 ' 15 of the same strip.
                 Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                    gCanvas.DrawImage(PicJiki1_Bkf00.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 5 + 4), ch_Jiki1_1_Py + 49), New Size(15, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(15, 58)), GraphicsUnit.Pixel)
-                    gCanvas.DrawImage(PicJiki1_Bkf00.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 25 + 5 - 4), ch_Jiki1_1_Py + 49), New Size(15, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(15, 0), New Size(15, 58)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJiki1_Bkf00.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 5 + 4, ch_Jiki1_1_Py + 49), New Size(15, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(15, 58)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJiki1_Bkf00.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 25 + 5 - 4, ch_Jiki1_1_Py + 49), New Size(15, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(15, 0), New Size(15, 58)), GraphicsUnit.Pixel)
                 End Using
                 ' The source row 60 * Acn picks one frame from a sheet of 60 px frames stacked top
                 ' to bottom, so Acn must stay within the rows the sheet holds.
@@ -93,8 +93,8 @@ Partial Public Class Form1
                 End Using
             Else
                 Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                    gCanvas.DrawImage(PicJiki3_Bkf00.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 4 + 4), ch_Jiki1_1_Py + 49), New Size(17, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(17, 58)), GraphicsUnit.Pixel)
-                    gCanvas.DrawImage(PicJiki3_Bkf00.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Px + 25 + 4 - 4), ch_Jiki1_1_Py + 49), New Size(17, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(17, 0), New Size(17, 58)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJiki3_Bkf00.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 4 + 4, ch_Jiki1_1_Py + 49), New Size(17, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(17, 58)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJiki3_Bkf00.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 25 + 4 - 4, ch_Jiki1_1_Py + 49), New Size(17, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(17, 0), New Size(17, 58)), GraphicsUnit.Pixel)
                     gCanvas.DrawImage(PicJiki3.Image, New Rectangle(New Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py - 5), New Size(50, 60)), New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(50, 60)), GraphicsUnit.Pixel)
                 End Using
             End If
@@ -129,8 +129,8 @@ Partial Public Class Form1
                 End Using
             Else
                 Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                    gCanvas.DrawImage(PicJiki4_Bkf00.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Px - 5 + 8 + 6), ch_Jiki1_1_Py + 59), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(14, 70)), GraphicsUnit.Pixel)
-                    gCanvas.DrawImage(PicJiki4_Bkf00.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Px - 5 + 30 + 8 - 6), ch_Jiki1_1_Py + 59), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(14, 0), New Size(14, 70)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJiki4_Bkf00.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 + 8 + 6, ch_Jiki1_1_Py + 59), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(14, 70)), GraphicsUnit.Pixel)
+                    gCanvas.DrawImage(PicJiki4_Bkf00.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 + 30 + 8 - 6, ch_Jiki1_1_Py + 59), New Size(14, 6 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(14, 0), New Size(14, 70)), GraphicsUnit.Pixel)
                     gCanvas.DrawImage(PicJiki4.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 15), New Size(60, 80)), New Rectangle(New Point(0, 80 * ch_Jiki1_1_Acn), New Size(60, 80)), GraphicsUnit.Pixel)
                 End Using
             End If

@@ -26,7 +26,7 @@ Partial Public Class Form1
 		' The tip shifts by 5.4 times Rt1_10, slightly more than the top link, and sits 40 above
 		' it.
 		G.DrawImage(PicSt3_Sfs2_13.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 5.4 * ch_Teki1_1_Rt1_10(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 91 - 12 - 190, 60, 40)
-		G.DrawImage(PicSt3_Sfs2_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 13), ch_Teki1_1_Py(ti1_1) - 15 - 91, 56, 120)
+		G.DrawImage(PicSt3_Sfs2_2.Image, ch_Teki1_1_Px(ti1_1) - 13, ch_Teki1_1_Py(ti1_1) - 15 - 91, 56, 120)
 		G.Dispose()
 		
 		Dim G2 As Graphics
@@ -140,29 +140,29 @@ Partial Public Class Form1
 		Dim G2_20_6 As Graphics
 		Dim matrix2_20_6 As New System.Drawing.Drawing2D.Matrix
 		' The pivot is 20 pixels right of and 20 below the top-left corner of the 40 x 50 piece.
-		matrix2_20_6.RotateAt(-ch_Teki1_1_Rt1_10(ti1_1), New Point(CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 43 + 20)))
+		matrix2_20_6.RotateAt(-ch_Teki1_1_Rt1_10(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 5 + 20, ch_Teki1_1_Py(ti1_1) - 15 - 43 + 20))
 		G2_20_6 = Graphics.FromImage(CanvasWork)
 		G2_20_6.Transform = matrix2_20_6
-		G2_20_6.DrawImage(PicSt3_Fbs2_17.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5), ch_Teki1_1_Py(ti1_1) - 15 - 43, 40, 50)
+		G2_20_6.DrawImage(PicSt3_Fbs2_17.Image, ch_Teki1_1_Px(ti1_1) - 5, ch_Teki1_1_Py(ti1_1) - 15 - 43, 40, 50)
 		G2_20_6.Dispose()
 		matrix2_20_6.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		' A 200-high strip centred on the outer edge of the 178-wide side body drawn below. It
 		' reaches 58 pixels above the body's top.
-		G2_20_1.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) - 7.8 * ch_Teki1_1_Rt1_4(ti1_1) - 20), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 - 58), 40, 200)
+		G2_20_1.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) - 7.8 * ch_Teki1_1_Rt1_4(ti1_1) - 20), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 - 58, 40, 200)
 		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
-		G2_20_1.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 7.8 * ch_Teki1_1_Rt1_4(ti1_1) + 178 - 20), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 - 58), 40, 200)
+		G2_20_1.DrawImage(PicSt3_Sfs2_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 7.8 * ch_Teki1_1_Rt1_4(ti1_1) + 178 - 20), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6 - 58, 40, 200)
 		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
-		G2_20_1.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) - 7.8 * ch_Teki1_1_Rt1_4(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6), 178, 102)
+		G2_20_1.DrawImage(PicSt3_Sfs2_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) - 7.8 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6, 178, 102)
 		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
-		G2_20_1.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 7.8 * ch_Teki1_1_Rt1_4(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6), 178, 102)
+		G2_20_1.DrawImage(PicSt3_Sfs2_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 7.8 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 + 6, 178, 102)
 		G2_20_1.Dispose()
 		
 		Dim G2_20_8 As Graphics
@@ -194,14 +194,14 @@ Partial Public Class Form1
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		' Drawn after the flame, so this piece paints over the flame's fixed bottom end, which
 		' lies 38 pixels below this piece's top.
-		G2_20_1.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 30), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 - 84), 60, 120)
+		G2_20_1.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 30), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 - 84, 60, 120)
 		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)
 		G2_20_1.DrawImage(PicSt3_Sfs2_3_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 30 + 3 * ch_Teki1_1_BkfCnt1_1(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 - 84 + 38 - 200 + 20 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 60 - 6 * ch_Teki1_1_BkfCnt1_1(ti1_1), 200 - 20 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 		G2_20_1.Dispose()
 		G2_20_1 = Graphics.FromImage(CanvasWork)
-		G2_20_1.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 30), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 - 84), 60, 120)
+		G2_20_1.DrawImage(PicSt3_Sfs2_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 2.1 * ch_Teki1_1_Rt1_3(ti1_1) + 30), ch_Teki1_1_Py(ti1_1) - 15 - 24 - 40 - 84, 60, 120)
 		G2_20_1.Dispose()
 		
 		G2_20_1 = Graphics.FromImage(CanvasWork)

@@ -35,7 +35,7 @@ Partial Public Class Form1
 
                             'ステルス翼１(後ろ)　ｄk
                             Using Graphics_Teki1_1_St3_Bkf As Graphics = Graphics.FromImage(CanvasWork)
-                                Graphics_Teki1_1_St3_Bkf.DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                                Graphics_Teki1_1_St3_Bkf.DrawImage(PicSt3_Hou0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 4, (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
                             End Using
                             'ステルス翼１(後ろ)
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
@@ -193,7 +193,7 @@ Partial Public Class Form1
 
                             'ステルス機体(後ろ)　ｄk   
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                                gCanvas.DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                                gCanvas.DrawImage(PicSt3_Hou0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 4, (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
                             End Using
                             'ステルス機体(後ろ)   エンブレム欠け  両翼　この上に司令部の絵
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
@@ -230,7 +230,7 @@ Partial Public Class Form1
                             Call Teki1_1_Kaihei9_10(i)
                             'ステルス機体(後ろ)　ｄk
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                                gCanvas.DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4 + ch_Back1_0_0_Obj00_Rt1_2), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                                gCanvas.DrawImage(PicSt3_Hou0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 4 + ch_Back1_0_0_Obj00_Rt1_2, (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
                             End Using
                             'ステルス機体(後ろ)   エンブレム欠け  両翼　この上に司令部の絵
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
@@ -266,7 +266,7 @@ Partial Public Class Form1
                             Call Teki1_1_Kaihei9_10(i)
                             'ステルス機体(後ろ)　ｄk
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
-                                gCanvas.DrawImage(PicSt3_Hou0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 4 - ch_Back1_0_0_Obj00_Rt1_2), (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
+                                gCanvas.DrawImage(PicSt3_Hou0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 4 - ch_Back1_0_0_Obj00_Rt1_2, (ch_Teki1_1_Py(i) - 45 + 8 - 7 * ch_Teki1_1_BkfCnt1_1(i)), 38, 7 * ch_Teki1_1_BkfCnt1_1(i))
                             End Using
                             'ステルス機体(後ろ)   エンブレム欠け  両翼　この上に司令部の絵
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
