@@ -32,6 +32,7 @@ Partial Public Class Form1
             CanvasGraphicGrp.Transform = _matrix '座標変換したい場合
             CanvasGraphicGrp.DrawImage(ImageCg2, WG + 50 + 7.5F * (m_GameTime - (164 + Suu200)), 90 + 7.5F * (m_GameTime - (164 + Suu200)), 540 - 15 * (m_GameTime - (164 + Suu200)), 540 - 15 * (m_GameTime - (164 + Suu200)))
             CanvasGraphicGrp.Dispose()
+            _matrix.Dispose()
         End If
 
         ' Grows from zero around (640, 360) by 15 pixels and 10 degrees per frame. At t = 36 it is
@@ -44,6 +45,7 @@ Partial Public Class Form1
             CanvasGraphicGrp.Transform = _matrix '座標変換したい場合
             CanvasGraphicGrp.DrawImage(ImageCg1, 640 - 7.5F * (m_GameTime - (1 + Suu200)), 360 - 7.5F * (m_GameTime - (1 + Suu200)), 15 * (m_GameTime - (1 + Suu200)), 15 * (m_GameTime - (1 + Suu200)))
             CanvasGraphicGrp.Dispose()
+            _matrix.Dispose()
         End If
 
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 50 + Suu200 Then

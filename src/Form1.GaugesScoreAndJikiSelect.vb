@@ -122,6 +122,7 @@ Partial Public Class Form1
             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                 gCanvas.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
             End Using
+            F1.Dispose() : VCl1.Dispose()
         End If
         If m_Jiki_No = 2 Then
             Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
@@ -130,6 +131,7 @@ Partial Public Class Form1
             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                 gCanvas.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
             End Using
+            F1.Dispose() : VCl1.Dispose()
         End If
         If m_Jiki_No = 3 Then
             Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
@@ -138,6 +140,7 @@ Partial Public Class Form1
             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                 gCanvas.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
             End Using
+            F1.Dispose() : VCl1.Dispose()
         End If
         If m_Jiki_No = 4 Then
             Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
@@ -146,6 +149,7 @@ Partial Public Class Form1
             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                 gCanvas.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), F1, VCl1, Point1)
             End Using
+            F1.Dispose() : VCl1.Dispose()
         End If
     End Sub
     Private Sub DisplayJikiSuu1_1_1(ByVal CanvasWork As Bitmap)
@@ -216,6 +220,7 @@ Partial Public Class Form1
                 Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                     If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then gCanvas.DrawString("JIKI SUU : ", F1, VCl1, Point1)
                 End Using
+                F1.Dispose() : VCl1.Dispose()
 
             End If
             If m_Jiki_No = 2 Then
@@ -225,6 +230,7 @@ Partial Public Class Form1
                 Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                     If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then gCanvas.DrawString("JIKI SUU : ", F1, VCl1, Point1)
                 End Using
+                F1.Dispose() : VCl1.Dispose()
             End If
             If m_Jiki_No = 3 Then
                 Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
@@ -233,6 +239,7 @@ Partial Public Class Form1
                 Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                     If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then gCanvas.DrawString("JIKI SUU : ", F1, VCl1, Point1)
                 End Using
+                F1.Dispose() : VCl1.Dispose()
             End If
             If m_Jiki_No = 4 Then
                 Dim F1 As Font = New Font("Geneva", 6, FontStyle.Bold)
@@ -241,6 +248,7 @@ Partial Public Class Form1
                 Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                     If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then gCanvas.DrawString("JIKI SUU : ", F1, VCl1, Point1)
                 End Using
+                F1.Dispose() : VCl1.Dispose()
             End If
 
         End If
@@ -311,6 +319,8 @@ Partial Public Class Form1
             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                 gCanvas.DrawString("4P HISCORE : " & Str(m_HiScore_p4), F4, VCl8, Point8)
             End Using
+            F1.Dispose() : F2.Dispose() : F3.Dispose() : F4.Dispose()
+            VCl1.Dispose() : VCl2.Dispose() : VCl3.Dispose() : VCl4.Dispose() : VCl5.Dispose() : VCl6.Dispose() : VCl7.Dispose() : VCl8.Dispose()
 
         End If
     End Sub

@@ -387,6 +387,7 @@ Partial Public Class Form1
                         New Rectangle(New Point(0, 0), New Size(170, 170)), _
                         GraphicsUnit.Pixel)
                     g2.Dispose()
+                    m.Dispose()
 
                     Dim m2 As New System.Drawing.Drawing2D.Matrix()
                     ' The mirrored pivot is Px + 250 - Rt1_2. The centres sit 470 - 2 * Rt1_2
@@ -403,6 +404,7 @@ Partial Public Class Form1
                    New Rectangle(New Point(0, 0), New Size(170, 170)), _
                    GraphicsUnit.Pixel)
                     g3.Dispose()
+                    m2.Dispose()
                 End If
             Next bi1_1
 

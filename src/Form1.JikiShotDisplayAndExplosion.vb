@@ -48,6 +48,7 @@ Partial Public Class Form1
 						End If
 					End If
 					g.Dispose()
+					m.Dispose()
 
 				End If
 
@@ -87,6 +88,7 @@ Partial Public Class Form1
 
 					End If
 					g.Dispose()
+					m.Dispose()
 
 				End If
 
@@ -135,6 +137,7 @@ Partial Public Class Form1
 
 					End If
 					g.Dispose()
+					m.Dispose()
 
 				End If
 
@@ -161,6 +164,7 @@ Partial Public Class Form1
 
 					End If
 					g.Dispose()
+					m.Dispose()
 
 				End If
 
@@ -187,6 +191,7 @@ Partial Public Class Form1
 							g1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 24 / 2 - 24 / 2), CInt(ch_Teki1_1_Py(j) + 60 / 3), 24, 38)
 							g1.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) + 24 / 2 - 24 / 2), CInt(ch_Teki1_1_Py(j) + 60 / 3), 24, 38)
 							g1.Dispose()
+							m1.Dispose()
 
 							' Clearing Stb here also stops MoveJiki1_1_Stb1_1_Shot1_1 from
 							' spawning particles for this pair, so the call order of the two

@@ -61,6 +61,7 @@ Partial Public Class Form1
                             ' This is drawn after the strip so the body covers it.
                             g1.DrawImage(PicZak1.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
                             g1.Dispose()
+                            mat1.Dispose()
 
                         End If
 
@@ -226,6 +227,7 @@ Partial Public Class Form1
                             g1J2.DrawImage(PicSt1_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 18), ch_Teki1_1_Py(i) - 15 - 20 + 7 - 7 * ch_Teki1_1_BkfCnt1_1(i), 14, 7 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J2.DrawImage(PicSt1_Sfs0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 20, 50, 60)
                             g1J2.Dispose()
+                            mat2.Dispose()
 
                         End If
 
@@ -273,6 +275,7 @@ Partial Public Class Form1
                             g1J2.DrawImage(PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i) + 2 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(i) + 16 - 8 * ch_Teki1_1_BkfCnt1_1(i), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(i)), 8 * ch_Teki1_1_BkfCnt1_1(i))
                             g1J2.DrawImage(PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i) + 3.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 20 - 29 + 20 - 2 * ch_Teki1_1_Rt1_2(i), 50, 120)
                             g1J2.Dispose()
+                            mat2.Dispose()
 
                         End If
 
@@ -330,6 +333,7 @@ Partial Public Class Form1
                             '真左アーム
                             g1J3.DrawImage(PicSt1_Sfs2_2.Image, CInt(ch_Teki1_1_Px(i) - 11 - 26 - 0.2 * ch_Teki1_1_Rt1_2(i) - 0.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 5 + 26 + 13 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 52, 76)
                             g1J3.Dispose()
+                            mat3.Dispose()
 
                             '上下アーム　左アーム倒れ
                             Dim g1J4 As System.Drawing.Graphics      '配置
@@ -347,6 +351,7 @@ Partial Public Class Form1
                             '真右アーム
                             g1J4.DrawImage(PicSt1_Sfs2_3.Image, CInt(ch_Teki1_1_Px(i) - 11 + 26 + 0.2 * ch_Teki1_1_Rt1_2(i) + 0.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 5 + 26 + 13 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 52, 76)
                             g1J4.Dispose()
+                            mat4.Dispose()
 
                             '上下アーム　右アームハッチ倒れ 
                             Dim g1J5 As System.Drawing.Graphics
@@ -364,6 +369,7 @@ Partial Public Class Form1
                             '左アームハッチ
                             g1J5.DrawImage(PicSt1_Sfs2_1.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 5 + 26 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 40, 40)
                             g1J5.Dispose()
+                            mat5.Dispose()
 
                             '上下アーム　左アームハッチ倒れ
                             Dim g1J6 As System.Drawing.Graphics
@@ -378,6 +384,7 @@ Partial Public Class Form1
                             '右アームハッチ
                             g1J6.DrawImage(PicSt1_Sfs2_1.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 5 + 26 - 20 + 2 * ch_Teki1_1_Rt1_3(i), 40, 40)
                             g1J6.Dispose()
+                            mat6.Dispose()
 
                             '-----------------------------------------
                             '背景上
@@ -428,6 +435,7 @@ Partial Public Class Form1
                             '左下リード
                             g1J7.DrawImage(PicSt1_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i) - 0.5 * ch_Teki1_1_Rt1_5(i) - 28 - 19), ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5 + 71, 40, 120)
                             g1J7.Dispose()
+                            mat7.Dispose()
 
                             'リード　下部
                             Dim g1J8 As System.Drawing.Graphics
@@ -442,6 +450,7 @@ Partial Public Class Form1
                             '右下リード
                             g1J8.DrawImage(PicSt1_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i) + 0.5 * ch_Teki1_1_Rt1_5(i) + 28 + 19), ch_Teki1_1_Py(i) - 5 - 34 - 16 + 5 + 71, 40, 120)
                             g1J8.Dispose()
+                            mat8.Dispose()
 
 
                             'パレット　左
@@ -461,6 +470,7 @@ Partial Public Class Form1
                             '左大パレット
                             g1J9.DrawImage(PicSt1_Sfs2_5.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - 0.2 * ch_Teki1_1_Rt1_2(i) - 1.2 * ch_Teki1_1_Rt1_3(i) - 0.9 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 5 - 34 - 16, 140, 50)
                             g1J9.Dispose()
+                            mat9.Dispose()
 
                             'パレット　右
                             Dim g1J10 As System.Drawing.Graphics     '配置
@@ -477,6 +487,7 @@ Partial Public Class Form1
                             '右大パレット
                             g1J10.DrawImage(PicSt1_Sfs2_6.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + 0.2 * ch_Teki1_1_Rt1_2(i) + 1.2 * ch_Teki1_1_Rt1_3(i) + 0.9 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 5 - 34 - 16, 140, 50)
                             g1J10.Dispose()
+                            mat10.Dispose()
 
                             '大砲台　砲台頭　※ch_Teki1_1_Rt1_10(i)で傾率を指定する。aを傾けると言う意味
                             Dim g1J11 As System.Drawing.Graphics      '配置
@@ -495,6 +506,7 @@ Partial Public Class Form1
                             ' This is drawn after the strip so the gun covers it.
                             g1J11.DrawImage(PicSt1_Sfs2_8.Image, ch_Teki1_1_Px(i), ch_Teki1_1_Py(i) - 5 - 21, 30, 40)
                             g1J11.Dispose()
+                            mat11.Dispose()
 
                             '左大砲台　砲台　※ch_Teki1_1_Rt1_10(i)で傾率を指定する。aを傾けると言う意味
                             Dim g1J12 As System.Drawing.Graphics      '配置
@@ -534,6 +546,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_Py(i) - 5 - 34 - 16 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i), _
                                     60, 170)
                             g1J12.Dispose()
+                            mat12.Dispose()
 
 
                             '右大砲台　砲台　※ch_Teki1_1_Rt1_10(i)で傾率を指定する。aを傾けると言う意味
@@ -564,6 +577,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_Py(i) - 5 - 34 - 16 - 85 + 30 - 3 * ch_Teki1_1_Rt1_3(i), _
                                     60, 170)
                             g1J14.Dispose()
+                            mat14.Dispose()
 
                         End If
 
@@ -729,6 +743,7 @@ Partial Public Class Form1
 
                             End If
                             g1J9.Dispose()
+                            mat9.Dispose()
 
                             'ダメージPic 通常Pic
                             '----------------------------
@@ -759,6 +774,7 @@ Partial Public Class Form1
 
                             End If
                             g1J10.Dispose()
+                            mat10.Dispose()
 
                         End If
 
@@ -800,6 +816,7 @@ Partial Public Class Form1
 
                             End If
                             g1J3A.Dispose()
+                            mat3A.Dispose()
 
                         End If
 
@@ -855,6 +872,7 @@ Partial Public Class Form1
 
                             End If
                             g1J14.Dispose()
+                            mat14.Dispose()
 
 
                         End If

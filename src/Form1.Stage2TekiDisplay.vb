@@ -112,6 +112,7 @@ Partial Public Class Form1
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
                             End If
                             g2.Dispose()
+                            mtx_R2.Dispose()
 
                         End If
 
@@ -150,6 +151,7 @@ Partial Public Class Form1
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
                             End If
                             g2.Dispose()
+                            mtx_R2.Dispose()
 
                         End If
 
@@ -185,6 +187,7 @@ Partial Public Class Form1
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
                             End If
                             g2.Dispose()
+                            mtx_R2.Dispose()
 
                         End If
 
@@ -222,6 +225,7 @@ Partial Public Class Form1
                                 g2.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
                             End If
                             g2.Dispose()
+                            mtx_R2.Dispose()
 
                         End If
 
@@ -267,6 +271,7 @@ Partial Public Class Form1
                                 g2.DrawImage(Me.PicSt2_Hou0_5.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.6) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 + 69 + 47, 14, 46)
                             End If
                             g2.Dispose()
+                            mtx_R2.Dispose()
 
 
                             '横ファイア砲０
@@ -290,6 +295,7 @@ Partial Public Class Form1
                                 g3.DrawImage(Me.PicSt2_Hou0_5.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.6) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 + 69 + 47, 14, 46)
                             End If
                             g3.Dispose()
+                            mtx_R3.Dispose()
 
                             '上ファイア砲０
                             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
@@ -316,6 +322,7 @@ Partial Public Class Form1
                                 g4.DrawImage(Me.PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.1) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 - 69 + 26, 14, 46)
                             End If
                             g4.Dispose()
+                            mtx_R4.Dispose()
 
                             '上ファイア砲０
                             Using gCanvas As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
@@ -339,6 +346,7 @@ Partial Public Class Form1
                                 g5.DrawImage(Me.PicSt2_Hou0_6.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (1.1) * ch_Teki1_1_Rt1_2(nn) + 18), ch_Teki1_1_Py(nn) - 40 - 69 + 26, 14, 46)
                             End If
                             g5.Dispose()
+                            mtx_R5.Dispose()
 
 
                             Dim g6 As System.Drawing.Graphics
@@ -368,6 +376,7 @@ Partial Public Class Form1
                                 g6.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(nn) + 2, ch_Teki1_1_Py(nn) - 15 + 51, 26, 66)
                             End If
                             g6.Dispose()
+                            mtx_R6.Dispose()
 
 
                         End If
@@ -412,6 +421,7 @@ Partial Public Class Form1
                                 g2.DrawImage(Me.PicSt2_Hou1_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn), ch_Teki1_1_Py(nn) - 15 + 45), New Size(15, 70)), New Rectangle(New Point(0, 0), New Size(15, 70)), GraphicsUnit.Pixel)
                             End If
                             g2.Dispose()
+                            mtx_R2.Dispose()
 
                             '外套　連結部
                             Dim g3 As System.Drawing.Graphics
@@ -432,6 +442,7 @@ Partial Public Class Form1
                                 g3.DrawImage(Me.PicSt2_Hou1_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) + 15, ch_Teki1_1_Py(nn) - 15 + 45), New Size(15, 70)), New Rectangle(New Point(15, 0), New Size(15, 70)), GraphicsUnit.Pixel)
                             End If
                             g3.Dispose()
+                            mtx_R3.Dispose()
 
                         End If
 
@@ -545,6 +556,7 @@ Partial Public Class Form1
 
                             End If
                             g2.Dispose()
+                            mtx_R2.Dispose()
 
                             'ライダー
                             Dim g3 As System.Drawing.Graphics
@@ -570,6 +582,7 @@ Partial Public Class Form1
                                 g3.DrawImage(PicSt2_Sfs0_13.Image, CInt(ch_Teki1_1_Px(nn) - 25 + (40) + (0.4) * ch_Teki1_1_Rt1_2(nn) + (1.2) * ch_Teki1_1_Rt1_3(nn) + (3.5) * ch_Teki1_1_Rt1_4(nn) + 47 + 10), ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 14 + 35 + 9 + 36, 60, 80)
                             End If
                             g3.Dispose()
+                            mtx_R3.Dispose()
 
 
                             '縦サーフェス０
@@ -606,6 +619,7 @@ Partial Public Class Form1
 
                             End If
                             g4.Dispose()
+                            mtx_R4.Dispose()
 
 
                             '縦サーフェス０
@@ -636,6 +650,7 @@ Partial Public Class Form1
                                              ch_Teki1_1_Py(nn) - 10 - 28 - 28 + 42, 34, 50)
                             End If
                             g5.Dispose()
+                            mtx_R5.Dispose()
 
                         End If
 
@@ -664,6 +679,7 @@ Partial Public Class Form1
 
                             g2.DrawImage(Me.PicSt2_Hou2_0.Image, ch_Teki1_1_Px(nn) - 10, ch_Teki1_1_Py(nn) - 10, 50, 50)
                             g2.Dispose()
+                            mtx_R2.Dispose()
 
 
                             Dim g3 As System.Drawing.Graphics
@@ -686,6 +702,7 @@ Partial Public Class Form1
                                 g3.DrawImage(Me.PicSt2_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) - 4, ch_Teki1_1_Py(nn) - 10 + 45), New Size(19, 78)), New Rectangle(New Point(0, 0), New Size(19, 78)), GraphicsUnit.Pixel)
                             End If
                             g3.Dispose()
+                            mtx_R3.Dispose()
 
                             Dim g4 As System.Drawing.Graphics
                             Dim mtx_R4 As New System.Drawing.Drawing2D.Matrix
@@ -703,6 +720,7 @@ Partial Public Class Form1
                                 g4.DrawImage(Me.PicSt2_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(nn) - 4 + 19, ch_Teki1_1_Py(nn) - 10 + 45), New Size(19, 78)), New Rectangle(New Point(19, 0), New Size(19, 78)), GraphicsUnit.Pixel)
                             End If
                             g4.Dispose()
+                            mtx_R4.Dispose()
 
                         End If
 
@@ -750,6 +768,7 @@ Partial Public Class Form1
 
                             g0.DrawImage(Me.PicSt2_Hou3_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 + 21, 50, 100)
                             g0.Dispose()
+                            mtx_R0.Dispose()
 
                             Dim gm2 As System.Drawing.Graphics
                             Dim mtxm_R2 As New System.Drawing.Drawing2D.Matrix
@@ -762,11 +781,13 @@ Partial Public Class Form1
 
                             gm2.DrawImage(Me.PicSt2_Hou3_1.Image, CInt(ch_Teki1_1_Px(nn) - 10 + (25) + (0.4) * ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 + 21, 50, 100)
                             gm2.Dispose()
+                            mtxm_R2.Dispose()
 
 
                             'ライダー
                             g2.DrawImage(Me.PicSt2_Hou2_0.Image, ch_Teki1_1_Px(nn) - 10, ch_Teki1_1_Py(nn) - 10, 50, 50)
                             g2.Dispose()
+                            nMatrix.Dispose()
 
 
                             '発射管０－２
@@ -797,6 +818,7 @@ Partial Public Class Form1
                                     g4.DrawImage(Me.PicSt2_Hou3_3.Image, ch_Teki1_1_Px(nn) - 16, ch_Teki1_1_Py(nn) - 10 - 41 + 49, 62, 68)
                                 End If
                                 g4.Dispose()
+                                mtx_R4.Dispose()
 
                             End If
 
@@ -822,6 +844,7 @@ Partial Public Class Form1
                                     g4.DrawImage(Me.PicSt2_Hou3_3.Image, ch_Teki1_1_Px(nn) - 16, ch_Teki1_1_Py(nn) - 10 - 41 + 49, 62, 68)
                                 End If
                                 g4.Dispose()
+                                mtx_R4.Dispose()
 
 
                             End If
@@ -853,6 +876,7 @@ Partial Public Class Form1
 
                             g2.DrawImage(Me.PicSt2_Sfs1_2.Image, ch_Teki1_1_Px(nn) - 15 - 30 - (ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 37 + 92, 60, 286)
                             g2.Dispose()
+                            mtx_R2.Dispose()
 
 
                             Dim g3 As System.Drawing.Graphics
@@ -866,6 +890,7 @@ Partial Public Class Form1
 
                             g3.DrawImage(Me.PicSt2_Sfs1_2.Image, ch_Teki1_1_Px(nn) - 15 + 30 + (ch_Teki1_1_Rt1_2(nn)), ch_Teki1_1_Py(nn) - 10 - 37 + 92, 60, 286)
                             g3.Dispose()
+                            mtx_R3.Dispose()
 
 
                             'サーフェス１(船体)
@@ -965,6 +990,7 @@ Partial Public Class Form1
                                 g4.DrawImage(Me.PicSt2_Sfs1_10.Image, CInt(ch_Teki1_1_Px(nn) - 10 - (25) - (1.4) * ch_Teki1_1_Rt1_2(nn) + 5 + 3), ch_Teki1_1_Py(nn) - 10 - 37 + 26 + 37, 34, 58)
                             End If
                             g4.Dispose()
+                            mtx_R4.Dispose()
 
 
                             '縦サーフェス２片側
@@ -988,6 +1014,7 @@ Partial Public Class Form1
                                 g5.DrawImage(Me.PicSt2_Sfs1_10.Image, CInt(ch_Teki1_1_Px(nn) - 10 + 25 + (1.4) * ch_Teki1_1_Rt1_2(nn) + 5 + 3), ch_Teki1_1_Py(nn) - 10 - 37 + 26 + 37, 34, 58)
                             End If
                             g5.Dispose()
+                            mtx_R5.Dispose()
 
 
                         End If

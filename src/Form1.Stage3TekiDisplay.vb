@@ -82,6 +82,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_St3_0.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7, ch_Teki1_1_Py(i) - 20 + 60, 44, 76)
                             End If
                             Graphics_Teki1_1_St3_0.Dispose()
+                            objMatrix_Teki1_1_St3_0.Dispose()
 
                         End If                                                                          '----------
 
@@ -123,6 +124,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_St3_1_1.DrawImage(PicSt3_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i) + 25), ch_Teki1_1_Py(i) - 45 + 65 + 50, 20, 36)
                             End If
                             Graphics_Teki1_1_St3_1_1.Dispose()
+                            objMatrix_Teki1_1_St3_1_1.Dispose()
 
                             'ステルス翼１(後ろ)　ｄk  両翼
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
@@ -146,6 +148,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_St3_1_2.DrawImage(PicSt3_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i) + 25), ch_Teki1_1_Py(i) - 45 + 65 + 50, 20, 36)
                             End If
                             Graphics_Teki1_1_St3_1_2.Dispose()
+                            objMatrix_Teki1_1_St3_1_2.Dispose()
 
                             'ステルス翼２(後ろ)      両翼
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
@@ -170,6 +173,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_St3_1_3.DrawImage(PicSt3_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 1.4 * ch_Teki1_1_Rt1_2(i) + 25), (ch_Teki1_1_Py(i) - 45 - 96 + 55), 20, 36)
                             End If
                             Graphics_Teki1_1_St3_1_3.Dispose()
+                            objMatrix_Teki1_1_St3_1_3.Dispose()
 
                             'ステルス翼２(後ろ)      両翼
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
@@ -190,6 +194,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_St3_1_4.DrawImage(PicSt3_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 1.4 * ch_Teki1_1_Rt1_2(i) + 25), (ch_Teki1_1_Py(i) - 45 - 96 + 55), 20, 36)
                             End If
                             Graphics_Teki1_1_St3_1_4.Dispose()
+                            objMatrix_Teki1_1_St3_1_4.Dispose()
 
                             'ステルス機体(後ろ)　ｄk   
                             Using gCanvas As Graphics = Graphics.FromImage(CanvasWork)
@@ -222,6 +227,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_St3_2_2.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7, ch_Teki1_1_Py(i) - 20 + 60, 44, 76)
                             End If
                             Graphics_Teki1_1_St3_2_2.Dispose()
+                            objMatrix_Teki1_1_St3_2_2.Dispose()
                         End If
 
                         ' Slots 10 to 19 shift every part right by ch_Back1_0_0_Obj00_Rt1_2. That
@@ -260,6 +266,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_St3_2_3.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7 + ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 20 + 60, 44, 76)
                             End If
                             Graphics_Teki1_1_St3_2_3.Dispose()
+                            objMatrix_Teki1_1_St3_2_3.Dispose()
                         End If
 
                         If i >= 20 And i <= 29 Then
@@ -296,6 +303,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_St3_2_4.DrawImage(PicSt3_Hou0_1.Image, ch_Teki1_1_Px(i) - 7 - ch_Back1_0_0_Obj00_Rt1_2, ch_Teki1_1_Py(i) - 20 + 60, 44, 76)
                             End If
                             Graphics_Teki1_1_St3_2_4.Dispose()
+                            objMatrix_Teki1_1_St3_2_4.Dispose()
 
                         End If
 
@@ -427,6 +435,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_S0_0.DrawImage(PicSt3_Sfs0_7.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.5 * ch_Teki1_1_Rt1_3(i) - 3.9 * ch_Teki1_1_Rt1_4(i) + 15 + 7), ch_Teki1_1_Py(i) - 15 - 24 - 43 - 61 + 32 + 47, 36, 62)
                             End If
                             Graphics_Teki1_1_S0_0.Dispose()
+                            objMatrix_Teki1_1_S0_0.Dispose()
 
 
                             'ステルス副脚　両翼　回転移
@@ -449,6 +458,7 @@ Partial Public Class Form1
 
                             End If
                             Graphics_Teki1_1_S0_1.Dispose()
+                            objMatrix_Teki1_1_S0_1.Dispose()
                         End If
 
                         ' Spreads here use weights 0.4, 1.2, 4 and 2 on Rt1_2 to Rt1_4, and
@@ -574,6 +584,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_S1_1.DrawImage(PicSt3_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 1.2 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 2 * ch_Teki1_1_Rt1_4(i) + 50 + 11), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 + 38 + 46, 38, 66)
                             End If
                             Graphics_Teki1_1_S1_1.Dispose()
+                            objMatrix_Teki1_1_S1_1.Dispose()
 
                             '翼グループ（濃い湾曲・追加）　ｄk 両翼　回転移
                             '動力パイプ（赤）
@@ -594,6 +605,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_S1_2.DrawImage(PicSt3_Sfs1_11.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 1.2 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 2 * ch_Teki1_1_Rt1_4(i) + 50 + 11), ch_Teki1_1_Py(i) - 15 - 24 - 0 - 64 + 34 + 38 + 46, 38, 66)
                             End If
                             Graphics_Teki1_1_S1_2.Dispose()
+                            objMatrix_Teki1_1_S1_2.Dispose()
                         End If
                         ' Slots 41 to 43 stack six Sfs2_12 segments upward, 30 px apart. The
                         ' segments weight Rt1_10 by 0.2, 0.5, 1.2, 2.4, 3.8 and 5.2, so the higher
@@ -754,6 +766,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_S2_1.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 74 - 89 - 0.9 * ch_Teki1_1_Rt1_2(i) - 2.1 * ch_Teki1_1_Rt1_3(i) - 7.8 * ch_Teki1_1_Rt1_4(i) + 59 + 10), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 + 25 + 49, 40, 66)
                             End If
                             Graphics_Teki1_1_S2_1.Dispose()
+                            objMatrix_Teki1_1_S2_1.Dispose()
 
                             '後方副脚先端部リンク先端部からの緑細線ビーム　両翼ｄk
                             Dim Graphics_Teki1_1_S2_2 As Graphics
@@ -772,6 +785,7 @@ Partial Public Class Form1
                                 Graphics_Teki1_1_S2_2.DrawImage(PicSt3_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 74 + 89 + 0.9 * ch_Teki1_1_Rt1_2(i) + 2.1 * ch_Teki1_1_Rt1_3(i) + 7.8 * ch_Teki1_1_Rt1_4(i) + 59 + 10), ch_Teki1_1_Py(i) - 15 - 24 - 40 + 6 + 25 + 49, 40, 66)
                             End If
                             Graphics_Teki1_1_S2_2.Dispose()
+                            objMatrix_Teki1_1_S2_2.Dispose()
                         End If
 
                         ' Slot 56 is drawn by DisplayTeki_0_56_St3_Fbs_No3 instead of inline

@@ -128,6 +128,7 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt4_HouTuno0_1.Image, ch_Teki1_1_Px(Icnt) - 4, ch_Teki1_1_Py(Icnt) - 20 + 59, 38, 102)
                             End If
                             g.Dispose()
+                            mtx.Dispose()
                         End If
 
                         '04.エレベーターめがけて大砲発射
@@ -208,6 +209,7 @@ Partial Public Class Form1
                                 g1.DrawImage(PicSt4_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) - 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44, 38, 58)
                             End If
                             g1.Dispose()
+                            mtx1.Dispose()
 
                             'ビームガン                  右斜め左下　後ろのバック
 
@@ -228,6 +230,7 @@ Partial Public Class Form1
                                 g2.DrawImage(PicSt4_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_4(Icnt) + 1 * 1.8 * ch_Teki1_1_Rt1_5(Icnt) + 15 + 16), ch_Teki1_1_Py(Icnt) - 20 - 32 - 53 - 79 + 101 + 115 + 44, 38, 58)
                             End If
                             g2.Dispose()
+                            mtx2.Dispose()
                         End If
 
                         ' Slots 25, 26 and 27 are single units, each with its own part layout, but
@@ -457,6 +460,7 @@ Partial Public Class Form1
                                 g1.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 - 50 - 0.9 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52, 50, 72)
                             End If
                             g1.Dispose()
+                            mtx1.Dispose()
 
                             Dim g2 As System.Drawing.Graphics
                             Dim mtx2 As New System.Drawing.Drawing2D.Matrix
@@ -472,6 +476,7 @@ Partial Public Class Form1
                                 g2.DrawImage(PicSt4_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Icnt) - 35 + 50 + 0.9 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.8 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 6.6 * ch_Teki1_1_Rt1_4(Icnt) + 15 + 10), ch_Teki1_1_Py(Icnt) - 20 - 34 - 61 - 66 + 89 + 52, 50, 72)
                             End If
                             g2.Dispose()
+                            mtx2.Dispose()
 
                             'x-BtnBackより
                             'ビームガン上下ブースター後ろから x-MartixBackCnt
@@ -557,6 +562,7 @@ Partial Public Class Form1
                                 g2.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 - 55 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) - 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56, 48, 52)
                             End If
                             g2.Dispose()
+                            mtx2.Dispose()
 
                             Dim g1 As System.Drawing.Graphics
                             Dim mtx1 As New System.Drawing.Drawing2D.Matrix
@@ -572,6 +578,7 @@ Partial Public Class Form1
                                 g1.DrawImage(PicSt4_Sfs3_10.Image, CInt(ch_Teki1_1_Px(Icnt) - 40 + 55 + 1 * ch_Teki1_1_Rt1_2(Icnt) + 1 * 3.9 * ch_Teki1_1_Rt1_3(Icnt) + 1 * 4.1 * ch_Teki1_1_Rt1_4(Icnt) + 56 + 20 + 11), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 + 4 - 60 + 22 + 56, 48, 52)
                             End If
                             g1.Dispose()
+                            mtx1.Dispose()
 
                             '前ブースター後ろ
                             g.DrawImage(PicSt4_Sfs3_4_Bkf00.Image, CInt(ch_Teki1_1_Px(Icnt) - 55 - 70 - 1 * ch_Teki1_1_Rt1_2(Icnt) - 1 * 0.2 * ch_Teki1_1_Rt1_3(Icnt) - 1 * 2.3 * ch_Teki1_1_Rt1_4(Icnt) + 61), ch_Teki1_1_Py(Icnt) - 20 - 27 - 43 - 93 - 125 + 27 - 9 * ch_Teki1_1_BkfCnt1_1(Icnt), 18, 9 * ch_Teki1_1_BkfCnt1_1(Icnt))

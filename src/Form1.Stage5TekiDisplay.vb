@@ -55,6 +55,7 @@ Partial Public Class Form1
                                 ' pixels each frame, which makes the flame flicker.
                                 g1.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g1.Dispose()
+                                mx1.Dispose()
                                 Dim g1b As Graphics
                                 Dim mxb As New System.Drawing.Drawing2D.Matrix
                                 ' The mirror of the left barrel. The two angles always sum to
@@ -66,6 +67,7 @@ Partial Public Class Form1
                                 ' own Rnd.Next, so the two flames flicker independently.
                                 g1b.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g1b.Dispose()
+                                mxb.Dispose()
                             Else
                                 ' Outside the band the same two barrels are drawn with the same
                                 ' rotations but no random lift.
@@ -76,6 +78,7 @@ Partial Public Class Form1
                                 g1.Transform = mx1
                                 g1.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g1.Dispose()
+                                mx1.Dispose()
                                 Dim g1b As Graphics
                                 Dim mxb As New System.Drawing.Drawing2D.Matrix
                                 mxb.RotateAt(-130 + 13 * ch_Teki1_1_Rt1_2(i), New Point(ch_Teki1_1_Px(i) - 4 + 20 + 10, ch_Teki1_1_Py(i) - 20 + 58))
@@ -83,6 +86,7 @@ Partial Public Class Form1
                                 g1b.Transform = mxb
                                 g1b.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g1b.Dispose()
+                                mxb.Dispose()
                             End If
                         End If
                         ' Multi-part walker. Both Kaihei routines are called before any of its
@@ -149,6 +153,7 @@ Partial Public Class Form1
                                 g1.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 - 60 - 0.9 * ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53, 46, 62)
                             End If
                             g1.Dispose()
+                            mx1.Dispose()
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
                             ' The negated angle keeps the right nozzle the mirror image of the
@@ -163,6 +168,7 @@ Partial Public Class Form1
                                 g1b.DrawImage(PicSt5_Sfs0_9.Image, CInt(ch_Teki1_1_Px(i) - 45 + 60 + 0.9 * ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 3.6 * ch_Teki1_1_Rt1_4(i) + 25 + 12), ch_Teki1_1_Py(i) - 20 - 36 - 53 - 30 + 36 + 53, 46, 62)
                             End If
                             g1b.Dispose()
+                            mxb.Dispose()
                         End If
                         ' Second walker layout. Both Kaihei routines are called first.
                         If i >= 14 And i <= 17 Then '14～17
@@ -213,6 +219,7 @@ Partial Public Class Form1
                                 g1.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.6 * ch_Teki1_1_Rt1_2(i) - 4 * ch_Teki1_1_Rt1_3(i) - 49 - 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49, 32, 66)
                             End If
                             g1.Dispose()
+                            mx1.Dispose()
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
                             mxb.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15 + 35, ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 35))
@@ -225,6 +232,7 @@ Partial Public Class Form1
                                 g1b.DrawImage(PicSt5_Sfs1_12.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.6 * ch_Teki1_1_Rt1_2(i) + 4 * ch_Teki1_1_Rt1_3(i) + 49 + 25 + 15 + 19), ch_Teki1_1_Py(i) - 20 + 39 - 54 + 28 - 99 + 137 + 49, 32, 66)
                             End If
                             g1b.Dispose()
+                            mxb.Dispose()
                             Dim g2 As Graphics
                             Dim mx2 As New System.Drawing.Drawing2D.Matrix
                             ' This nozzle is the one at the centre line. Its pivot (Px+15, Py-72)
@@ -239,6 +247,7 @@ Partial Public Class Form1
                                 g2.DrawImage(PicSt5_Sfs1_13.Image, ch_Teki1_1_Px(i) - 20 + 11, ch_Teki1_1_Py(i) - 20 - 193 + 106 + 39, 48, 84)
                             End If
                             g2.Dispose()
+                            mx2.Dispose()
                             Dim g2b As Graphics
                             Dim mx2b As New System.Drawing.Drawing2D.Matrix
                             ' On the two outer nozzles the left one takes the negative angle and
@@ -254,6 +263,7 @@ Partial Public Class Form1
                                 g2b.DrawImage(PicSt5_Sfs1_14.Image, ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i) + 35 + 10, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109 + 43, 50, 72)
                             End If
                             g2b.Dispose()
+                            mx2b.Dispose()
                             Dim g3 As Graphics
                             Dim mx3 As New System.Drawing.Drawing2D.Matrix
                             mx3.RotateAt((1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 35 + 35, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109 + 35))
@@ -266,6 +276,7 @@ Partial Public Class Form1
                                 g3.DrawImage(PicSt5_Sfs1_14.Image, ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 35 + 10, ch_Teki1_1_Py(i) - 20 - 193 - 110 + 70 - (7 * ch_Teki1_1_Rt1_3(i)) + 109 + 43, 50, 72)
                             End If
                             g3.Dispose()
+                            mx3.Dispose()
                         End If
                         ' Same drawing as the 0 to 9 group, repeated for these indices.
                         If i >= 18 And i <= 20 Then '18～20
@@ -282,6 +293,7 @@ Partial Public Class Form1
                                 g1.Transform = mx1
                                 g1.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g1.Dispose()
+                                mx1.Dispose()
                                 Dim g1b As Graphics
                                 Dim mxb As New System.Drawing.Drawing2D.Matrix
                                 mxb.RotateAt(-130 + 13 * ch_Teki1_1_Rt1_2(i), New Point(ch_Teki1_1_Px(i) - 4 + 20 + 10, ch_Teki1_1_Py(i) - 20 + 58))
@@ -289,6 +301,7 @@ Partial Public Class Form1
                                 g1b.Transform = mxb
                                 g1b.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58 - Rnd.Next(12)), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g1b.Dispose()
+                                mxb.Dispose()
                             Else
                                 Dim g1 As Graphics
                                 Dim mx1 As New System.Drawing.Drawing2D.Matrix
@@ -297,6 +310,7 @@ Partial Public Class Form1
                                 g1.Transform = mx1
                                 g1.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(0, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g1.Dispose()
+                                mx1.Dispose()
                                 Dim g1b As Graphics
                                 Dim mxb As New System.Drawing.Drawing2D.Matrix
                                 mxb.RotateAt(-130 + 13 * ch_Teki1_1_Rt1_2(i), New Point(ch_Teki1_1_Px(i) - 4 + 20 + 10, ch_Teki1_1_Py(i) - 20 + 58))
@@ -304,6 +318,7 @@ Partial Public Class Form1
                                 g1b.Transform = mxb
                                 g1b.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                                 g1b.Dispose()
+                                mxb.Dispose()
                             End If
                         End If
                         ' These fixed-angle groups call neither Kaihei routine before drawing.
@@ -331,6 +346,7 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                             End If
                             g.Dispose()
+                            mx.Dispose()
                         End If
                         If i >= 24 And i <= 26 Then '24～26
                             Dim g As Graphics
@@ -349,6 +365,7 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                             End If
                             g.Dispose()
+                            mx.Dispose()
                         End If
                         ' This group's parts are turned 135 degrees.
                         If i >= 27 And i <= 29 Then
@@ -367,6 +384,7 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                             End If
                             g.Dispose()
+                            mx.Dispose()
                         End If
                         If i >= 30 And i <= 32 Then '30～32
                             Dim g As Graphics
@@ -385,6 +403,7 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt5_HouTuno0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4 + 20, ch_Teki1_1_Py(i) - 20 + 58), New Size(20, 102)), New Rectangle(New Point(20, 0), New Size(20, 102)), GraphicsUnit.Pixel)
                             End If
                             g.Dispose()
+                            mx.Dispose()
                         End If
                         ' Single boss unit. Both Kaihei routines are called first.
                         If i = 33 Then
@@ -420,6 +439,7 @@ Partial Public Class Form1
                                 g1.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35, 26, 56)
                             End If
                             g1.Dispose()
+                            mx1.Dispose()
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
                             mxb.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 20, ch_Teki1_1_Py(i) - 55 - 18 + 80 + 25))
@@ -432,6 +452,7 @@ Partial Public Class Form1
                                 g1b.DrawImage(PicSt5_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.9 * ch_Teki1_1_Rt1_2(i) + 15 + 7), ch_Teki1_1_Py(i) - 55 - 18 + 80 + 35, 26, 56)
                             End If
                             g1b.Dispose()
+                            mxb.Dispose()
                             ' g still has the identity transform, so these parts are drawn
                             ' unrotated. Being drawn after the nozzles, they cover any overlap
                             ' with them.
@@ -492,6 +513,7 @@ Partial Public Class Form1
                                 g1.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43, 44, 62)
                             End If
                             g1.Dispose()
+                            mx1.Dispose()
                             Dim g1b As Graphics
                             Dim mxb As New System.Drawing.Drawing2D.Matrix
                             mxb.RotateAt(-(1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 35, ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 35))
@@ -504,6 +526,7 @@ Partial Public Class Form1
                                 g1b.DrawImage(PicSt5_Sfs3_10.Image, CInt(ch_Teki1_1_Px(i) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(i) + 20 + 13), ch_Teki1_1_Py(i) - 20 - 21 - 30 + 3 * ch_Teki1_1_Rt1_3(i) + 124 + 43, 44, 62)
                             End If
                             g1b.Dispose()
+                            mxb.Dispose()
                             Dim g2 As Graphics
                             Dim mx2 As New System.Drawing.Drawing2D.Matrix
                             ' Outer pair. As with the 14 to 17 group, the left nozzle turns by the
@@ -518,6 +541,7 @@ Partial Public Class Form1
                                 g2.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(i) - (2.9 * ch_Teki1_1_Rt1_3(i)) - (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + 29 + 48, 44, 66)
                             End If
                             g2.Dispose()
+                            mx2.Dispose()
                             Dim g2b As Graphics
                             Dim mx2b As New System.Drawing.Drawing2D.Matrix
                             mx2b.RotateAt((1.5 * ch_Teki1_1_Rt1_10(i)), New Point(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 35, ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + 29 + 35))
@@ -530,6 +554,7 @@ Partial Public Class Form1
                                 g2b.DrawImage(PicSt5_Sfs3_9.Image, CInt(ch_Teki1_1_Px(i) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(i) + (2.9 * ch_Teki1_1_Rt1_3(i)) + (3.4 * ch_Teki1_1_Rt1_4(i)) + 65 + 13), ch_Teki1_1_Py(i) - 20 - 47 + 12 - 81 + 22 + 29 + 48, 44, 66)
                             End If
                             g2b.Dispose()
+                            mx2b.Dispose()
                         End If
                         ' Entry 56 is drawn by DisplayTeki_0_56_St5_Fbs_No5. It is handed
                         ' CanvasWork and the index, and is called only after both Kaihei routines.

@@ -205,6 +205,7 @@ Partial Public Class Form1
                         gCanvas.DrawString("SC_NO_24 : " + Str(m_Score - 3542), fnt_02, StrBrush_02, StrPos_02_12)
                     End Using
                 End If
+                fnt_01.Dispose() : StrBrush_01.Dispose() : fnt_02.Dispose() : fntLast.Dispose() : StrBrush_02.Dispose()
                 'ＥＹＲＯステージ
                 Draw_Text_2dCg1_1_1(CanvasWork, Me.PicText_EiroStage_1_1.Image, 300)
                 'ＣＧ　ＯＡ
@@ -329,6 +330,7 @@ Partial Public Class Form1
                 .DrawImage(ImageCg, CInt(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CInt(360 - 1.1 * (m_GameTime - (1 + Suu200))), CInt(6.6 * (m_GameTime - (1 + Suu200))), CInt(2.2 * (m_GameTime - (1 + Suu200))))
                 .Dispose()
             End With
+            ZoomMTX.Dispose()
 
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
@@ -350,6 +352,7 @@ Partial Public Class Form1
                 .DrawImage(ImageCg, CInt(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CInt(320 + 1.1 * (m_GameTime - (164 + Suu200))), CInt(240 - 6.6 * (m_GameTime - (164 + Suu200))), CInt(80 - 2.2 * (m_GameTime - (164 + Suu200))))
                 .Dispose()
             End With
+            ZoomMTX.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -366,6 +369,7 @@ Partial Public Class Form1
                 .DrawImage(ImageCg, CInt(320 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CInt(360 - 1.1 * (m_GameTime - (1 + Suu200)) + SuuY), CInt(6.6 * (m_GameTime - (1 + Suu200))), CInt(2.2 * (m_GameTime - (1 + Suu200))))
                 .Dispose()
             End With
+            ZoomMTX.Dispose()
 
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
@@ -383,6 +387,7 @@ Partial Public Class Form1
                 .DrawImage(ImageCg, CInt(200 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CInt(320 + 1.1 * (m_GameTime - (164 + Suu200)) + SuuY), CInt(240 - 6.6 * (m_GameTime - (164 + Suu200))), CInt(80 - 2.2 * (m_GameTime - (164 + Suu200))))
                 .Dispose()
             End With
+            ZoomMTX.Dispose()
         End If
     End Sub
 End Class

@@ -250,6 +250,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt5_Sfs1_10_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) - 6, ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) - 23), New Size(12, 46)), New Rectangle(0, 0, 12, 46), GraphicsUnit.Pixel)
                         End If
                         g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -269,6 +270,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt5_Sfs3_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(ie0, ie1) - 9, ch_Teki1_1_C_V2_Val2_0_0_y(ie0, ie1) - 23), New Size(18, 46)), New Rectangle(0, 0, 18, 46), GraphicsUnit.Pixel)
                         End If
                         g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
